@@ -1,0 +1,7 @@
+Imports System.Math
+Imports System.Drawing.Imaging
+
+Partial Public Class Form1
+    Inherits System.Windows.Forms.Form
+
+End Class
