@@ -305,7 +305,7 @@ Partial Public Class Form1
                             ' Slots 0 to 19 draw the whole image at 14 × 40. Other slots draw only
                             ' the left 6 × 40 strip of the same image, giving a thinner shot.
                             If i >= 0 And i <= 19 Then
-                                .DrawImage(PicJiki1_1_Shot00.Image, ch_Jiki1_1_Shot1_1_Px(i) - 7, ch_Jiki1_1_Shot1_1_Py(i) - 20, 14, 40)
+                                .DrawImage(PicJiki1_1_Shot00.Image, CInt(ch_Jiki1_1_Shot1_1_Px(i) - 7), CInt(ch_Jiki1_1_Shot1_1_Py(i) - 20), 14, 40)
                             End If
                             If i >= 20 And i <= 279 Then
                                 .DrawImage(PicJiki1_1_Shot00.Image, New Rectangle(New Point(ch_Jiki1_1_Shot1_1_Px(i) - 3, ch_Jiki1_1_Shot1_1_Py(i) - 20), New Size(6, 40)), New Rectangle(New Point(0, 0), New Size(6, 40)), GraphicsUnit.Pixel)
@@ -339,7 +339,7 @@ Partial Public Class Form1
                             If i >= 0 And i <= 19 Then
                                 ' Ship 2 draws the full image at 24 × 64 for slots 0 to 19 and the
                                 ' left 12 × 64 strip for the rest.
-                                .DrawImage(PicJiki1_1_Shot10.Image, ch_Jiki1_1_Shot1_1_Px(i) - 12, ch_Jiki1_1_Shot1_1_Py(i) - 32, 24, 64)
+                                .DrawImage(PicJiki1_1_Shot10.Image, CInt(ch_Jiki1_1_Shot1_1_Px(i) - 12), CInt(ch_Jiki1_1_Shot1_1_Py(i) - 32), 24, 64)
                             End If
                             If i >= 20 And i <= 279 Then
                                 .DrawImage(PicJiki1_1_Shot10.Image, New Rectangle(New Point(ch_Jiki1_1_Shot1_1_Px(i) - 6, ch_Jiki1_1_Shot1_1_Py(i) - 32), New Size(12, 64)), New Rectangle(New Point(0, 0), New Size(12, 64)), GraphicsUnit.Pixel)
@@ -361,7 +361,7 @@ Partial Public Class Form1
                             If i >= 0 And i <= 19 Then
                                 ' Ships 3 and 4 draw the full image at 32 × 64 for slots 0 to 19
                                 ' and the left 14 × 64 strip for the rest.
-                                .DrawImage(PicJiki1_1_Shot20.Image, ch_Jiki1_1_Shot1_1_Px(i) - 16, ch_Jiki1_1_Shot1_1_Py(i) - 32, 32, 64)
+                                .DrawImage(PicJiki1_1_Shot20.Image, CInt(ch_Jiki1_1_Shot1_1_Px(i) - 16), CInt(ch_Jiki1_1_Shot1_1_Py(i) - 32), 32, 64)
                             End If
                             If i >= 20 And i <= 279 Then
                                 .DrawImage(PicJiki1_1_Shot20.Image, New Rectangle(New Point(ch_Jiki1_1_Shot1_1_Px(i) - 7, ch_Jiki1_1_Shot1_1_Py(i) - 32), New Size(14, 64)), New Rectangle(New Point(0, 0), New Size(14, 64)), GraphicsUnit.Pixel)
@@ -381,7 +381,7 @@ Partial Public Class Form1
                         .Transform = myMatrix
                         If ch_Jiki1_1_Shot1_1_No >= 1 And ch_Jiki1_1_Shot1_1_No <= 12 Then
                             If i >= 0 And i <= 19 Then
-                                .DrawImage(PicJiki1_1_Shot30.Image, ch_Jiki1_1_Shot1_1_Px(i) - 16, ch_Jiki1_1_Shot1_1_Py(i) - 32, 32, 64)
+                                .DrawImage(PicJiki1_1_Shot30.Image, CInt(ch_Jiki1_1_Shot1_1_Px(i) - 16), CInt(ch_Jiki1_1_Shot1_1_Py(i) - 32), 32, 64)
                             End If
                             If i >= 20 And i <= 279 Then
                                 .DrawImage(PicJiki1_1_Shot30.Image, New Rectangle(New Point(ch_Jiki1_1_Shot1_1_Px(i) - 7, ch_Jiki1_1_Shot1_1_Py(i) - 32), New Size(14, 64)), New Rectangle(New Point(0, 0), New Size(14, 64)), GraphicsUnit.Pixel)
@@ -412,10 +412,10 @@ Partial Public Class Form1
                                     ' px either side at enemy Py + 30, and two sit 12 px either
                                     ' side at Py + 20. They use the shot's rotation matrix, so
                                     ' they turn with the shot.
-                                    .DrawImage(PicMyshot1ygy.Image, ch_Jiki1_1_Shot1_1_Px(i) - 24 - 12, ch_Teki1_1_Py(j) + 30, 24, 38)
-                                    .DrawImage(PicMyshot1ygy.Image, ch_Jiki1_1_Shot1_1_Px(i) + 24 - 12, ch_Teki1_1_Py(j) + 30, 24, 38)
-                                    .DrawImage(PicMyshot1ygy.Image, ch_Jiki1_1_Shot1_1_Px(i) - 12 - 12, ch_Teki1_1_Py(j) + 20, 24, 38)
-                                    .DrawImage(PicMyshot1ygy.Image, ch_Jiki1_1_Shot1_1_Px(i) + 12 - 12, ch_Teki1_1_Py(j) + 20, 24, 38)
+                                    .DrawImage(PicMyshot1ygy.Image, CInt(ch_Jiki1_1_Shot1_1_Px(i) - 24 - 12), ch_Teki1_1_Py(j) + 30, 24, 38)
+                                    .DrawImage(PicMyshot1ygy.Image, CInt(ch_Jiki1_1_Shot1_1_Px(i) + 24 - 12), ch_Teki1_1_Py(j) + 30, 24, 38)
+                                    .DrawImage(PicMyshot1ygy.Image, CInt(ch_Jiki1_1_Shot1_1_Px(i) - 12 - 12), ch_Teki1_1_Py(j) + 20, 24, 38)
+                                    .DrawImage(PicMyshot1ygy.Image, CInt(ch_Jiki1_1_Shot1_1_Px(i) + 12 - 12), ch_Teki1_1_Py(j) + 20, 24, 38)
                                 End With
 
                                 ' Clearing both the shot and its mark means the sparks for this

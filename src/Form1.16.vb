@@ -5,17 +5,10 @@ Imports System.Math
 Partial Public Class Form1
 	Inherits System.Windows.Forms.Form
 	
-	Dim B480%
-	Dim B270%
-	Dim WG%
 
 	Dim ch_Jiki1_1_Px%
 	Dim ch_Jiki1_1_Py%
 	Dim ch_Jiki1_1_BonBon%
-	Dim ch_Teki1_1_Px%(), ch_Teki1_1_Py%(), ch_Teki1_1_Dx%()
-	Dim ch_Teki1_1_Dy%(), ch_Teki1_1_BonBon%(), ch_Teki1_1_Active%()
-	Dim ch_Teki1_1_Mrt1_1%(), ch_Teki1_1_Mr1_1%()
-	Dim ch_Teki1_1_BkfCt1_1%(), ch_Teki1_1_BkfCnt1_1%()
 
     ''' <summary>
     ''' Runs only on stage 6. It walks all 56 enemy slots, 0 to 55, and skips any slot whose Active

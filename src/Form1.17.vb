@@ -55,8 +55,8 @@ Partial Public Class Form1
                             Teki1_1_Kaihei2_6((i))
 
                             'hane(oyaSita)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs0_1.Image, ch_Teki1_1_Px(i) - 5 - 20 - 0.2 * CDbl(ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 12 + 21 - 20 + 2 * CDbl(ch_Teki1_1_Rt1_3(i)), 40, 60)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs0_1.Image, ch_Teki1_1_Px(i) - 5 + 20 + 0.2 * CDbl(ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 12 + 21 - 20 + 2 * CDbl(ch_Teki1_1_Rt1_3(i)), 40, 60)
+                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs0_1.Image, CInt(ch_Teki1_1_Px(i) - 5 - 20 - 0.2 * CDbl(ch_Teki1_1_Rt1_2(i))), CInt(ch_Teki1_1_Py(i) - 12 + 21 - 20 + 2 * CDbl(ch_Teki1_1_Rt1_3(i))), 40, 60)
+                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs0_1.Image, CInt(ch_Teki1_1_Px(i) - 5 + 20 + 0.2 * CDbl(ch_Teki1_1_Rt1_2(i))), CInt(ch_Teki1_1_Py(i) - 12 + 21 - 20 + 2 * CDbl(ch_Teki1_1_Rt1_3(i))), 40, 60)
 
                             'kurumaasi
                             Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Hou0_0.Image, ch_Teki1_1_Px(i) - 11, ch_Teki1_1_Py(i) - 12, 52, 54)
@@ -64,20 +64,20 @@ Partial Public Class Form1
                             ' 34 px from the left edge of the left turret, and the right one sits
                             ' 8 px in (52 − 34 − 10). Each flame's bottom stays at Py − 21, 8 px
                             ' below its turret top, while its height is 7 × BkfCnt1_1.
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs0_0_Bkf00.Image, ch_Teki1_1_Px(i) - 11 - 26 - 0.4 * CDbl(ch_Teki1_1_Rt1_2(i)) + 21 + 13, ch_Teki1_1_Py(i) - 12 - 17 + 8 - 7 * ch_Teki1_1_BkfCnt1_1(i), 10, 7 * CInt(ch_Teki1_1_BkfCnt1_1(i)))
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Hou0_0.Image, ch_Teki1_1_Px(i) - 11 - 26 - 0.4 * ch_Teki1_1_Rt1_2(i), ch_Teki1_1_Py(i) - 12 - 17, 52, 54)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs0_0_Bkf00.Image, ch_Teki1_1_Px(i) - 11 + 26 + 0.4 * CDbl(ch_Teki1_1_Rt1_2(i)) + 21 - 13, ch_Teki1_1_Py(i) - 12 - 17 + 8 - 7 * ch_Teki1_1_BkfCnt1_1(i), 10, 7 * CInt(ch_Teki1_1_BkfCnt1_1(i)))
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Hou0_0.Image, ch_Teki1_1_Px(i) - 11 + 26 + 0.4 * CDbl(ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 12 - 17, 52, 54)
+                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs0_0_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 11 - 26 - 0.4 * CDbl(ch_Teki1_1_Rt1_2(i)) + 21 + 13), ch_Teki1_1_Py(i) - 12 - 17 + 8 - 7 * ch_Teki1_1_BkfCnt1_1(i), 10, 7 * CInt(ch_Teki1_1_BkfCnt1_1(i)))
+                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Hou0_0.Image, CInt(ch_Teki1_1_Px(i) - 11 - 26 - 0.4 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 12 - 17, 52, 54)
+                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs0_0_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 11 + 26 + 0.4 * CDbl(ch_Teki1_1_Rt1_2(i)) + 21 - 13), ch_Teki1_1_Py(i) - 12 - 17 + 8 - 7 * ch_Teki1_1_BkfCnt1_1(i), 10, 7 * CInt(ch_Teki1_1_BkfCnt1_1(i)))
+                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Hou0_0.Image, CInt(ch_Teki1_1_Px(i) - 11 + 26 + 0.4 * CDbl(ch_Teki1_1_Rt1_2(i))), ch_Teki1_1_Py(i) - 12 - 17, 52, 54)
 
                             ' Pod flames are 4.4 × BkfCnt1_1 wide and shifted left by half that,
                             ' so they stay centred 35 px into the 70 px pod. Their height is 14 ×
                             ' BkfCnt1_1, with the bottom fixed 28 px below the pod top. At
                             ' BkfCnt1_1 = 5 a flame is 22 × 70, with its left edge 11 px before
                             ' the pod centre.
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs0_2_Bkf00.Image, ch_Teki1_1_Px(i) - 20 - 35 - 0.4 * CDbl(ch_Teki1_1_Rt1_2(i)) - 2.4 * CDbl(ch_Teki1_1_Rt1_3(i)) + 13 + 22 - 2.2 * ch_Teki1_1_BkfCnt1_1(i), ch_Teki1_1_Py(i) - 12 - 17 - 47 + 28 - 14 * CInt(ch_Teki1_1_BkfCnt1_1(i)), 4.4 * ch_Teki1_1_BkfCnt1_1(i), 14 * CInt(ch_Teki1_1_BkfCnt1_1(i)))
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs0_2.Image, ch_Teki1_1_Px(i) - 20 - 35 - 0.4 * CDbl(ch_Teki1_1_Rt1_2(i)) - 2.4 * CDbl(ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 12 - 17 - 47, 70, 140)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs0_2_Bkf00.Image, ch_Teki1_1_Px(i) - 20 + 35 + 0.4 * CDbl(ch_Teki1_1_Rt1_2(i)) + 2.4 * CDbl(ch_Teki1_1_Rt1_3(i)) + 13 + 22 - 2.2 * ch_Teki1_1_BkfCnt1_1(i), ch_Teki1_1_Py(i) - 12 - 17 - 47 + 28 - 14 * CInt(ch_Teki1_1_BkfCnt1_1(i)), 4.4 * ch_Teki1_1_BkfCnt1_1(i), 14 * CInt(ch_Teki1_1_BkfCnt1_1(i)))
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs0_2.Image, ch_Teki1_1_Px(i) - 20 + 35 + 0.4 * CDbl(ch_Teki1_1_Rt1_2(i)) + 2.4 * CDbl(ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 12 - 17 - 47, 70, 140)
+                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs0_2_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 20 - 35 - 0.4 * CDbl(ch_Teki1_1_Rt1_2(i)) - 2.4 * CDbl(ch_Teki1_1_Rt1_3(i)) + 13 + 22 - 2.2 * ch_Teki1_1_BkfCnt1_1(i)), ch_Teki1_1_Py(i) - 12 - 17 - 47 + 28 - 14 * CInt(ch_Teki1_1_BkfCnt1_1(i)), CInt(4.4 * ch_Teki1_1_BkfCnt1_1(i)), 14 * CInt(ch_Teki1_1_BkfCnt1_1(i)))
+                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs0_2.Image, CInt(ch_Teki1_1_Px(i) - 20 - 35 - 0.4 * CDbl(ch_Teki1_1_Rt1_2(i)) - 2.4 * CDbl(ch_Teki1_1_Rt1_3(i))), ch_Teki1_1_Py(i) - 12 - 17 - 47, 70, 140)
+                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs0_2_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 20 + 35 + 0.4 * CDbl(ch_Teki1_1_Rt1_2(i)) + 2.4 * CDbl(ch_Teki1_1_Rt1_3(i)) + 13 + 22 - 2.2 * ch_Teki1_1_BkfCnt1_1(i)), ch_Teki1_1_Py(i) - 12 - 17 - 47 + 28 - 14 * CInt(ch_Teki1_1_BkfCnt1_1(i)), CInt(4.4 * ch_Teki1_1_BkfCnt1_1(i)), 14 * CInt(ch_Teki1_1_BkfCnt1_1(i)))
+                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs0_2.Image, CInt(ch_Teki1_1_Px(i) - 20 + 35 + 0.4 * CDbl(ch_Teki1_1_Rt1_2(i)) + 2.4 * CDbl(ch_Teki1_1_Rt1_3(i))), ch_Teki1_1_Py(i) - 12 - 17 - 47, 70, 140)
 
                             If (i >= 17 And i <= 20) Then
 
@@ -143,10 +143,10 @@ Partial Public Class Form1
                             ' bottoms at Py − 56. The 168 × 198 base is also centred on Px + 15
                             ' and is drawn after the flames, so it covers their roots.
                             If (i = 23 Or i = 26 Or i = 29) Then
-                                Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs0_2_Bkf00.Image, ch_Teki1_1_Px(i) + 15 - 22 - 2.2 * ch_Teki1_1_BkfCnt1_1(i), ch_Teki1_1_Py(i) - 84 + 28 - 16 * CInt(ch_Teki1_1_BkfCnt1_1(i)), 4.4 * ch_Teki1_1_BkfCnt1_1(i), 16 * CInt(ch_Teki1_1_BkfCnt1_1(i)))
+                                Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs0_2_Bkf00.Image, CInt(ch_Teki1_1_Px(i) + 15 - 22 - 2.2 * ch_Teki1_1_BkfCnt1_1(i)), ch_Teki1_1_Py(i) - 84 + 28 - 16 * CInt(ch_Teki1_1_BkfCnt1_1(i)), CInt(4.4 * ch_Teki1_1_BkfCnt1_1(i)), 16 * CInt(ch_Teki1_1_BkfCnt1_1(i)))
 
 
-                                Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs0_2_Bkf00.Image, ch_Teki1_1_Px(i) + 15 + 22 - 2.2 * ch_Teki1_1_BkfCnt1_1(i), ch_Teki1_1_Py(i) - 84 + 28 - 16 * CInt(ch_Teki1_1_BkfCnt1_1(i)), 4.4 * ch_Teki1_1_BkfCnt1_1(i), 16 * CInt(ch_Teki1_1_BkfCnt1_1(i)))
+                                Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs0_2_Bkf00.Image, CInt(ch_Teki1_1_Px(i) + 15 + 22 - 2.2 * ch_Teki1_1_BkfCnt1_1(i)), ch_Teki1_1_Py(i) - 84 + 28 - 16 * CInt(ch_Teki1_1_BkfCnt1_1(i)), CInt(4.4 * ch_Teki1_1_BkfCnt1_1(i)), 16 * CInt(ch_Teki1_1_BkfCnt1_1(i)))
                                 Graphics.FromImage(CanvasWork).DrawImage(PicK_Hou_0_000.Image, ch_Teki1_1_Px(i) - 69, ch_Teki1_1_Py(i) - 84, 168, 198)
 
                             End If
@@ -184,8 +184,8 @@ Partial Public Class Form1
                             Teki1_1_Kaihei9_10((i))
 
                             'hane(oya)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs4_1.Image, ch_Teki1_1_Px(i) - 45 - 60 - 0.5 * CDbl(ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 125 + 141, 120, 190)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs4_1.Image, ch_Teki1_1_Px(i) - 45 + 60 + 0.5 * CDbl(ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 125 + 141, 120, 190)
+                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs4_1.Image, CInt(ch_Teki1_1_Px(i) - 45 - 60 - 0.5 * CDbl(ch_Teki1_1_Rt1_2(i))), ch_Teki1_1_Py(i) - 125 + 141, 120, 190)
+                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs4_1.Image, CInt(ch_Teki1_1_Px(i) - 45 + 60 + 0.5 * CDbl(ch_Teki1_1_Rt1_2(i))), ch_Teki1_1_Py(i) - 125 + 141, 120, 190)
 
                             ' The body flame is 42 × (12 × BkfCnt1_1) with its bottom fixed at Py
                             ' − 6, under the body drawn next.
@@ -194,15 +194,15 @@ Partial Public Class Form1
 
 
                             'youyokuri
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs4_3.Image, ch_Teki1_1_Px(i) - 15 - 30 - 0.5 * CDbl(ch_Teki1_1_Rt1_2(i)) - 7.9 * CDbl(ch_Teki1_1_Rt1_3(i)) - 7.5 * CDbl(ch_Teki1_1_Rt1_4(i)), ch_Teki1_1_Py(i) - 125 + 43 + 54, 60, 300)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs4_3.Image, ch_Teki1_1_Px(i) - 15 + 30 + 0.5 * CDbl(ch_Teki1_1_Rt1_2(i)) + 7.9 * CDbl(ch_Teki1_1_Rt1_3(i)) + 7.5 * CDbl(ch_Teki1_1_Rt1_4(i)), ch_Teki1_1_Py(i) - 125 + 43 + 54, 60, 300)
+                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs4_3.Image, CInt(ch_Teki1_1_Px(i) - 15 - 30 - 0.5 * CDbl(ch_Teki1_1_Rt1_2(i)) - 7.9 * CDbl(ch_Teki1_1_Rt1_3(i)) - 7.5 * CDbl(ch_Teki1_1_Rt1_4(i))), ch_Teki1_1_Py(i) - 125 + 43 + 54, 60, 300)
+                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs4_3.Image, CInt(ch_Teki1_1_Px(i) - 15 + 30 + 0.5 * CDbl(ch_Teki1_1_Rt1_2(i)) + 7.9 * CDbl(ch_Teki1_1_Rt1_3(i)) + 7.5 * CDbl(ch_Teki1_1_Rt1_4(i))), ch_Teki1_1_Py(i) - 125 + 43 + 54, 60, 300)
 
                             '左
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs4_5.Image, ch_Teki1_1_Px(i) - 43 - 58 - 0.5 * CDbl(ch_Teki1_1_Rt1_2(i)) - 7.9 * CDbl(ch_Teki1_1_Rt1_3(i)) - 38, ch_Teki1_1_Py(i) - 125 + 43 - 201, 116, 286)   '画像の横１枚分の幅
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs4_6.Image, ch_Teki1_1_Px(i) - 43 + 58 + 0.5 * CDbl(ch_Teki1_1_Rt1_2(i)) + 7.9 * CDbl(ch_Teki1_1_Rt1_3(i)) + 38, ch_Teki1_1_Py(i) - 125 + 43 - 201, 116, 286)   '画像の横１枚分の幅
+                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs4_5.Image, CInt(ch_Teki1_1_Px(i) - 43 - 58 - 0.5 * CDbl(ch_Teki1_1_Rt1_2(i)) - 7.9 * CDbl(ch_Teki1_1_Rt1_3(i)) - 38), ch_Teki1_1_Py(i) - 125 + 43 - 201, 116, 286)   '画像の横１枚分の幅
+                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs4_6.Image, CInt(ch_Teki1_1_Px(i) - 43 + 58 + 0.5 * CDbl(ch_Teki1_1_Rt1_2(i)) + 7.9 * CDbl(ch_Teki1_1_Rt1_3(i)) + 38), ch_Teki1_1_Py(i) - 125 + 43 - 201, 116, 286)   '画像の横１枚分の幅
                             ' The side pods sit 59 px either side of Px + 15 before spreading.
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs4_2.Image, ch_Teki1_1_Px(i) - 44 - 59 - 0.5 * CDbl(ch_Teki1_1_Rt1_2(i)) - 7.9 * CDbl(ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 125 + 43, 118, 188)   '画像の横１枚分の幅
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs4_2.Image, ch_Teki1_1_Px(i) - 44 + 59 + 0.5 * CDbl(ch_Teki1_1_Rt1_2(i)) + 7.9 * CDbl(ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 125 + 43, 118, 188)   '画像の横１枚分の幅
+                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs4_2.Image, CInt(ch_Teki1_1_Px(i) - 44 - 59 - 0.5 * CDbl(ch_Teki1_1_Rt1_2(i)) - 7.9 * CDbl(ch_Teki1_1_Rt1_3(i))), ch_Teki1_1_Py(i) - 125 + 43, 118, 188)   '画像の横１枚分の幅
+                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs4_2.Image, CInt(ch_Teki1_1_Px(i) - 44 + 59 + 0.5 * CDbl(ch_Teki1_1_Rt1_2(i)) + 7.9 * CDbl(ch_Teki1_1_Rt1_3(i))), ch_Teki1_1_Py(i) - 125 + 43, 118, 188)   '画像の横１枚分の幅
 
 
                             Dim bCopy2 As Graphics
@@ -213,12 +213,12 @@ Partial Public Class Form1
                             r1.RotateAt(CInt(1.5 * ch_Teki1_1_Rt1_10(i)), New Point(ch_Teki1_1_Px(i) - 44 - 59 - 0.5 * CDbl(ch_Teki1_1_Rt1_2(i)) - 7.9 * CDbl(ch_Teki1_1_Rt1_3(i)) + 29 + 30, ch_Teki1_1_Py(i) - 125 + 43 + 70 + 35))
                             bCopy2 = Graphics.FromImage(CanvasWork)
                             bCopy2.Transform = r1
-                            bCopy2.DrawImage(PicSt6_Sfs4_7.Image, ch_Teki1_1_Px(i) - 44 - 59 - 0.5 * CDbl(ch_Teki1_1_Rt1_2(i)) - 7.9 * CDbl(ch_Teki1_1_Rt1_3(i)) + 29, ch_Teki1_1_Py(i) - 125 + 43 + 70, 60, 70)
+                            bCopy2.DrawImage(PicSt6_Sfs4_7.Image, CInt(ch_Teki1_1_Px(i) - 44 - 59 - 0.5 * CDbl(ch_Teki1_1_Rt1_2(i)) - 7.9 * CDbl(ch_Teki1_1_Rt1_3(i)) + 29), ch_Teki1_1_Py(i) - 125 + 43 + 70, 60, 70)
 
                             If (ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= B480 - 100) Then
-                                bCopy2.DrawImage(PicSt6_Sfs4_8.Image, ch_Teki1_1_Px(i) - 44 - 59 - 0.5 * CDbl(ch_Teki1_1_Rt1_2(i)) - 7.9 * CDbl(ch_Teki1_1_Rt1_3(i)) + 29 + 6, ch_Teki1_1_Py(i) - 125 + 43 + 70 + 47 - Rnd.Next(12), 48, 58)
+                                bCopy2.DrawImage(PicSt6_Sfs4_8.Image, CInt(ch_Teki1_1_Px(i) - 44 - 59 - 0.5 * CDbl(ch_Teki1_1_Rt1_2(i)) - 7.9 * CDbl(ch_Teki1_1_Rt1_3(i)) + 29 + 6), ch_Teki1_1_Py(i) - 125 + 43 + 70 + 47 - Rnd.Next(12), 48, 58)
                             Else
-                                bCopy2.DrawImage(PicSt6_Sfs4_8.Image, ch_Teki1_1_Px(i) - 44 - 59 - 0.5 * CDbl(ch_Teki1_1_Rt1_2(i)) - 7.9 * CDbl(ch_Teki1_1_Rt1_3(i)) + 29 + 6, ch_Teki1_1_Py(i) - 125 + 43 + 70 + 47, 48, 58)
+                                bCopy2.DrawImage(PicSt6_Sfs4_8.Image, CInt(ch_Teki1_1_Px(i) - 44 - 59 - 0.5 * CDbl(ch_Teki1_1_Rt1_2(i)) - 7.9 * CDbl(ch_Teki1_1_Rt1_3(i)) + 29 + 6), ch_Teki1_1_Py(i) - 125 + 43 + 70 + 47, 48, 58)
                             End If
 
                             Dim bCopy3 As Graphics
@@ -227,23 +227,23 @@ Partial Public Class Form1
                             bCopy3 = Graphics.FromImage(CanvasWork)
                             bCopy3.Transform = r2
                             '右
-                            bCopy3.DrawImage(PicSt6_Sfs4_7.Image, ch_Teki1_1_Px(i) - 44 + 59 + 0.5 * CDbl(ch_Teki1_1_Rt1_2(i)) + 7.9 * CDbl(ch_Teki1_1_Rt1_3(i)) + 29, ch_Teki1_1_Py(i) - 125 + 43 + 70, 60, 70)
+                            bCopy3.DrawImage(PicSt6_Sfs4_7.Image, CInt(ch_Teki1_1_Px(i) - 44 + 59 + 0.5 * CDbl(ch_Teki1_1_Rt1_2(i)) + 7.9 * CDbl(ch_Teki1_1_Rt1_3(i)) + 29), ch_Teki1_1_Py(i) - 125 + 43 + 70, 60, 70)
 
                             'Hover
                             If (ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= B480 - 100) Then
-                                bCopy3.DrawImage(PicSt6_Sfs4_8.Image, ch_Teki1_1_Px(i) - 44 + 59 + 0.5 * CDbl(ch_Teki1_1_Rt1_2(i)) + 7.9 * CDbl(ch_Teki1_1_Rt1_3(i)) + 29 + 6, ch_Teki1_1_Py(i) - 125 + 43 + 70 + 47 - Rnd.Next(12), 48, 58)
+                                bCopy3.DrawImage(PicSt6_Sfs4_8.Image, CInt(ch_Teki1_1_Px(i) - 44 + 59 + 0.5 * CDbl(ch_Teki1_1_Rt1_2(i)) + 7.9 * CDbl(ch_Teki1_1_Rt1_3(i)) + 29 + 6), ch_Teki1_1_Py(i) - 125 + 43 + 70 + 47 - Rnd.Next(12), 48, 58)
                             Else
-                                bCopy3.DrawImage(PicSt6_Sfs4_8.Image, ch_Teki1_1_Px(i) - 44 + 59 + 0.5 * CDbl(ch_Teki1_1_Rt1_2(i)) + 7.9 * CDbl(ch_Teki1_1_Rt1_3(i)) + 29 + 6, ch_Teki1_1_Py(i) - 125 + 43 + 70 + 47, 48, 58)
+                                bCopy3.DrawImage(PicSt6_Sfs4_8.Image, CInt(ch_Teki1_1_Px(i) - 44 + 59 + 0.5 * CDbl(ch_Teki1_1_Rt1_2(i)) + 7.9 * CDbl(ch_Teki1_1_Rt1_3(i)) + 29 + 6), ch_Teki1_1_Py(i) - 125 + 43 + 70 + 47, 48, 58)
                             End If
 
 
                             ' The top parts sit 70 px either side of Px + 15 and spread by 0.5 ×
                             ' Rt1_2 + 2.6 × Rt1_3. Each flame is 50 wide, 45 px into its part,
                             ' with its bottom fixed at Py − 168 and height 21 × BkfCnt1_1.
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs4_4_Bkf00.Image, ch_Teki1_1_Px(i) - 55 - 70 - 0.5 * CDbl(ch_Teki1_1_Rt1_2(i)) - 2.6 * CDbl(ch_Teki1_1_Rt1_3(i)) + 45, ch_Teki1_1_Py(i) - 125 + 43 - 164 + 78 - 21 * CInt(ch_Teki1_1_BkfCnt1_1(i)), 50, 21 * CInt(ch_Teki1_1_BkfCnt1_1(i)))
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs4_4.Image, ch_Teki1_1_Px(i) - 55 - 70 - 0.5 * CDbl(ch_Teki1_1_Rt1_2(i)) - 2.6 * CDbl(ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 125 + 43 - 164, 140, 240)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs4_4_Bkf00.Image, ch_Teki1_1_Px(i) - 55 + 70 + 0.5 * CDbl(ch_Teki1_1_Rt1_2(i)) + 2.6 * CDbl(ch_Teki1_1_Rt1_3(i)) + 45, ch_Teki1_1_Py(i) - 125 + 43 - 164 + 78 - 21 * CInt(ch_Teki1_1_BkfCnt1_1(i)), 50, 21 * CInt(ch_Teki1_1_BkfCnt1_1(i)))
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs4_4.Image, ch_Teki1_1_Px(i) - 55 + 70 + 0.5 * CDbl(ch_Teki1_1_Rt1_2(i)) + 2.6 * CDbl(ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 125 + 43 - 164, 140, 240)
+                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs4_4_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 55 - 70 - 0.5 * CDbl(ch_Teki1_1_Rt1_2(i)) - 2.6 * CDbl(ch_Teki1_1_Rt1_3(i)) + 45), ch_Teki1_1_Py(i) - 125 + 43 - 164 + 78 - 21 * CInt(ch_Teki1_1_BkfCnt1_1(i)), 50, 21 * CInt(ch_Teki1_1_BkfCnt1_1(i)))
+                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs4_4.Image, CInt(ch_Teki1_1_Px(i) - 55 - 70 - 0.5 * CDbl(ch_Teki1_1_Rt1_2(i)) - 2.6 * CDbl(ch_Teki1_1_Rt1_3(i))), ch_Teki1_1_Py(i) - 125 + 43 - 164, 140, 240)
+                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs4_4_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 55 + 70 + 0.5 * CDbl(ch_Teki1_1_Rt1_2(i)) + 2.6 * CDbl(ch_Teki1_1_Rt1_3(i)) + 45), ch_Teki1_1_Py(i) - 125 + 43 - 164 + 78 - 21 * CInt(ch_Teki1_1_BkfCnt1_1(i)), 50, 21 * CInt(ch_Teki1_1_BkfCnt1_1(i)))
+                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs4_4.Image, CInt(ch_Teki1_1_Px(i) - 55 + 70 + 0.5 * CDbl(ch_Teki1_1_Rt1_2(i)) + 2.6 * CDbl(ch_Teki1_1_Rt1_3(i))), ch_Teki1_1_Py(i) - 125 + 43 - 164, 140, 240)
 
                         End If
 
@@ -263,22 +263,22 @@ Partial Public Class Form1
                             Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs5_0.Image, ch_Teki1_1_Px(i) - 84, ch_Teki1_1_Py(i) - 52, 198, 134)
 
                             'youyokuri
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs5_2.Image, ch_Teki1_1_Px(i) - 44 - 59 - 5.5 * CDbl(ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 52 - 100, 118, 188)   '画像の横１枚分の幅
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs5_2.Image, ch_Teki1_1_Px(i) - 44 + 59 + 5.5 * CDbl(ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 52 - 100, 118, 188)   '画像の横１枚分の幅
+                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs5_2.Image, CInt(ch_Teki1_1_Px(i) - 44 - 59 - 5.5 * CDbl(ch_Teki1_1_Rt1_2(i))), ch_Teki1_1_Py(i) - 52 - 100, 118, 188)   '画像の横１枚分の幅
+                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs5_2.Image, CInt(ch_Teki1_1_Px(i) - 44 + 59 + 5.5 * CDbl(ch_Teki1_1_Rt1_2(i))), ch_Teki1_1_Py(i) - 52 - 100, 118, 188)   '画像の横１枚分の幅
 
                             '上
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs5_5.Image, ch_Teki1_1_Px(i) - 95 - 110 - 3 * CDbl(ch_Teki1_1_Rt1_2(i)) - 68, ch_Teki1_1_Py(i) - 52 - 100 + 19 - 113, 220, 358)   '画像の横１枚分の幅
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs5_6.Image, ch_Teki1_1_Px(i) - 95 + 110 + 3 * CDbl(ch_Teki1_1_Rt1_2(i)) + 68, ch_Teki1_1_Py(i) - 52 - 100 + 19 - 113, 220, 358)   '画像の横１枚分の幅
+                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs5_5.Image, CInt(ch_Teki1_1_Px(i) - 95 - 110 - 3 * CDbl(ch_Teki1_1_Rt1_2(i)) - 68), ch_Teki1_1_Py(i) - 52 - 100 + 19 - 113, 220, 358)   '画像の横１枚分の幅
+                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs5_6.Image, CInt(ch_Teki1_1_Px(i) - 95 + 110 + 3 * CDbl(ch_Teki1_1_Rt1_2(i)) + 68), ch_Teki1_1_Py(i) - 52 - 100 + 19 - 113, 220, 358)   '画像の横１枚分の幅
                             '左
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs5_3.Image, ch_Teki1_1_Px(i) - 70 - 85 - 3 * CDbl(ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 52 - 100 + 19, 170, 460)   '画像の横１枚分の幅
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs5_3.Image, ch_Teki1_1_Px(i) - 70 + 85 + 3 * CDbl(ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 52 - 100 + 19, 170, 460)   '画像の横１枚分の幅
+                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs5_3.Image, CInt(ch_Teki1_1_Px(i) - 70 - 85 - 3 * CDbl(ch_Teki1_1_Rt1_2(i))), ch_Teki1_1_Py(i) - 52 - 100 + 19, 170, 460)   '画像の横１枚分の幅
+                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs5_3.Image, CInt(ch_Teki1_1_Px(i) - 70 + 85 + 3 * CDbl(ch_Teki1_1_Rt1_2(i))), ch_Teki1_1_Py(i) - 52 - 100 + 19, 170, 460)   '画像の横１枚分の幅
 
                             ' Flames are centred on each Sfs5_4 (left + 100), 6 × BkfCnt1_1 wide,
                             ' with bottoms fixed at Py − 205.
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs5_4_Bkf00.Image, ch_Teki1_1_Px(i) - 85 - 100 - 1.5 * CDbl(ch_Teki1_1_Rt1_2(i)) + 70 + 30 - 3 * ch_Teki1_1_BkfCnt1_1(i), ch_Teki1_1_Py(i) - 52 - 100 + 19 - 151 + 79 - 18 * CInt(ch_Teki1_1_BkfCnt1_1(i)), 6 * ch_Teki1_1_BkfCnt1_1(i), 18 * CInt(ch_Teki1_1_BkfCnt1_1(i)))
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs5_4.Image, ch_Teki1_1_Px(i) - 85 - 100 - 1.5 * CDbl(ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 52 - 100 + 19 - 151, 200, 250)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs5_4_Bkf00.Image, ch_Teki1_1_Px(i) - 85 + 100 + 1.5 * CDbl(ch_Teki1_1_Rt1_2(i)) + 70 + 30 - 3 * ch_Teki1_1_BkfCnt1_1(i), ch_Teki1_1_Py(i) - 52 - 100 + 19 - 151 + 79 - 18 * CInt(ch_Teki1_1_BkfCnt1_1(i)), 6 * ch_Teki1_1_BkfCnt1_1(i), 18 * CInt(ch_Teki1_1_BkfCnt1_1(i)))
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs5_4.Image, ch_Teki1_1_Px(i) - 85 + 100 + 1.5 * CDbl(ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 52 - 100 + 19 - 151, 200, 250)
+                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs5_4_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 85 - 100 - 1.5 * CDbl(ch_Teki1_1_Rt1_2(i)) + 70 + 30 - 3 * ch_Teki1_1_BkfCnt1_1(i)), ch_Teki1_1_Py(i) - 52 - 100 + 19 - 151 + 79 - 18 * CInt(ch_Teki1_1_BkfCnt1_1(i)), 6 * ch_Teki1_1_BkfCnt1_1(i), 18 * CInt(ch_Teki1_1_BkfCnt1_1(i)))
+                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs5_4.Image, CInt(ch_Teki1_1_Px(i) - 85 - 100 - 1.5 * CDbl(ch_Teki1_1_Rt1_2(i))), ch_Teki1_1_Py(i) - 52 - 100 + 19 - 151, 200, 250)
+                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs5_4_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 85 + 100 + 1.5 * CDbl(ch_Teki1_1_Rt1_2(i)) + 70 + 30 - 3 * ch_Teki1_1_BkfCnt1_1(i)), ch_Teki1_1_Py(i) - 52 - 100 + 19 - 151 + 79 - 18 * CInt(ch_Teki1_1_BkfCnt1_1(i)), 6 * ch_Teki1_1_BkfCnt1_1(i), 18 * CInt(ch_Teki1_1_BkfCnt1_1(i)))
+                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs5_4.Image, CInt(ch_Teki1_1_Px(i) - 85 + 100 + 1.5 * CDbl(ch_Teki1_1_Rt1_2(i))), ch_Teki1_1_Py(i) - 52 - 100 + 19 - 151, 200, 250)
 
 
                             Dim bCopy2 As Graphics
@@ -288,11 +288,11 @@ Partial Public Class Form1
                             r1.RotateAt(CInt(1.5 * ch_Teki1_1_Rt1_10(i)), New Point(ch_Teki1_1_Px(i) - 85 - 100 - 1.5 * CDbl(ch_Teki1_1_Rt1_2(i)) + 65 + 35, ch_Teki1_1_Py(i) - 52 - 100 + 19 - 151 + 162 + 35))
                             bCopy2 = Graphics.FromImage(CanvasWork)
                             bCopy2.Transform = r1
-                            bCopy2.DrawImage(PicSt6_Sfs5_7.Image, ch_Teki1_1_Px(i) - 85 - 100 - 1.5 * CDbl(ch_Teki1_1_Rt1_2(i)) + 65, ch_Teki1_1_Py(i) - 52 - 100 + 19 - 151 + 162, 70, 70)
+                            bCopy2.DrawImage(PicSt6_Sfs5_7.Image, CInt(ch_Teki1_1_Px(i) - 85 - 100 - 1.5 * CDbl(ch_Teki1_1_Rt1_2(i)) + 65), ch_Teki1_1_Py(i) - 52 - 100 + 19 - 151 + 162, 70, 70)
                             If (ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= B480 - 100) Then
-                                bCopy2.DrawImage(PicSt6_Sfs5_8.Image, ch_Teki1_1_Px(i) - 85 - 100 - 1.5 * CDbl(ch_Teki1_1_Rt1_2(i)) + 65 + 6, ch_Teki1_1_Py(i) - 52 - 100 + 19 - 151 + 162 + 38 - Rnd.Next(12), 58, 67)
+                                bCopy2.DrawImage(PicSt6_Sfs5_8.Image, CInt(ch_Teki1_1_Px(i) - 85 - 100 - 1.5 * CDbl(ch_Teki1_1_Rt1_2(i)) + 65 + 6), ch_Teki1_1_Py(i) - 52 - 100 + 19 - 151 + 162 + 38 - Rnd.Next(12), 58, 67)
                             Else
-                                bCopy2.DrawImage(PicSt6_Sfs5_8.Image, ch_Teki1_1_Px(i) - 85 - 100 - 1.5 * CDbl(ch_Teki1_1_Rt1_2(i)) + 65 + 6, ch_Teki1_1_Py(i) - 52 - 100 + 19 - 151 + 162 + 38, 58, 67)
+                                bCopy2.DrawImage(PicSt6_Sfs5_8.Image, CInt(ch_Teki1_1_Px(i) - 85 - 100 - 1.5 * CDbl(ch_Teki1_1_Rt1_2(i)) + 65 + 6), ch_Teki1_1_Py(i) - 52 - 100 + 19 - 151 + 162 + 38, 58, 67)
                             End If
 
                             Dim bCopy3 As Graphics
@@ -300,11 +300,11 @@ Partial Public Class Form1
                             r2.RotateAt(CInt(-1.5 * ch_Teki1_1_Rt1_10(i)), New Point(ch_Teki1_1_Px(i) - 85 + 100 + 1.5 * CDbl(ch_Teki1_1_Rt1_2(i)) + 65 + 35, ch_Teki1_1_Py(i) - 52 - 100 + 19 - 151 + 162 + 35))
                             bCopy3 = Graphics.FromImage(CanvasWork)
                             bCopy3.Transform = r2
-                            bCopy3.DrawImage(PicSt6_Sfs5_7.Image, ch_Teki1_1_Px(i) - 85 + 100 + 1.5 * CDbl(ch_Teki1_1_Rt1_2(i)) + 65, ch_Teki1_1_Py(i) - 52 - 100 + 19 - 151 + 162, 70, 70)
+                            bCopy3.DrawImage(PicSt6_Sfs5_7.Image, CInt(ch_Teki1_1_Px(i) - 85 + 100 + 1.5 * CDbl(ch_Teki1_1_Rt1_2(i)) + 65), ch_Teki1_1_Py(i) - 52 - 100 + 19 - 151 + 162, 70, 70)
                             If (ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= B480 - 100) Then
-                                bCopy3.DrawImage(PicSt6_Sfs5_8.Image, ch_Teki1_1_Px(i) - 85 + 100 + 1.5 * CDbl(ch_Teki1_1_Rt1_2(i)) + 65 + 6, ch_Teki1_1_Py(i) - 52 - 100 + 19 - 151 + 162 + 38 - Rnd.Next(12), 58, 67)
+                                bCopy3.DrawImage(PicSt6_Sfs5_8.Image, CInt(ch_Teki1_1_Px(i) - 85 + 100 + 1.5 * CDbl(ch_Teki1_1_Rt1_2(i)) + 65 + 6), ch_Teki1_1_Py(i) - 52 - 100 + 19 - 151 + 162 + 38 - Rnd.Next(12), 58, 67)
                             Else
-                                bCopy3.DrawImage(PicSt6_Sfs5_8.Image, ch_Teki1_1_Px(i) - 85 + 100 + 1.5 * CDbl(ch_Teki1_1_Rt1_2(i)) + 65 + 6, ch_Teki1_1_Py(i) - 52 - 100 + 19 - 151 + 162 + 38, 58, 67)
+                                bCopy3.DrawImage(PicSt6_Sfs5_8.Image, CInt(ch_Teki1_1_Px(i) - 85 + 100 + 1.5 * CDbl(ch_Teki1_1_Rt1_2(i)) + 65 + 6), ch_Teki1_1_Py(i) - 52 - 100 + 19 - 151 + 162 + 38, 58, 67)
                             End If
 
                         End If
@@ -319,8 +319,8 @@ Partial Public Class Form1
                             Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs6_3o.Image, ch_Teki1_1_Px(i) - 69, ch_Teki1_1_Py(i) - 84, 168, 198)
                             ' The side parts start centred on the same x as the flames, then
                             ' spread apart by 2.1 × Rt1_2.
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs6_4o.Image, ch_Teki1_1_Px(i) - 9 - 24 - 2.1 * CDbl(ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 84 + 63, 48, 190)  '856 270
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs6_5o.Image, ch_Teki1_1_Px(i) - 9 + 24 + 2.1 * CDbl(ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 84 + 63, 48, 190)  '730 270
+                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs6_4o.Image, CInt(ch_Teki1_1_Px(i) - 9 - 24 - 2.1 * CDbl(ch_Teki1_1_Rt1_2(i))), ch_Teki1_1_Py(i) - 84 + 63, 48, 190)  '856 270
+                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs6_5o.Image, CInt(ch_Teki1_1_Px(i) - 9 + 24 + 2.1 * CDbl(ch_Teki1_1_Rt1_2(i))), ch_Teki1_1_Py(i) - 84 + 63, 48, 190)  '730 270
                         End If
 
                         If (i = 37) Then

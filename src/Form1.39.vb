@@ -391,41 +391,4 @@ Partial Public Class Form1
 
     End Sub
 
-    ''' <summary>
-    ''' Resets every slot of this enemy group, 65 rows by 60 slots, to a single parked state. The
-    ''' bounds 64 and 59 must match the sizes of these arrays, or the reset will either run past the
-    ''' end or leave slots untouched.
-    ''' </summary>
-    Private Sub InitTeki1_1_Setuno_L_V3_Val0_0_0()
-
-        For i = 0 To 64
-            For j = 0 To 59
-                ' Every slot starts at the same point, 2550 past B270 horizontally and at (B480 -
-                ' 10) / 2 vertically. Speed, rotation and counters are zeroed, so a slot stays at
-                ' that point until other code gives it new values.
-                ch_Teki1_1_Setuno_L_V3_Val0_0_0_x(i, j) = B270 + 2550
-                ch_Teki1_1_Setuno_L_V3_Val0_0_0_y(i, j) = (B480 - 10) / 2
-                ch_Teki1_1_Setuno_L_V3_Val0_0_0_dx(i, j) = 0
-                ch_Teki1_1_Setuno_L_V3_Val0_0_0_dy(i, j) = 0
-                ch_Teki1_1_Setuno_L_V3_Val0_0_0_dr(i, j) = 0
-                ch_Teki1_1_Setuno_L_V3_Val0_0_0_drt(i, j) = 0
-                ch_Teki1_1_Setuno_L_V3_Val0_0_0_acnt(i, j) = 0
-
-                ' stf, bonbon and bonbon_cnt are cleared along with the movement values, so an
-                ' enemy that was reused does not carry state over from its last life.
-                ch_Teki1_1_Setuno_L_V3_Val0_0_0_stf(i, j) = 0
-                ch_Teki1_1_Setuno_L_V3_Val0_0_0_bonbon(i, j) = 0
-                ch_Teki1_1_Setuno_L_V3_Val0_0_0_bonbon_cnt(i, j) = 0
-
-                ' Setting active to 0 means any code that tests for active = 1 will skip the slot
-                ' until it is switched on again.
-                ch_Teki1_1_Setuno_L_V3_Val0_0_0_active(i, j) = 0
-            Next j
-            ' The per-row count is reset once for each row, after all 60 slots in that row have
-            ' been cleared.
-            ch_Teki1_1_Setuno_L_V3_Val0_0_0_cnt(i) = 0
-        Next i
-
-    End Sub
-
 End Class

@@ -6,9 +6,6 @@ Partial Public Class Form1
 
 #Region " Windows フォーム デザイナーで生成されたコード "
 
-
-    Private Const ch_Teki1_1_V_Val1_1_0_MAX As Int32 = 71
-
 #End Region
 
     Private Sub PutTeki1_1_V18_108_En_R_Val0_0_0(Kazu0 As Int32, Kazu1 As Int32)

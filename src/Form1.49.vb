@@ -487,4 +487,143 @@ Private Sub Move_Ptn_No1_Teki1_1_BW_V2_Val1_0_0(ByVal ie0 As Integer, _
 
 End Sub
 
+''' <summary>
+''' Moves every live Val1 shot one tick: steers it by stage and row with Move_Ptn_No1, steps it along
+''' its heading, frees it once it leaves the field and flags a hit on the ship.
+''' </summary>
+Private Sub MoveTeki1_1_BW_V2_Val1_0_0()
+
+    For ie0 As Integer = 0 To 64
+
+        For ie1 As Integer = 0 To 39
+
+            If ch_Teki1_1_BW_V2_Val1_0_0_active(ie0, ie1) = 1 Then
+
+                ' The rows are those SetTeki1_1_BW_V2_Val1_0_0 fires from, steered with the same
+                ' start headings and turns as the Val0 shots of the same rows.
+                If m_Back_No = 6 Then
+
+                    If ie0 = 30 Or ie0 = 33 Or ie0 = 34 Or ie0 = 37 Then
+                        If ie1 >= 0 And ie1 <= 19 Then Call Move_Ptn_No1_Teki1_1_BW_V2_Val1_0_0(ie0, ie1, 180 + 70, -8, -0.9)
+                        If ie1 >= 20 And ie1 <= 39 Then Call Move_Ptn_No1_Teki1_1_BW_V2_Val1_0_0(ie0, ie1, 180 + 110, 8, 0.9)
+                    End If
+
+                    If ie0 = 31 Then
+                        If ie1 >= 0 And ie1 <= 19 Then Call Move_Ptn_No1_Teki1_1_BW_V2_Val1_0_0(ie0, ie1, 180 + 70, 8, 0.9)
+                        If ie1 >= 20 And ie1 <= 39 Then Call Move_Ptn_No1_Teki1_1_BW_V2_Val1_0_0(ie0, ie1, 180 + 110, 8, 0.9)
+                    End If
+
+                    If ie0 = 32 Then
+                        If ie1 >= 0 And ie1 <= 19 Then Call Move_Ptn_No1_Teki1_1_BW_V2_Val1_0_0(ie0, ie1, 180 + 70, -8, -0.9)
+                        If ie1 >= 20 And ie1 <= 39 Then Call Move_Ptn_No1_Teki1_1_BW_V2_Val1_0_0(ie0, ie1, 180 + 110, -8, -0.9)
+                    End If
+
+                End If
+
+                If m_Back_No = 7 Then
+
+                    If ie0 >= 0 And ie0 <= 9 Or ie0 = 12 Or ie0 = 13 Or ie0 = 16 Or ie0 = 19 Or _
+                       ie0 >= 22 And ie0 <= 24 Then
+                        If ie1 >= 0 And ie1 <= 19 Then Call Move_Ptn_No1_Teki1_1_BW_V2_Val1_0_0(ie0, ie1, 180 + 70, -8, -0.9)
+                        If ie1 >= 20 And ie1 <= 39 Then Call Move_Ptn_No1_Teki1_1_BW_V2_Val1_0_0(ie0, ie1, 180 + 110, 8, 0.9)
+                    End If
+
+                    If ie0 = 10 Or ie0 = 17 Or ie0 = 20 Then
+                        If ie1 >= 0 And ie1 <= 19 Then Call Move_Ptn_No1_Teki1_1_BW_V2_Val1_0_0(ie0, ie1, 180 + 70, 8, 0.9)
+                        If ie1 >= 20 And ie1 <= 39 Then Call Move_Ptn_No1_Teki1_1_BW_V2_Val1_0_0(ie0, ie1, 180 + 110, 8, 0.9)
+                    End If
+
+                    If ie0 = 11 Or ie0 = 18 Or ie0 = 21 Then
+                        If ie1 >= 0 And ie1 <= 19 Then Call Move_Ptn_No1_Teki1_1_BW_V2_Val1_0_0(ie0, ie1, 180 + 70, -8, -0.9)
+                        If ie1 >= 20 And ie1 <= 39 Then Call Move_Ptn_No1_Teki1_1_BW_V2_Val1_0_0(ie0, ie1, 180 + 110, -8, -0.9)
+                    End If
+
+                End If
+
+                ' dx and dy are both 14, so each tick moves the shot 14 pixels along dr.
+                ch_Teki1_1_BW_V2_Val1_0_0_x(ie0, ie1) += ch_Teki1_1_BW_V2_Val1_0_0_dx(ie0, ie1) * Math.Cos(ch_Teki1_1_BW_V2_Val1_0_0_dr(ie0, ie1))
+                ch_Teki1_1_BW_V2_Val1_0_0_y(ie0, ie1) += ch_Teki1_1_BW_V2_Val1_0_0_dy(ie0, ie1) * Math.Sin(ch_Teki1_1_BW_V2_Val1_0_0_dr(ie0, ie1))
+
+                ' Past the same margins as Val0 and Val2 the shot is parked at the spot the Init
+                ' routine uses and its slot is freed.
+                If ch_Teki1_1_BW_V2_Val1_0_0_x(ie0, ie1) <= -330 + WG Or ch_Teki1_1_BW_V2_Val1_0_0_x(ie0, ie1) >= B270 + WG + 330 Or _
+                   ch_Teki1_1_BW_V2_Val1_0_0_y(ie0, ie1) <= -60 Or ch_Teki1_1_BW_V2_Val1_0_0_y(ie0, ie1) >= B480 + 60 Then
+                    ch_Teki1_1_BW_V2_Val1_0_0_x(ie0, ie1) = B270 + 2550
+                    ch_Teki1_1_BW_V2_Val1_0_0_y(ie0, ie1) = (B480 - 10) / 2
+                    ch_Teki1_1_BW_V2_Val1_0_0_dx(ie0, ie1) = 0
+                    ch_Teki1_1_BW_V2_Val1_0_0_dy(ie0, ie1) = 0
+                    ch_Teki1_1_BW_V2_Val1_0_0_active(ie0, ie1) = 0
+                End If
+
+                ' The ship's hit box is Px+20..Px+50 across and Py+30..Py+70 down.
+                If ch_Teki1_1_BW_V2_Val1_0_0_x(ie0, ie1) > 0 Then
+                    If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        If ch_Teki1_1_BW_V2_Val1_0_0_x(ie0, ie1) >= ch_Jiki1_1_Px + 20 And ch_Teki1_1_BW_V2_Val1_0_0_x(ie0, ie1) <= ch_Jiki1_1_Px + 50 Then
+                            If ch_Teki1_1_BW_V2_Val1_0_0_y(ie0, ie1) >= ch_Jiki1_1_Py + 30 And ch_Teki1_1_BW_V2_Val1_0_0_y(ie0, ie1) <= ch_Jiki1_1_Py + 70 Then
+                                ch_Jiki1_1_BonBon = 1
+                            End If
+                        End If
+                    End If
+                End If
+
+            End If
+
+        Next ie1
+
+    Next ie0
+
+End Sub
+
+''' <summary>
+''' Draws every active Val1 shot of stage 6 (rows 30 to 34 and 37) and stage 7 (rows 0 to 13 and 16
+''' to 24), each turned to its heading and centred on its position.
+''' </summary>
+Private Sub DrawTeki1_1_BW_V2_Val1_0_0(ByVal CanvasWork As Bitmap)
+
+    For ie0 As Integer = 0 To 37
+
+        For ie1 As Integer = 0 To 39
+
+            If ch_Teki1_1_BW_V2_Val1_0_0_active(ie0, ie1) = 1 Then
+
+                ' Each row gets the Val1 sprite of the enemy it fires from; the Val0 and Val2 waves
+                ' of the same enemies use its other sprites.
+                Dim img As Image = Nothing
+                If m_Back_No = 6 Then
+                    If ie0 >= 30 And ie0 <= 33 Then img = Me.PicSt6_Sfs4_4_Val02.Image
+                    If ie0 = 34 Then img = Me.PicSt6_Sfs5_4_Val01.Image
+                    If ie0 = 37 Then img = Me.PicSt6_Sfs6_2_Val03.Image
+                End If
+                If m_Back_No = 7 Then
+                    If ie0 >= 0 And ie0 <= 7 Then img = Me.PicSt7_Sfs7_1_Val00.Image
+                    If ie0 >= 8 And ie0 <= 11 Then img = Me.PicSt7_Sfs1_1_Val04.Image
+                    If ie0 = 12 Or ie0 = 13 Then img = Me.PicSt7_Sfs2_1_Val03.Image
+                    If ie0 >= 16 And ie0 <= 18 Then img = Me.PicSt7_Sfs3_0_Val03.Image
+                    If ie0 >= 19 And ie0 <= 21 Then img = Me.PicSt7_Sfs4_0_Val05.Image
+                    If ie0 >= 22 And ie0 <= 24 Then img = Me.PicSt7_Sfs5_3_Val02.Image
+                End If
+
+                If img IsNot Nothing Then
+                    Dim img_mat As New System.Drawing.Drawing2D.Matrix
+                    ' As for Val0: the heading in degrees less 90, turned about the shot itself.
+                    img_mat.RotateAt(CInt(-90 + ch_Teki1_1_BW_V2_Val1_0_0_dr(ie0, ie1) * 180 / Math.PI), _
+                                     New Point(CInt(ch_Teki1_1_BW_V2_Val1_0_0_x(ie0, ie1)), _
+                                               CInt(ch_Teki1_1_BW_V2_Val1_0_0_y(ie0, ie1))))
+                    Dim g2 As Graphics = Graphics.FromImage(CanvasWork)
+                    g2.Transform = img_mat
+                    ' A 16 by 44 sprite, offset by half its size so that it is centred on (x, y).
+                    g2.DrawImage(img, _
+                                 New Rectangle(New Point(CInt(ch_Teki1_1_BW_V2_Val1_0_0_x(ie0, ie1) - 8), _
+                                                         CInt(ch_Teki1_1_BW_V2_Val1_0_0_y(ie0, ie1) - 22)), New Size(16, 44)), _
+                                 New Rectangle(New Point(0, 0), New Size(16, 44)), GraphicsUnit.Pixel)
+                End If
+
+            End If
+
+        Next ie1
+
+    Next ie0
+
+End Sub
+
 End Class

@@ -4,6 +4,190 @@ Partial Public Class Form1
 
 
     ''' <summary>
+    ''' Parks all 65 by 40 Val2 slots and clears every row's launch count.
+    ''' </summary>
+    Private Sub InitTeki1_1_BW_V2_Val2_0_0()
+
+        Dim i As Integer
+        Dim j As Integer
+
+        For i = 0 To 64
+            For j = 0 To 39
+                ch_Teki1_1_BW_V2_Val2_0_0_x(i, j) = B270 + 2550
+                ch_Teki1_1_BW_V2_Val2_0_0_y(i, j) = (B480 - 10) / 2
+                ch_Teki1_1_BW_V2_Val2_0_0_dx(i, j) = 0
+                ch_Teki1_1_BW_V2_Val2_0_0_dy(i, j) = 0
+                ch_Teki1_1_BW_V2_Val2_0_0_dr(i, j) = 0
+                ch_Teki1_1_BW_V2_Val2_0_0_drt(i, j) = 0
+                ch_Teki1_1_BW_V2_Val2_0_0_acnt(i, j) = 0
+                ch_Teki1_1_BW_V2_Val2_0_0_stf(i, j) = 0
+                ch_Teki1_1_BW_V2_Val2_0_0_bonbon(i, j) = 0
+                ch_Teki1_1_BW_V2_Val2_0_0_bonbon_cnt(i, j) = 0
+                ch_Teki1_1_BW_V2_Val2_0_0_active(i, j) = 0
+            Next
+            ch_Teki1_1_BW_V2_Val2_0_0_cnt(i) = 0
+        Next
+
+    End Sub
+
+    ''' <summary>
+    ''' Launches one Val2 shot into slot (Kazu0, Kazu1) unless that slot is still in flight. As the
+    ''' YW_V2 family does for its Val1 and Val2, the shot starts where the Val1 shot of the same row
+    ''' starts: slots 0 to 19 on the left of enemy Kazu0 and slots 20 to 39 on the right.
+    ''' </summary>
+    Private Sub PutTeki1_1_BW_V2_Val2_0_0(Kazu0 As Integer, Kazu1 As Integer)
+
+        If ch_Teki1_1_BW_V2_Val2_0_0_active(Kazu0, Kazu1) = 0 Then
+
+            If m_Back_No = 6 Then
+                If Kazu0 >= 30 And Kazu0 <= 33 Then
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then
+                        ch_Teki1_1_BW_V2_Val2_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 55 - 70 - 0.5 * ch_Teki1_1_Rt1_2(Kazu0) - 2.6 * ch_Teki1_1_Rt1_3(Kazu0) + 25
+                        ch_Teki1_1_BW_V2_Val2_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 125 + 43 - 164
+                    End If
+                    If Kazu1 >= 20 And Kazu1 <= 39 Then
+                        ch_Teki1_1_BW_V2_Val2_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 55 + 70 + 0.5 * ch_Teki1_1_Rt1_2(Kazu0) + 2.6 * ch_Teki1_1_Rt1_3(Kazu0) + 115
+                        ch_Teki1_1_BW_V2_Val2_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 125 + 43 - 164
+                    End If
+                End If
+                If Kazu0 = 34 Then
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then
+                        ch_Teki1_1_BW_V2_Val2_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 85 - 100 - 1.5 * ch_Teki1_1_Rt1_2(Kazu0) + 100 - 59
+                        ch_Teki1_1_BW_V2_Val2_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 52 - 100 + 19 - 151
+                    End If
+                    If Kazu1 >= 20 And Kazu1 <= 39 Then
+                        ch_Teki1_1_BW_V2_Val2_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 85 + 100 + 1.5 * ch_Teki1_1_Rt1_2(Kazu0) + 100 + 59
+                        ch_Teki1_1_BW_V2_Val2_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 52 - 100 + 19 - 151
+                    End If
+                End If
+                If Kazu0 = 37 Then
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then
+                        ch_Teki1_1_BW_V2_Val2_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) + 15 - 133
+                        ch_Teki1_1_BW_V2_Val2_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 134 + 99
+                    End If
+                    If Kazu1 >= 20 And Kazu1 <= 39 Then
+                        ch_Teki1_1_BW_V2_Val2_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) + 15 + 133
+                        ch_Teki1_1_BW_V2_Val2_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 134 + 99
+                    End If
+                End If
+            End If
+
+            If m_Back_No = 7 Then
+                If Kazu0 >= 8 And Kazu0 <= 11 Then
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then
+                        ch_Teki1_1_BW_V2_Val2_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) + 15 - 74
+                        ch_Teki1_1_BW_V2_Val2_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 79 + 38
+                    End If
+                    If Kazu1 >= 20 And Kazu1 <= 39 Then
+                        ch_Teki1_1_BW_V2_Val2_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) + 15 + 74
+                        ch_Teki1_1_BW_V2_Val2_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 79 + 38
+                    End If
+                End If
+                If Kazu0 = 12 Or Kazu0 = 13 Then
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then
+                        ch_Teki1_1_BW_V2_Val2_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) + 15 - 133
+                        ch_Teki1_1_BW_V2_Val2_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 79 + 64
+                    End If
+                    If Kazu1 >= 20 And Kazu1 <= 39 Then
+                        ch_Teki1_1_BW_V2_Val2_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) + 15 + 133
+                        ch_Teki1_1_BW_V2_Val2_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 79 + 64
+                    End If
+                End If
+                If Kazu0 >= 19 And Kazu0 <= 21 Then
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then
+                        ch_Teki1_1_BW_V2_Val2_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 94 - 109 - 1.7 * ch_Teki1_1_Rt1_2(Kazu0) + 109 - 52
+                        ch_Teki1_1_BW_V2_Val2_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 52 - 52 + 100 - 10 * ch_Teki1_1_Rt1_4(Kazu0) + 10
+                    End If
+                    If Kazu1 >= 20 And Kazu1 <= 39 Then
+                        ch_Teki1_1_BW_V2_Val2_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 94 + 109 + 1.7 * ch_Teki1_1_Rt1_2(Kazu0) + 109 + 52
+                        ch_Teki1_1_BW_V2_Val2_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 52 - 52 + 100 - 10 * ch_Teki1_1_Rt1_4(Kazu0) + 10
+                    End If
+                End If
+                If Kazu0 >= 22 And Kazu0 <= 24 Then
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then
+                        ch_Teki1_1_BW_V2_Val2_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 60 - 120 - 1.7 * ch_Teki1_1_Rt1_2(Kazu0) - 1.9 * ch_Teki1_1_Rt1_3(Kazu0) + 75 - 43
+                        ch_Teki1_1_BW_V2_Val2_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 52 - 52 + 100 - 10 * ch_Teki1_1_Rt1_4(Kazu0) - 180 + 10
+                    End If
+                    If Kazu1 >= 20 And Kazu1 <= 39 Then
+                        ch_Teki1_1_BW_V2_Val2_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 60 + 120 + 1.7 * ch_Teki1_1_Rt1_2(Kazu0) + 1.9 * ch_Teki1_1_Rt1_3(Kazu0) + 75 + 43
+                        ch_Teki1_1_BW_V2_Val2_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 52 - 52 + 100 - 10 * ch_Teki1_1_Rt1_4(Kazu0) - 180 + 10
+                    End If
+                End If
+            End If
+
+            ' Speed 14 on both axes and a start heading of 3π/2; Move_Ptn_No1 replaces the heading
+            ' on the first move step, since drt starts again at 0.
+            If Kazu1 >= 0 And Kazu1 <= 39 Then
+                ch_Teki1_1_BW_V2_Val2_0_0_dx(Kazu0, Kazu1) = 14
+                ch_Teki1_1_BW_V2_Val2_0_0_dy(Kazu0, Kazu1) = 14
+                ch_Teki1_1_BW_V2_Val2_0_0_dr(Kazu0, Kazu1) = 3 * Math.PI / 2
+            End If
+            ch_Teki1_1_BW_V2_Val2_0_0_drt(Kazu0, Kazu1) = 0
+            ch_Teki1_1_BW_V2_Val2_0_0_acnt(Kazu0, Kazu1) = 0
+            ch_Teki1_1_BW_V2_Val2_0_0_stf(Kazu0, Kazu1) = 1
+            ch_Teki1_1_BW_V2_Val2_0_0_bonbon(Kazu0, Kazu1) = 0
+            ch_Teki1_1_BW_V2_Val2_0_0_bonbon_cnt(Kazu0, Kazu1) = 0
+            ch_Teki1_1_BW_V2_Val2_0_0_active(Kazu0, Kazu1) = 1
+
+        End If
+
+    End Sub
+
+    ''' <summary>
+    ''' Fires pair i (slots i and 20 + i) when the row's launch count equals 4*i.
+    ''' </summary>
+    Private Sub SetPtn4Teki1_1_BW_V2_Val2_0_0(Kazu0 As Integer, i As Integer)
+        If ch_Teki1_1_BW_V2_Val2_0_0_cnt(Kazu0) = 4 * i Then
+            Call PutTeki1_1_BW_V2_Val2_0_0(Kazu0, i)
+            Call PutTeki1_1_BW_V2_Val2_0_0(Kazu0, 20 + i)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Called once per tick for each row the stage script lets fire. Like the YW_V2 Val1 and Val2
+    ''' waves it steps every 4 counts on a 76-count cycle, so counts 4 to 76 fire pairs 1 to 19, on
+    ''' another beat than the Val1 wave of the same rows, which steps every 5 counts.
+    ''' </summary>
+    Private Sub SetTeki1_1_BW_V2_Val2_0_0(Kazu0 As Integer)
+
+        Dim i As Integer
+
+        ch_Teki1_1_BW_V2_Val2_0_0_cnt(Kazu0) += 1
+
+        If (m_Back_No = 6 And (Kazu0 >= 30 And Kazu0 <= 34 Or Kazu0 = 37)) Or _
+           (m_Back_No = 7 And (Kazu0 >= 8 And Kazu0 <= 13 Or Kazu0 >= 19 And Kazu0 <= 24)) Then
+            For i = 0 To 19
+                Call SetPtn4Teki1_1_BW_V2_Val2_0_0(Kazu0, i)
+            Next
+            If ch_Teki1_1_BW_V2_Val2_0_0_cnt(Kazu0) >= 76 Then
+                ch_Teki1_1_BW_V2_Val2_0_0_cnt(Kazu0) = 0
+            End If
+        End If
+
+    End Sub
+
+    ''' <summary>
+    ''' Steers one Val2 shot by its own tick count drt, as for Val0 and Val1: ticks 1 to 3 set the
+    ''' heading to KakuDo0 degrees, ticks 4 to 23 turn it KakuDo1 degrees a tick and ticks 24 to 400
+    ''' KakuDo2 degrees a tick; after 400 the pattern starts again.
+    ''' </summary>
+    Private Sub Move_Ptn_No1_Teki1_1_BW_V2_Val2_0_0(ie0 As Integer, ie1 As Integer, KakuDo0 As Integer, KakuDo1 As Double, KakuDo2 As Double)
+        ch_Teki1_1_BW_V2_Val2_0_0_drt(ie0, ie1) += 1
+        If ch_Teki1_1_BW_V2_Val2_0_0_drt(ie0, ie1) >= 1 And ch_Teki1_1_BW_V2_Val2_0_0_drt(ie0, ie1) <= 3 Then
+            ch_Teki1_1_BW_V2_Val2_0_0_dr(ie0, ie1) = KakuDo0 * Math.PI / 180
+        End If
+        If ch_Teki1_1_BW_V2_Val2_0_0_drt(ie0, ie1) >= 4 And ch_Teki1_1_BW_V2_Val2_0_0_drt(ie0, ie1) <= 23 Then
+            ch_Teki1_1_BW_V2_Val2_0_0_dr(ie0, ie1) += KakuDo1 * Math.PI / 180
+        End If
+        If ch_Teki1_1_BW_V2_Val2_0_0_drt(ie0, ie1) >= 24 And ch_Teki1_1_BW_V2_Val2_0_0_drt(ie0, ie1) <= 400 Then
+            ch_Teki1_1_BW_V2_Val2_0_0_dr(ie0, ie1) += KakuDo2 * Math.PI / 180
+        End If
+        If ch_Teki1_1_BW_V2_Val2_0_0_drt(ie0, ie1) >= 401 Then
+            ch_Teki1_1_BW_V2_Val2_0_0_drt(ie0, ie1) = 0
+        End If
+    End Sub
+
+    ''' <summary>
     ''' Moves every live bullet of this pattern one frame, frees those past the margins and flags a
     ''' hit on the ship.
     ''' </summary>

@@ -143,7 +143,7 @@ Partial Public Class Form1
         Me.Controls.Add(Me.PicSt6_Hou0_1)
         Me.Controls.Add(Me.PicSt6_Hou0_0)
         Me.Controls.Add(Me.PicSt6_Hou0_0_0)
-        Me.Controls.Add(Me.PicText_VALTAVIO_1_1)
+        Me.Controls.Add(Me.PicText_CGCA_1_1)
         Me.Controls.Add(Me.PicText_GoodShooter_1_1)
         Me.Controls.Add(Me.PicText_ThankYou_1_1)
         Me.Controls.Add(Me.PicText_GoodLuck_1_1)
@@ -279,6 +279,7 @@ Partial Public Class Form1
         Me.Controls.Add(Me.PicJiki1_1)
         Me.Controls.Add(Me.PicBack0_0_0)
         Me.Controls.Add(Me.PicKabegami00)
+        Me.ContextMenuStrip = Me.ContextMenuStrip1
         Me.DoubleBuffered = True
         Me.KeyPreview = True '新たに追加する 
         Me.Name = "Form1"
@@ -420,7 +421,7 @@ Partial Public Class Form1
         CType(Me.PicText_GoodLuck_1_1, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.PicText_ThankYou_1_1, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.PicText_GoodShooter_1_1, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.PicText_VALTAVIO_1_1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PicText_CGCA_1_1, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.PicSt6_Hou0_0_0, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.PicSt6_Hou0_0, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.PicSt6_Hou0_1, System.ComponentModel.ISupportInitialize).EndInit()
