@@ -724,6 +724,7 @@ Partial Public Class Form1
         Timer35ToolStripMenuItem.Checked = False
         Timer40ToolStripMenuItem.Checked = False
         Timer45ToolStripMenuItem.Checked = False
+        Timer50ToolStripMenuItem.Checked = False
 
     End Sub
 
