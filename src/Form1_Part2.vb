@@ -13,6 +13,7 @@ Partial Public Class Form1
         InitializeComponent()
 
         ' InitializeComponent() 呼び出しの後で初期化を追加します。
+        InitData1_1()
 
     End Sub
         ''' <summary>

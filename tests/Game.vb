@@ -81,17 +81,26 @@ Friend Module Game
         Return bmp.GetPixel(0, 0)
     End Function
 
-    ''' <summary>Counts the yellow pixels (the colour of the game's own text) in a box of the canvas.</summary>
-    Friend Function YellowPixels(f As Form1, box As Rectangle) As Integer
+    ''' <summary>Counts the canvas pixels in a box that match a test.</summary>
+    Friend Function Pixels(f As Form1, box As Rectangle, test As Func(Of Color, Boolean)) As Integer
         Dim bmp As Bitmap = Canvas(f)
-        Dim n As Integer = 0
-        For x As Integer = box.Left To box.Right - 1
-            For y As Integer = box.Top To box.Bottom - 1
-                Dim p As Color = bmp.GetPixel(x, y)
-                If p.A > 0 And p.R > 150 And p.G > 150 And p.B < 100 Then n += 1
-            Next
+        Dim data = bmp.LockBits(box, Imaging.ImageLockMode.ReadOnly, Imaging.PixelFormat.Format32bppArgb)
+        Dim argb(box.Width * box.Height - 1) As Integer
+        For row As Integer = 0 To box.Height - 1
+            Runtime.InteropServices.Marshal.Copy(data.Scan0 + row * data.Stride, argb, row * box.Width, box.Width)
         Next
-        Return n
+        bmp.UnlockBits(data)
+        Return argb.Count(Function(v) test(Color.FromArgb(v)))
+    End Function
+
+    ''' <summary>Counts the yellow pixels, the colour of the game's own text, in a box of the canvas.</summary>
+    Friend Function YellowPixels(f As Form1, box As Rectangle) As Integer
+        Return Pixels(f, box, Function(p) p.A > 0 And p.R > 150 And p.G > 150 And p.B < 100)
+    End Function
+
+    ''' <summary>Counts the pixels of one colour anywhere on the canvas.</summary>
+    Friend Function PixelsOf(f As Form1, c As Color) As Integer
+        Return Pixels(f, New Rectangle(Point.Empty, Canvas(f).Size), Function(p) p.ToArgb() = c.ToArgb())
     End Function
 
     Friend Sub ClearCanvas(f As Form1)

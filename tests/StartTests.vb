@@ -13,11 +13,9 @@ Public Class StartTests
             Assert.True(DirectCast(Game.Get(f, "Timer1"), Timer).Enabled)
 
             Assert.Equal(-1200, Game.Int(f, "m_GameTime"))
-            Dim canvas = DirectCast(Game.Get(f, "CanvasWork"), Bitmap)
+            Dim canvas As Bitmap = Game.Canvas(f)
             Assert.Equal(0, canvas.GetPixel(700, 300).A)
-            Dim sw = Diagnostics.Stopwatch.StartNew()
             Game.Tick(f, 5)
-            Console.WriteLine("5 ticks: " & sw.ElapsedMilliseconds)
             Assert.Equal(-1195, Game.Int(f, "m_GameTime"))
             Assert.Same(canvas, f.BackgroundImage)
             Assert.Equal(255, canvas.GetPixel(700, 300).A)
