@@ -114,16 +114,8 @@ Partial Public Class Form1
                             Dim HouY As Integer = ch_Teki1_1_Py(i) + 15 + 40 + ch_Teki1_1_Rt1_6(i)
                             Graphics.FromImage(CanvasWork).DrawImage(PicK_Hou_0_0.Image, HouLx - 20, HouY - 20, 40, 40)
                             Graphics.FromImage(CanvasWork).DrawImage(PicK_Hou_0_0.Image, HouRx - 20, HouY - 20, 40, 40)
-                            Dim mL As New Drawing2D.Matrix
-                            mL.RotateAt(ch_Teki1_1_Rot1_2(i), New Point(HouLx, HouY))
-                            Dim gL As Graphics = Graphics.FromImage(CanvasWork)
-                            gL.Transform = mL
-                            gL.DrawImage(PicK_Hou_0_1.Image, HouLx - 8, HouY - 4, 16, 48)
-                            Dim mR As New Drawing2D.Matrix
-                            mR.RotateAt(-ch_Teki1_1_Rot1_2(i), New Point(HouRx, HouY))
-                            Dim gR As Graphics = Graphics.FromImage(CanvasWork)
-                            gR.Transform = mR
-                            gR.DrawImage(PicK_Hou_0_1.Image, HouRx - 8, HouY - 4, 16, 48)
+                            DrawTurned(CanvasWork, PicK_Hou_0_1.Image, ch_Teki1_1_Rot1_2(i), HouLx, HouY, New Rectangle(HouLx - 8, HouY - 4, 16, 48))
+                            DrawTurned(CanvasWork, PicK_Hou_0_1.Image, -ch_Teki1_1_Rot1_2(i), HouRx, HouY, New Rectangle(HouRx - 8, HouY - 4, 16, 48))
                         End If
 
                         ' Slots 50 and 51, the side pair that comes with slot 52.
@@ -176,27 +168,15 @@ Partial Public Class Form1
                             ' The centre gun turns with Rot1_2 about its root on the mount.
                             Dim HouCx As Integer = ch_Teki1_1_Px(i) + 15
                             Dim HouCy As Integer = ch_Teki1_1_Py(i) + 15 + 110 + ch_Teki1_1_Rt1_5(i)
-                            Dim mC As New Drawing2D.Matrix
-                            mC.RotateAt(ch_Teki1_1_Rot1_2(i), New Point(HouCx, HouCy))
-                            Dim gC As Graphics = Graphics.FromImage(CanvasWork)
-                            gC.Transform = mC
-                            gC.DrawImage(PicK_Hou_0_00.Image, HouCx - 10, HouCy - 10, 20, 70)
+                            DrawTurned(CanvasWork, PicK_Hou_0_00.Image, ch_Teki1_1_Rot1_2(i), HouCx, HouCy, New Rectangle(HouCx - 10, HouCy - 10, 20, 70))
 
                             ' The side turrets move out with Rt1_6 and down with Rt1_7, and turn
                             ' in mirror image.
                             Dim HouLx As Integer = ch_Teki1_1_Px(i) + 15 - 120 - ch_Teki1_1_Rt1_6(i)
                             Dim HouRx As Integer = ch_Teki1_1_Px(i) + 15 + 120 + ch_Teki1_1_Rt1_6(i)
                             Dim HouY As Integer = ch_Teki1_1_Py(i) + 15 + 40 + ch_Teki1_1_Rt1_7(i)
-                            Dim mL As New Drawing2D.Matrix
-                            mL.RotateAt(ch_Teki1_1_Rot1_2(i), New Point(HouLx, HouY))
-                            Dim gL As Graphics = Graphics.FromImage(CanvasWork)
-                            gL.Transform = mL
-                            gL.DrawImage(PicK_Hou_0_2.Image, HouLx - 20, HouY - 20, 40, 80)
-                            Dim mR As New Drawing2D.Matrix
-                            mR.RotateAt(-ch_Teki1_1_Rot1_2(i), New Point(HouRx, HouY))
-                            Dim gR As Graphics = Graphics.FromImage(CanvasWork)
-                            gR.Transform = mR
-                            gR.DrawImage(PicK_Hou_0_02.Image, HouRx - 20, HouY - 20, 40, 80)
+                            DrawTurned(CanvasWork, PicK_Hou_0_2.Image, ch_Teki1_1_Rot1_2(i), HouLx, HouY, New Rectangle(HouLx - 20, HouY - 20, 40, 80))
+                            DrawTurned(CanvasWork, PicK_Hou_0_02.Image, -ch_Teki1_1_Rot1_2(i), HouRx, HouY, New Rectangle(HouRx - 20, HouY - 20, 40, 80))
 
                             ' Four orbs a quarter turn apart on a 170 px circle, Rot1_3 degrees
                             ' round.
@@ -217,6 +197,17 @@ Partial Public Class Form1
                 End If
             Next i
         End If
+    End Sub
+
+    ''' <summary>
+    ''' Draws Img into Dest turned by Angle degrees about (Px, Py), for the cannons above.
+    ''' </summary>
+    Private Sub DrawTurned(ByVal CanvasWork As Bitmap, ByVal Img As Image, ByVal Angle As Integer, ByVal Px As Integer, ByVal Py As Integer, ByVal Dest As Rectangle)
+        Dim m As New Drawing2D.Matrix
+        m.RotateAt(Angle, New Point(Px, Py))
+        Dim g As Graphics = Graphics.FromImage(CanvasWork)
+        g.Transform = m
+        g.DrawImage(Img, Dest)
     End Sub
 
 End Class
