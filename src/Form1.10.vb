@@ -12,6 +12,7 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub Draw_Jiki1_1(ByVal CanvasWork As Bitmap)
         If m_Jiki_No >= 1 Then
+            Using g As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
             If m_Jiki1_1_Tenmetu1_1 = 1 Then
                 ' The blink loop lasts 18 calls. Acn climbs to 9 on Acnt 1 to 9, falls back to 0
                 ' on Acnt 10 to 18, then both reset so the next call starts again at 1.
@@ -31,22 +32,22 @@ Partial Public Class Form1
                 ' 111.5, which becomes 112, and Px=101 gives 112.5, which also becomes 112. The
                 ' 54-px flame is stretched to 8 + Sy + 9 * BkfCnt, so Sy=0 and BkfCnt=2 give 26
                 ' px.
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJiki1_1_Bkf00.Image, _
+                g.DrawImage(PicJiki1_1_Bkf00.Image, _
                     New Rectangle(New Point(ch_Jiki1_1_Px - ch_Jiki1_1_Sx1_1 + 6.5 + +1 + 4, ch_Jiki1_1_Py - ch_Jiki1_1_Sy1_1 / 2 + 48 + 10), New Size(12 + ch_Jiki1_1_Sx1_1, 8 + ch_Jiki1_1_Sy1_1 + 9 * ch_Jiki1_1_BkfCnt1_1)), _
                     New Rectangle(New Point(0, 0), New Size(12, 54)), _
                     GraphicsUnit.Pixel)
                 ' The right flame starts at Px + 28.5 before rounding.
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJiki1_1_Bkf00.Image, _
+                g.DrawImage(PicJiki1_1_Bkf00.Image, _
                     New Rectangle(New Point(ch_Jiki1_1_Px + 25 + 6.5 + +1 - 4, ch_Jiki1_1_Py - ch_Jiki1_1_Sy1_2 / 2 + 48 + 10), New Size(12 + ch_Jiki1_1_Sx1_2, 8 + ch_Jiki1_1_Sy1_2 + 9 * ch_Jiki1_1_BkfCnt1_1)), _
                     New Rectangle(New Point(0, 0), New Size(12, 54)), _
                     GraphicsUnit.Pixel)
                 ' Acn reaches 9, so the strip must be at least 9 * 60 + 60 = 600 px wide. The
                 ' right half is read 30 px further along in the same cell.
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJiki1_1_t1_1.Image, _
+                g.DrawImage(PicJiki1_1_t1_1.Image, _
                     New Rectangle(New Point(ch_Jiki1_1_Px - 5 - ch_Jiki1_1_Sx1_1, ch_Jiki1_1_Py - ch_Jiki1_1_Sy1_1 / 2 - 23), New Size(30 + ch_Jiki1_1_Sx1_1, 96 + ch_Jiki1_1_Sy1_1)), _
                     New Rectangle(New Point(60 * ch_Jiki1_1_Acn, 0), New Size(30, 96)), _
                     GraphicsUnit.Pixel)
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJiki1_1_t1_1.Image, _
+                g.DrawImage(PicJiki1_1_t1_1.Image, _
                     New Rectangle(New Point(ch_Jiki1_1_Px - 5 + 30, ch_Jiki1_1_Py - ch_Jiki1_1_Sy1_2 / 2 - 23), New Size(30 + ch_Jiki1_1_Sx1_2, 96 + ch_Jiki1_1_Sy1_2)), _
                     New Rectangle(New Point(30 + 60 * ch_Jiki1_1_Acn, 0), New Size(30, 96)), _
                     GraphicsUnit.Pixel)
@@ -56,23 +57,24 @@ Partial Public Class Form1
                 ' image always uses frame cell 0.
                 ch_Jiki1_1_Acnt = 0
                 ch_Jiki1_1_Acn = 0
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJiki1_1_Bkf00.Image, _
+                g.DrawImage(PicJiki1_1_Bkf00.Image, _
                     New Rectangle(New Point(ch_Jiki1_1_Px - ch_Jiki1_1_Sx1_1 + 6.5 + +1 + 4, ch_Jiki1_1_Py - ch_Jiki1_1_Sy1_1 / 2 + 48 + 10), New Size(12 + ch_Jiki1_1_Sx1_1, 8 + ch_Jiki1_1_Sy1_1 + 9 * ch_Jiki1_1_BkfCnt1_1)), _
                     New Rectangle(New Point(0, 0), New Size(12, 54)), _
                     GraphicsUnit.Pixel)
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJiki1_1_Bkf00.Image, _
+                g.DrawImage(PicJiki1_1_Bkf00.Image, _
                     New Rectangle(New Point(ch_Jiki1_1_Px + 25 + 6.5 + +1 - 4, ch_Jiki1_1_Py - ch_Jiki1_1_Sy1_2 / 2 + 48 + 10), New Size(12 + ch_Jiki1_1_Sx1_2, 8 + ch_Jiki1_1_Sy1_2 + 9 * ch_Jiki1_1_BkfCnt1_1)), _
                     New Rectangle(New Point(0, 0), New Size(12, 54)), _
                     GraphicsUnit.Pixel)
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJiki1_1.Image, _
+                g.DrawImage(PicJiki1_1.Image, _
                     New Rectangle(New Point(ch_Jiki1_1_Px - 5 - ch_Jiki1_1_Sx1_1, ch_Jiki1_1_Py - ch_Jiki1_1_Sy1_1 / 2 - 23), New Size(30 + ch_Jiki1_1_Sx1_1, 96 + ch_Jiki1_1_Sy1_1)), _
                     New Rectangle(New Point(60 * ch_Jiki1_1_Acn, 0), New Size(30, 96)), _
                     GraphicsUnit.Pixel)
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJiki1_1.Image, _
+                g.DrawImage(PicJiki1_1.Image, _
                     New Rectangle(New Point(ch_Jiki1_1_Px - 5 + 30, ch_Jiki1_1_Py - ch_Jiki1_1_Sy1_2 / 2 - 23), New Size(30 + ch_Jiki1_1_Sx1_2, 96 + ch_Jiki1_1_Sy1_2)), _
                     New Rectangle(New Point(30 + 60 * ch_Jiki1_1_Acn, 0), New Size(30, 96)), _
                     GraphicsUnit.Pixel)
             End If
+            End Using
         End If
     End Sub
 
