@@ -21,7 +21,9 @@ Partial Public Class Form1
                     For n03 = 0 To 7
                         If ch_Jiki1_1_Stb1_1_Shot1_1_Active(n01, n02, n03) = 1 Then
 
-                            Graphics.FromImage(CanvasWork).DrawImage(PicHahenen_0_7.Image, New Rectangle(New Point(ch_Jiki1_1_Stb1_1_Shot1_1_Px(n01, n02, n03) - 4, ch_Jiki1_1_Stb1_1_Shot1_1_Py(n01, n02, n03) - 4), New Size(8, 8)), New Rectangle(New Point(8 * n03, 0), New Size(8, 8)), GraphicsUnit.Pixel)
+                            Using g As Graphics = Graphics.FromImage(CanvasWork)
+                                g.DrawImage(PicHahenen_0_7.Image, New Rectangle(New Point(ch_Jiki1_1_Stb1_1_Shot1_1_Px(n01, n02, n03) - 4, ch_Jiki1_1_Stb1_1_Shot1_1_Py(n01, n02, n03) - 4), New Size(8, 8)), New Rectangle(New Point(8 * n03, 0), New Size(8, 8)), GraphicsUnit.Pixel)
+                            End Using
 
                         End If
                     Next
@@ -53,6 +55,8 @@ Partial Public Class Form1
                                 Dim D70_g As Graphics = Graphics.FromImage(CanvasWork)
                                 D70_g.Transform = D70_m1
                                 D70_g.DrawImage(PicJiki1_1_Kou1_1_1.Image, ch_Jiki1_1_Px + 5, ch_Jiki1_1_Py - 140, 40, 160)
+                                D70_g.Dispose()
+                                D70_m1.Dispose()
                             End If
                             ' This blade is drawn for any m_Back_No of 1 or more; the mirrored one
                             ' only for 2 and 4.
@@ -62,6 +66,8 @@ Partial Public Class Form1
                                 Dim D70_g As Graphics = Graphics.FromImage(CanvasWork)
                                 D70_g.Transform = D70_m2
                                 D70_g.DrawImage(PicJiki1_1_Kou1_1_1.Image, ch_Jiki1_1_Px + 5, ch_Jiki1_1_Py - 140, 40, 160)
+                                D70_g.Dispose()
+                                D70_m2.Dispose()
                             End If
                         End If
                     End If
@@ -77,6 +83,8 @@ Partial Public Class Form1
                                 ' on Px + 25. Top moves down 8k while height loses 8k, which keeps
                                 ' the bottom at Py + 20. At count 47 (k = 19) it is 2 by 8 pixels.
                                 D70_g.DrawImage(PicJiki1_1_Kou1_1_1.Image, ch_Jiki1_1_Px + 5 + (ch_Jiki1_1_BonBon_Cnt - 28), ch_Jiki1_1_Py - 140 + 8 * (ch_Jiki1_1_BonBon_Cnt - 28), 40 - 2 * (ch_Jiki1_1_BonBon_Cnt - 28), 160 - 8 * (ch_Jiki1_1_BonBon_Cnt - 28))
+                                D70_g.Dispose()
+                                D70_m1.Dispose()
                             End If
                             If m_Back_No >= 1 Then
                                 Dim D70_m2 As Drawing2D.Matrix = New Drawing2D.Matrix
@@ -84,6 +92,8 @@ Partial Public Class Form1
                                 Dim D70_g As Graphics = Graphics.FromImage(CanvasWork)
                                 D70_g.Transform = D70_m2
                                 D70_g.DrawImage(PicJiki1_1_Kou1_1_1.Image, ch_Jiki1_1_Px + 5 + (ch_Jiki1_1_BonBon_Cnt - 28), ch_Jiki1_1_Py - 140 + 8 * (ch_Jiki1_1_BonBon_Cnt - 28), 40 - 2 * (ch_Jiki1_1_BonBon_Cnt - 28), 160 - 8 * (ch_Jiki1_1_BonBon_Cnt - 28))
+                                D70_g.Dispose()
+                                D70_m2.Dispose()
                             End If
                         End If
                     End If
@@ -104,12 +114,16 @@ Partial Public Class Form1
                 ' Growing phase centred on (Px + 30, Py + 30). Size is 32 * (count - 1): 0 at
                 ' count 1 and 288 at count 10.
                 If ch_Jiki1_1_BonBon_Cnt >= 1 And ch_Jiki1_1_BonBon_Cnt <= 10 Then
-                    Graphics.FromImage(CanvasWork).DrawImage(PicZsBon_h14.Image, ch_Jiki1_1_Px + 30 - 16 * (ch_Jiki1_1_BonBon_Cnt - 1), ch_Jiki1_1_Py + 30 - 16 * (ch_Jiki1_1_BonBon_Cnt - 1), 32 * (ch_Jiki1_1_BonBon_Cnt - 1), 32 * (ch_Jiki1_1_BonBon_Cnt - 1))
+                    Using g As Graphics = Graphics.FromImage(CanvasWork)
+                        g.DrawImage(PicZsBon_h14.Image, ch_Jiki1_1_Px + 30 - 16 * (ch_Jiki1_1_BonBon_Cnt - 1), ch_Jiki1_1_Py + 30 - 16 * (ch_Jiki1_1_BonBon_Cnt - 1), 32 * (ch_Jiki1_1_BonBon_Cnt - 1), 32 * (ch_Jiki1_1_BonBon_Cnt - 1))
+                    End Using
                 End If
                 ' Shrinking phase around the same centre, from 320 at count 11 down to 32 at count
                 ' 20.
                 If ch_Jiki1_1_BonBon_Cnt >= 11 And ch_Jiki1_1_BonBon_Cnt <= 20 Then
-                    Graphics.FromImage(CanvasWork).DrawImage(PicZsBon_h14.Image, ch_Jiki1_1_Px + 30 - 160 + 16 * (ch_Jiki1_1_BonBon_Cnt - 11), ch_Jiki1_1_Py + 30 - 160 + 16 * (ch_Jiki1_1_BonBon_Cnt - 11), 320 - 32 * (ch_Jiki1_1_BonBon_Cnt - 11), 320 - 32 * (ch_Jiki1_1_BonBon_Cnt - 11))
+                    Using g As Graphics = Graphics.FromImage(CanvasWork)
+                        g.DrawImage(PicZsBon_h14.Image, ch_Jiki1_1_Px + 30 - 160 + 16 * (ch_Jiki1_1_BonBon_Cnt - 11), ch_Jiki1_1_Py + 30 - 160 + 16 * (ch_Jiki1_1_BonBon_Cnt - 11), 320 - 32 * (ch_Jiki1_1_BonBon_Cnt - 11), 320 - 32 * (ch_Jiki1_1_BonBon_Cnt - 11))
+                    End Using
                 End If
                 ' Lives drop once per explosion because the counter passes 20 once on its way to
                 ' 200. Reaching zero sets ch_Jiki1_1_Active to 2 and restarts the game-over count.
@@ -198,16 +212,24 @@ Partial Public Class Form1
                         ' 32-47 draw 60 and 48-64 draw 80. Each is centred on x, y by offsetting
                         ' half its size, taken from an 80 by 80 cell of PicZbak5bb.
                         If n01 >= 0 And n01 <= 15 Then
-                            Graphics.FromImage(CanvasWork).DrawImage(PicZbak5bb.Image, New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(n01) - 10, ch_Jiki1_1_Bakuhatuen1_1_0_y(n01) - 10), New Size(20, 20)), New Rectangle(New Point(80, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                            Using g As Graphics = Graphics.FromImage(CanvasWork)
+                                g.DrawImage(PicZbak5bb.Image, New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(n01) - 10, ch_Jiki1_1_Bakuhatuen1_1_0_y(n01) - 10), New Size(20, 20)), New Rectangle(New Point(80, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                            End Using
                         End If
                         If n01 >= 16 And n01 <= 31 Then
-                            Graphics.FromImage(CanvasWork).DrawImage(PicZbak5bb.Image, New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(n01) - 20, ch_Jiki1_1_Bakuhatuen1_1_0_y(n01) - 20), New Size(40, 40)), New Rectangle(New Point(160, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                            Using g As Graphics = Graphics.FromImage(CanvasWork)
+                                g.DrawImage(PicZbak5bb.Image, New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(n01) - 20, ch_Jiki1_1_Bakuhatuen1_1_0_y(n01) - 20), New Size(40, 40)), New Rectangle(New Point(160, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                            End Using
                         End If
                         If n01 >= 32 And n01 <= 47 Then
-                            Graphics.FromImage(CanvasWork).DrawImage(PicZbak5bb.Image, New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(n01) - 30, ch_Jiki1_1_Bakuhatuen1_1_0_y(n01) - 30), New Size(60, 60)), New Rectangle(New Point(240, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                            Using g As Graphics = Graphics.FromImage(CanvasWork)
+                                g.DrawImage(PicZbak5bb.Image, New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(n01) - 30, ch_Jiki1_1_Bakuhatuen1_1_0_y(n01) - 30), New Size(60, 60)), New Rectangle(New Point(240, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                            End Using
                         End If
                         If n01 >= 48 And n01 <= 64 Then
-                            Graphics.FromImage(CanvasWork).DrawImage(PicZbak5bb.Image, New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(n01) - 40, ch_Jiki1_1_Bakuhatuen1_1_0_y(n01) - 40), New Size(80, 80)), New Rectangle(New Point(400, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                            Using g As Graphics = Graphics.FromImage(CanvasWork)
+                                g.DrawImage(PicZbak5bb.Image, New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(n01) - 40, ch_Jiki1_1_Bakuhatuen1_1_0_y(n01) - 40), New Size(80, 80)), New Rectangle(New Point(400, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                            End Using
                         End If
                         If n01 >= 65 And n01 <= 79 Then
                             Graphics.FromImage(CanvasWork).DrawImage(PicZbak5bb.Image, New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(n01) - 10, ch_Jiki1_1_Bakuhatuen1_1_0_y(n01) - 10), New Size(20, 20)), New Rectangle(New Point(80, 0), New Size(80, 80)), GraphicsUnit.Pixel)
