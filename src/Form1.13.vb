@@ -41,6 +41,8 @@ Partial Public Class Form1
 								' The 48x24 source frame is drawn centred on (x, y), hence the -24
 								' and -12 offsets.
 								gxA.DrawImage(PicItem0_0.Image, New Rectangle(New Point(ch_Item1_1_x(ti1_1, tu1_1) - 24, ch_Item1_1_y(ti1_1, tu1_1) - 12), New Size(48, 24)), New Rectangle(New Point(0, 0), New Size(48, 24)), GraphicsUnit.Pixel)
+								gxA.Dispose()
+								mA.Dispose()
 							End If
 
 							If m_Back_No = 2 Or m_Back_No = 4 Or m_Back_No = 6 Or m_Back_No = 8 Then
@@ -49,6 +51,8 @@ Partial Public Class Form1
 								gxB = Graphics.FromImage(CanvasWork)
 								gxB.Transform = mB
 								gxB.DrawImage(PicItem0_0.Image, New Rectangle(New Point(ch_Item1_1_x(ti1_1, tu1_1) - 24, ch_Item1_1_y(ti1_1, tu1_1) - 12), New Size(48, 24)), New Rectangle(New Point(0, 0), New Size(48, 24)), GraphicsUnit.Pixel)
+								gxB.Dispose()
+								mB.Dispose()
 							End If
 						End If
 					Next tu1_1
