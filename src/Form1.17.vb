@@ -27,11 +27,13 @@ Partial Public Class Form1
                             '【ステージ１－１】メカメカ
 
                             'kurumaasi
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Hou0_0_Bkf00.Image, ch_Teki1_1_Px(i) - 2, ch_Teki1_1_Py(i) - 12 + 16 - 7 * ch_Teki1_1_BkfCnt1_1(i), 34, 7 * CInt(ch_Teki1_1_BkfCnt1_1(i)))
-                            ' Drawn after the flame so the hull covers its root. The flame's
-                            ' bottom is held at Py + 4; at BkfCnt1_1 = 3 it is 21 px tall and
-                            ' reaches Py − 17.
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Hou0_0.Image, ch_Teki1_1_Px(i) - 11, ch_Teki1_1_Py(i) - 12, 52, 54)
+                            Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
+                                gCanvas.DrawImage(PicSt6_Hou0_0_Bkf00.Image, ch_Teki1_1_Px(i) - 2, ch_Teki1_1_Py(i) - 12 + 16 - 7 * ch_Teki1_1_BkfCnt1_1(i), 34, 7 * CInt(ch_Teki1_1_BkfCnt1_1(i)))
+                                ' Drawn after the flame so the hull covers its root. The flame's
+                                ' bottom is held at Py + 4; at BkfCnt1_1 = 3 it is 21 px tall and
+                                ' reaches Py − 17.
+                                gCanvas.DrawImage(PicSt6_Hou0_0.Image, ch_Teki1_1_Px(i) - 11, ch_Teki1_1_Py(i) - 12, 52, 54)
+                            End Using
 
                             'Hover
                             If (ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= B480 - 100) Then
