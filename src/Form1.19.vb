@@ -136,6 +136,7 @@ Partial Public Class Form1
         'Display Teki1_1_Bakuhatuen1_1_0 
         '**********************************************************************************
         Dim i, j As Integer
+        Using g As Graphics = Graphics.FromImage(CanvasWork)
         For i = 0 To 64
             For j = 0 To 64
                 If ch_Teki1_1_Bakuhatuen1_1_0_active(i, j) = 1 Then
@@ -150,7 +151,7 @@ Partial Public Class Form1
                             ' images.
                             If j >= 0 And j <= 15 Then
                                 'Draw
-                                Graphics.FromImage(CanvasWork).DrawImage(
+                                g.DrawImage(
                                     PicZbak5b_y.Image,
                                     New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(i, j) - 10, ch_Teki1_1_Bakuhatuen1_1_0_y(i, j) - 10), New Size(20, 20)),
                                     New Rectangle(New Point(80, 0), New Size(80, 80)),
@@ -159,7 +160,7 @@ Partial Public Class Form1
 
                             If j >= 16 And j <= 31 Then
                                 'Draw
-                                Graphics.FromImage(CanvasWork).DrawImage(
+                                g.DrawImage(
                                     PicZbak5b_y.Image,
                                     New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(i, j) - 20, ch_Teki1_1_Bakuhatuen1_1_0_y(i, j) - 20), New Size(40, 40)),
                                     New Rectangle(New Point(160, 0), New Size(80, 80)),
@@ -168,7 +169,7 @@ Partial Public Class Form1
 
                             If j >= 32 And j <= 47 Then
                                 'Draw
-                                Graphics.FromImage(CanvasWork).DrawImage(
+                                g.DrawImage(
                                     PicZbak5b.Image,
                                     New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(i, j) - 30, ch_Teki1_1_Bakuhatuen1_1_0_y(i, j) - 30), New Size(60, 60)),
                                     New Rectangle(New Point(240, 0), New Size(80, 80)),
@@ -177,7 +178,7 @@ Partial Public Class Form1
 
                             If j >= 48 And j <= 55 Then
                                 'Draw
-                                Graphics.FromImage(CanvasWork).DrawImage(
+                                g.DrawImage(
                                     PicZbak5b_y.Image,
                                     New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(i, j) - 40, ch_Teki1_1_Bakuhatuen1_1_0_y(i, j) - 40), New Size(80, 80)),
                                     New Rectangle(New Point(400, 0), New Size(80, 80)),
@@ -186,7 +187,7 @@ Partial Public Class Form1
 
                             If j >= 56 And j <= 64 Then
                                 'Draw
-                                Graphics.FromImage(CanvasWork).DrawImage(
+                                g.DrawImage(
                                     PicZbak5b.Image,
                                     New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(i, j) - 40, ch_Teki1_1_Bakuhatuen1_1_0_y(i, j) - 40), New Size(80, 80)),
                                     New Rectangle(New Point(400, 0), New Size(80, 80)),
@@ -201,7 +202,7 @@ Partial Public Class Form1
                         If ch_Teki1_1_BonBon_Cnt(i) >= 12 And ch_Teki1_1_BonBon_Cnt(i) <= 22 Then
                             If j >= 0 And j <= 15 Then
                                 'Draw
-                                Graphics.FromImage(CanvasWork).DrawImage(
+                                g.DrawImage(
                                     PicZbak5b_y.Image,
                                     New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(i, j) - 10 + (ch_Teki1_1_BonBon_Cnt(i) - 12), ch_Teki1_1_Bakuhatuen1_1_0_y(i, j) - 10 + (ch_Teki1_1_BonBon_Cnt(i) - 12)),
                                     New Size(20 - 2 * (ch_Teki1_1_BonBon_Cnt(i) - 12), 20 - 2 * (ch_Teki1_1_BonBon_Cnt(i) - 12))),
@@ -211,7 +212,7 @@ Partial Public Class Form1
 
                             If j >= 16 And j <= 31 Then
                                 'Draw
-                                Graphics.FromImage(CanvasWork).DrawImage(
+                                g.DrawImage(
                                     PicZbak5b_y.Image,
                                     New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(i, j) - 20 + 2 * (ch_Teki1_1_BonBon_Cnt(i) - 12), ch_Teki1_1_Bakuhatuen1_1_0_y(i, j) - 20 + 2 * (ch_Teki1_1_BonBon_Cnt(i) - 12)),
                                     New Size(40 - 4 * (ch_Teki1_1_BonBon_Cnt(i) - 12), 40 - 4 * (ch_Teki1_1_BonBon_Cnt(i) - 12))),
@@ -221,7 +222,7 @@ Partial Public Class Form1
 
                             If j >= 32 And j <= 47 Then
                                 'Draw
-                                Graphics.FromImage(CanvasWork).DrawImage(
+                                g.DrawImage(
                                     PicZbak5b.Image,
                                     New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(i, j) - 30 + 3 * (ch_Teki1_1_BonBon_Cnt(i) - 12), ch_Teki1_1_Bakuhatuen1_1_0_y(i, j) - 30 + 3 * (ch_Teki1_1_BonBon_Cnt(i) - 12)),
                                     New Size(60 - 6 * (ch_Teki1_1_BonBon_Cnt(i) - 12), 60 - 6 * (ch_Teki1_1_BonBon_Cnt(i) - 12))),
@@ -231,7 +232,7 @@ Partial Public Class Form1
 
                             If j >= 48 And j <= 55 Then
                                 'Draw
-                                Graphics.FromImage(CanvasWork).DrawImage(
+                                g.DrawImage(
                                     PicZbak5b_y.Image,
                                     New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(i, j) - 40 + 4 * (ch_Teki1_1_BonBon_Cnt(i) - 12), ch_Teki1_1_Bakuhatuen1_1_0_y(i, j) - 40 + 4 * (ch_Teki1_1_BonBon_Cnt(i) - 12)),
                                     New Size(80 - 8 * (ch_Teki1_1_BonBon_Cnt(i) - 12), 80 - 8 * (ch_Teki1_1_BonBon_Cnt(i) - 12))),
@@ -241,7 +242,7 @@ Partial Public Class Form1
 
                             If j >= 56 And j <= 64 Then
                                 'Draw
-                                Graphics.FromImage(CanvasWork).DrawImage(
+                                g.DrawImage(
                                     PicZbak5b.Image,
                                     New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(i, j) - 40 + 4 * (ch_Teki1_1_BonBon_Cnt(i) - 12), ch_Teki1_1_Bakuhatuen1_1_0_y(i, j) - 40 + 4 * (ch_Teki1_1_BonBon_Cnt(i) - 12)),
                                     New Size(80 - 8 * (ch_Teki1_1_BonBon_Cnt(i) - 12), 80 - 8 * (ch_Teki1_1_BonBon_Cnt(i) - 12))),
@@ -255,6 +256,7 @@ Partial Public Class Form1
 
             Next j
         Next i
+        End Using
     End Sub
 #End Region
 
@@ -327,13 +329,14 @@ Partial Public Class Form1
         ' Before game time 3400 this burst moves but is never drawn. After that, particles draw at
         ' full size, with no shrink and no BonBon check, until the bounds check retires them.
         If m_GameTime < 3400 Then Exit Sub
+        Using g As Graphics = Graphics.FromImage(CanvasWork)
         For i = 0 To ch_Teki1_1_54_Bakuhatuen1_1_0_MAX
             If ch_Teki1_1_54_Bakuhatuen1_1_0_active(i) = 1 Then
                 ' Bands by slot: 0-31 draw 20 px, 32-63 40 px, 64-95 60 px, and 96 to MAX 80 px.
                 ' The last band is empty if MAX is below 96.
                 If i >= 0 And i <= 31 Then
                     'Draw
-                    Graphics.FromImage(CanvasWork).DrawImage(
+                    g.DrawImage(
                         PicZbak5b_y.Image,
                         New Rectangle(New Point(ch_Teki1_1_54_Bakuhatuen1_1_0_x(i) - 10, ch_Teki1_1_54_Bakuhatuen1_1_0_y(i) - 10), New Size(20, 20)),
                         New Rectangle(New Point(80, 0), New Size(80, 80)),
@@ -341,7 +344,7 @@ Partial Public Class Form1
                 End If
                 If i >= 32 And i <= 63 Then
                     'Draw
-                    Graphics.FromImage(CanvasWork).DrawImage(
+                    g.DrawImage(
                         PicZbak5b_y.Image,
                         New Rectangle(New Point(ch_Teki1_1_54_Bakuhatuen1_1_0_x(i) - 20, ch_Teki1_1_54_Bakuhatuen1_1_0_y(i) - 20), New Size(40, 40)),
                         New Rectangle(New Point(160, 0), New Size(80, 80)),
@@ -349,7 +352,7 @@ Partial Public Class Form1
                 End If
                 If i >= 64 And i <= 95 Then
                     'Draw
-                    Graphics.FromImage(CanvasWork).DrawImage(
+                    g.DrawImage(
                         PicZbak5b.Image,
                         New Rectangle(New Point(ch_Teki1_1_54_Bakuhatuen1_1_0_x(i) - 30, ch_Teki1_1_54_Bakuhatuen1_1_0_y(i) - 30), New Size(60, 60)),
                         New Rectangle(New Point(240, 0), New Size(80, 80)),
@@ -357,7 +360,7 @@ Partial Public Class Form1
                 End If
                 If i >= 96 And i <= ch_Teki1_1_54_Bakuhatuen1_1_0_MAX Then
                     'Draw
-                    Graphics.FromImage(CanvasWork).DrawImage(
+                    g.DrawImage(
                         PicZbak5b_y.Image,
                         New Rectangle(New Point(ch_Teki1_1_54_Bakuhatuen1_1_0_x(i) - 40, ch_Teki1_1_54_Bakuhatuen1_1_0_y(i) - 40), New Size(80, 80)),
                         New Rectangle(New Point(400, 0), New Size(80, 80)),
@@ -365,6 +368,7 @@ Partial Public Class Form1
                 End If
             End If
         Next i
+        End Using
     End Sub
 #End Region
 
