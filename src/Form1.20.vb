@@ -76,6 +76,8 @@ Partial Public Class Form1
                                 ' The destination is a 16 x 30 box centred on (x, y). Stage 1
                                 ' reads a source cell 15 px wide and stretches it to 16.
                                 g2.DrawImage(PicVal15.Image, New Rectangle(New Point(ch_Teki1_1_V_Val1_1_0_x(i0, i1) - 8, ch_Teki1_1_V_Val1_1_0_y(i0, i1) - 15), New Size(16, 30)), New Rectangle(New Point(0, 0), New Size(15, 30)), GraphicsUnit.Pixel)
+                                g2.Dispose()
+                                m2.Dispose()
                             End If
                             If m_Back_No = 2 Then
                                 Dim m2 As New Matrix
@@ -85,6 +87,8 @@ Partial Public Class Form1
                                 ' Stages 2, 3 and 4 take the 16 px sprite columns that start at x
                                 ' = 16, 32 and 48.
                                 g2.DrawImage(PicVal15.Image, New Rectangle(New Point(ch_Teki1_1_V_Val1_1_0_x(i0, i1) - 8, ch_Teki1_1_V_Val1_1_0_y(i0, i1) - 15), New Size(16, 30)), New Rectangle(New Point(16 * 1, 0), New Size(16, 30)), GraphicsUnit.Pixel)
+                                g2.Dispose()
+                                m2.Dispose()
                             End If
                             If m_Back_No = 3 Then
                                 Dim m2 As New Matrix
@@ -92,6 +96,8 @@ Partial Public Class Form1
                                 Dim g2 As Graphics = Graphics.FromImage(CanvasWork)
                                 g2.Transform = m2
                                 g2.DrawImage(PicVal15.Image, New Rectangle(New Point(ch_Teki1_1_V_Val1_1_0_x(i0, i1) - 8, ch_Teki1_1_V_Val1_1_0_y(i0, i1) - 15), New Size(16, 30)), New Rectangle(New Point(16 * 2, 0), New Size(16, 30)), GraphicsUnit.Pixel)
+                                g2.Dispose()
+                                m2.Dispose()
                             End If
                             If m_Back_No = 4 Then
                                 Dim m2 As New Matrix
@@ -99,6 +105,8 @@ Partial Public Class Form1
                                 Dim g2 As Graphics = Graphics.FromImage(CanvasWork)
                                 g2.Transform = m2
                                 g2.DrawImage(PicVal15.Image, New Rectangle(New Point(ch_Teki1_1_V_Val1_1_0_x(i0, i1) - 8, ch_Teki1_1_V_Val1_1_0_y(i0, i1) - 15), New Size(16, 30)), New Rectangle(New Point(16 * 3, 0), New Size(16, 30)), GraphicsUnit.Pixel)
+                                g2.Dispose()
+                                m2.Dispose()
                             End If
                         End If
                     End If
@@ -244,6 +252,8 @@ Partial Public Class Form1
                                 g2.Transform = m2
                                 ' Stage 5 takes the sprite column that starts at x = 64.
                                 g2.DrawImage(PicVal15.Image, New Rectangle(New Point(ch_Teki1_1_V4_1_Val0_0_0_x(i0, i1) - 8, ch_Teki1_1_V4_1_Val0_0_0_y(i0, i1) - 15), New Size(16, 30)), New Rectangle(New Point(16 * 4, 0), New Size(16, 30)), GraphicsUnit.Pixel)
+                                g2.Dispose()
+                                m2.Dispose()
                             End If
                         End If
                     End If
