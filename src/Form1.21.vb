@@ -112,6 +112,7 @@ Partial Public Class Form1
                         If i = 37 Then
                             g.DrawImage(PicSt6_Sfs6_1_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_V1_Val0_0_0_x(i, j) - 5, ch_Teki1_1_C_V1_Val0_0_0_y(i, j) - 17), New Size(10, 34)), New Rectangle(New Point(0, 0), New Size(10, 34)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
                     End If
                 Next j
             Next i
@@ -150,6 +151,8 @@ Partial Public Class Form1
                         If i = 26 Then
                             g.DrawImage(PicSt7_Sfs7_0_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_V1_Val0_0_0_x(i, j) - 6, ch_Teki1_1_C_V1_Val0_0_0_y(i, j) - 18), New Size(12, 36)), New Rectangle(New Point(0, 0), New Size(12, 36)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        rt.Dispose()
                     End If
                 Next j
             Next i
