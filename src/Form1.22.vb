@@ -44,7 +44,7 @@ Partial Public Class Form1
 								Move_Ptn_No1_Teki1_1_C_V2_Val0_0_0(ie0, ie1, 90, -0.1, -0.1)
 							End If
 							If ie1 >= 20 And ie1 <= 39 Then
-								Move_Ptn_No1_Teki1_1_C_V2_Val0_0_0(ie0, ie1, 90, 0.1, -0.1)
+								Move_Ptn_No1_Teki1_1_C_V2_Val0_0_0(ie0, ie1, 90, 0.1, 0.1)
 							End If
 						End If
 					End If
@@ -136,6 +136,8 @@ Partial Public Class Form1
 							drawSrc = New Rectangle(New Point(0, 0), New Size(14, 36))
 							objGraphics.DrawImage(Me.PicSt6_Sfs0_1_Val00.Image, New Rectangle(drawSp, drawSz), drawSrc, GraphicsUnit.Pixel)
 						End If
+						objGraphics.Dispose()
+						mat.Dispose()
 					End If
 					
 				Next
@@ -176,6 +178,8 @@ Partial Public Class Form1
 							drawSrc = New Rectangle(New Point(0, 0), New Size(8, 38))
 							objGraphics.DrawImage(Me.PicSt6_Sfs6_2_Val02.Image, New Rectangle(drawSp, drawSz), drawSrc, GraphicsUnit.Pixel)
 						End If
+						objGraphics.Dispose()
+						mat.Dispose()
 					End If
 					
 				Next
