@@ -142,6 +142,8 @@ Partial Public Class Form1
                                 New Rectangle((New Point(0, 0)), (New Size(32, 42))), _
                                 GraphicsUnit.Pixel)
                         End If
+                        G_CH.Dispose()
+                        M_CH.Dispose()
                     End If
                 Next
             Next
@@ -182,6 +184,8 @@ Partial Public Class Form1
                                 New Rectangle((New Point(0, 0)), (New Size(10, 36))), _
                                 GraphicsUnit.Pixel)
                         End If
+                        G_CH.Dispose()
+                        M_CH.Dispose()
                     End If
                 Next
             Next
@@ -198,6 +202,8 @@ Partial Public Class Form1
                         G_CH.Transform = M_CH
                         If (ci = 14 Or ci = 15) Then
                         End If
+                        G_CH.Dispose()
+                        M_CH.Dispose()
                     End If
                 Next
             Next
@@ -212,6 +218,8 @@ Partial Public Class Form1
                         G_CH.Transform = M_CH
                         If (ci = 26) Then
                         End If
+                        G_CH.Dispose()
+                        M_CH.Dispose()
                     End If
                 Next
             Next
@@ -428,6 +436,8 @@ Partial Public Class Form1
                                 New Rectangle((New Point(0, 0)), (New Size(18, 44))), _
                                 GraphicsUnit.Pixel)
                         End If
+                        G_CH.Dispose()
+                        M_CH.Dispose()
                     End If
                 Next
             Next
