@@ -139,7 +139,9 @@ Partial Public Class Form1
                             ' The 20 x 44 destination is offset by half its size, so the sprite is
                             ' centred on the bullet position.
                             .DrawImage(PicTeki2_0_11_Val01.Image, New Rectangle(New Point(ch_Teki1_1_C_V3_Val0_0_0_x(i, j) - 10, ch_Teki1_1_C_V3_Val0_0_0_y(i, j) - 22), New System.Drawing.Size(20, 44)), New Rectangle(New Point(0, 0), New System.Drawing.Size(20, 44)), GraphicsUnit.Pixel)
+                            .Dispose()
                         End With
+                        m.Dispose()
                     End If
                 Next
             Next
@@ -153,7 +155,9 @@ Partial Public Class Form1
                         With Graphics.FromImage(CanvasWork)
                             .Transform = m
                             .DrawImage(PicTeki1_0_11_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_V3_Val0_0_0_x(i, j) - 14, ch_Teki1_1_C_V3_Val0_0_0_y(i, j) - 20), New System.Drawing.Size(28, 40)), New Rectangle(New Point(0, 0), New System.Drawing.Size(28, 40)), GraphicsUnit.Pixel)
+                            .Dispose()
                         End With
+                        m.Dispose()
                     End If
                 Next
             Next
@@ -167,7 +171,9 @@ Partial Public Class Form1
                         With Graphics.FromImage(CanvasWork)
                             .Transform = m
                             .DrawImage(PicSt6_Hou0_1_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_V3_Val0_0_0_x(i, j) - 18, ch_Teki1_1_C_V3_Val0_0_0_y(i, j) - 17), New System.Drawing.Size(36, 34)), New Rectangle(New Point(0, 0), New System.Drawing.Size(36, 34)), GraphicsUnit.Pixel)
+                            .Dispose()
                         End With
+                        m.Dispose()
                     End If
                 Next
             Next
