@@ -49,6 +49,8 @@ Partial Public Class Form1
                             New Rectangle(New Point(0, 0), New Size(14, 42)),
                         GraphicsUnit.Pixel
                         )
+                        g.Dispose()
+                        mt.Dispose()
                     End If
                 Next j0
             Next i0
@@ -70,6 +72,8 @@ Partial Public Class Form1
                             New Rectangle(New Point(0, 0), New Size(18, 44)),
                         GraphicsUnit.Pixel
                         )
+                        g.Dispose()
+                        mt.Dispose()
                     End If
                 Next j0
             Next i0
