@@ -31,6 +31,8 @@ Partial Public Class Form1
                         ' The 14x42 destination is centred on the shot (x-7, y-21), so the
                         ' rotation pivots on the sprite's middle.
                         gg.DrawImage(PicSt6_Sfs6_2_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_R_V3_Val0_0_0_x(i, j) - 7), CInt(ch_Teki1_1_C_R_V3_Val0_0_0_y(i, j) - 21)), New Size(14, 42)), New Rectangle(New Point(0, 0), New Size(14, 42)), GraphicsUnit.Pixel)
+                        gg.Dispose()
+                        mx.Dispose()
                     End If
                 Next j
             Next i
@@ -43,6 +45,8 @@ Partial Public Class Form1
                         Dim gg2 As Graphics = Graphics.FromImage(CanvasWork)
                         gg2.Transform = mx2
                         gg2.DrawImage(PicSt6_Sfs7_3o_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_R_V3_Val0_0_0_x(i, j) - 9), CInt(ch_Teki1_1_C_R_V3_Val0_0_0_y(i, j) - 22)), New Size(18, 44)), New Rectangle(New Point(0, 0), New Size(18, 44)), GraphicsUnit.Pixel)
+                        gg2.Dispose()
+                        mx2.Dispose()
                     End If
                 Next j
             Next i
@@ -71,6 +75,8 @@ Partial Public Class Form1
                         If i = 12 Or i = 13 Then
                             gg.DrawImage(PicSt7_Sfs2_1_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_R_V3_Val0_0_0_x(i, j) - 7), CInt(ch_Teki1_1_C_R_V3_Val0_0_0_y(i, j) - 23)), New Size(14, 46)), New Rectangle(New Point(0, 0), New Size(14, 46)), GraphicsUnit.Pixel)
                         End If
+                        gg.Dispose()
+                        mx.Dispose()
                     End If
                 Next j
             Next i
@@ -85,6 +91,8 @@ Partial Public Class Form1
                         If i >= 16 And i <= 18 Then
                             gg2.DrawImage(PicSt7_Sfs3_1_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_R_V3_Val0_0_0_x(i, j) - 6), CInt(ch_Teki1_1_C_R_V3_Val0_0_0_y(i, j) - 21)), New Size(12, 42)), New Rectangle(New Point(0, 0), New Size(12, 42)), GraphicsUnit.Pixel)
                         End If
+                        gg2.Dispose()
+                        mx2.Dispose()
                     End If
                 Next j
             Next i
@@ -99,6 +107,8 @@ Partial Public Class Form1
                         If i = 25 Then
                             gg3.DrawImage(PicSt7_Sfs6_0_Val02.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_R_V3_Val0_0_0_x(i, j) - 7), CInt(ch_Teki1_1_C_R_V3_Val0_0_0_y(i, j) - 22)), New Size(14, 44)), New Rectangle(New Point(0, 0), New Size(14, 44)), GraphicsUnit.Pixel)
                         End If
+                        gg3.Dispose()
+                        mx3.Dispose()
                     End If
                 Next j
             Next i
@@ -336,6 +346,8 @@ Partial Public Class Form1
                             ' rows.
                             gg.DrawImage(PicSt7_Sfs4_1_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_L_V4_Val0_0_0_x(i, j) - 8), CInt(ch_Teki1_1_C_L_V4_Val0_0_0_y(i, j) - 20)), New Size(16, 40)), New Rectangle(New Point(0, 0), New Size(16, 40)), GraphicsUnit.Pixel)
                         End If
+                        gg.Dispose()
+                        mx.Dispose()
                     End If
                 Next j
             Next i
