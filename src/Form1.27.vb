@@ -111,6 +111,8 @@ Partial Public Class Form1
 
                         End If
 
+                        g.Dispose()
+                        sp.Dispose()
                     End If
                 Next i1
             Next i0
