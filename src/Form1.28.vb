@@ -27,6 +27,8 @@ Partial Public Class Form1
                         ' The destination is offset by half of its 32 × 42 size, so the sprite is
                         ' centred on (x, y), the same point it rotates about.
                         mg.DrawImage(Me.PicTeki2_0_12_Val01.Image, New Rectangle(New Point(ch_Teki1_1_C_V5_Val0_0_0_x(i1, i2) - 16, ch_Teki1_1_C_V5_Val0_0_0_y(i1, i2) - 21), New Size(32, 42)), New Rectangle(New Point(0, 0), New Size(32, 42)), GraphicsUnit.Pixel)
+                        mg.Dispose()
+                        mat.Dispose()
                     End If
                 Next
             Next
@@ -43,6 +45,8 @@ Partial Public Class Form1
                         mg.Transform = mat
                         ' Offset by half of 50 × 44 to centre the sprite on (x, y).
                         mg.DrawImage(Me.PicTeki1_0_10_Val01.Image, New Rectangle(New Point(ch_Teki1_1_C_V5_Val0_0_0_x(i1, i2) - 25, ch_Teki1_1_C_V5_Val0_0_0_y(i1, i2) - 22), New Size(50, 44)), New Rectangle(New Point(0, 0), New Size(50, 44)), GraphicsUnit.Pixel)
+                        mg.Dispose()
+                        mat.Dispose()
                     End If
                 Next
             Next
@@ -55,6 +59,8 @@ Partial Public Class Form1
                         mg.Transform = mat
                         ' Offset by half of 22 × 44 to centre the sprite on (x, y).
                         mg.DrawImage(Me.PicTeki2_0_13_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_V5_Val0_0_0_x(i1, i2) - 11, ch_Teki1_1_C_V5_Val0_0_0_y(i1, i2) - 22), New Size(22, 44)), New Rectangle(New Point(0, 0), New Size(22, 44)), GraphicsUnit.Pixel)
+                        mg.Dispose()
+                        mat.Dispose()
                     End If
                 Next
             Next
@@ -71,6 +77,8 @@ Partial Public Class Form1
                         mg.Transform = mat
                         ' Offset by half of 40 × 44 to centre the sprite on (x, y).
                         mg.DrawImage(Me.PicTeki1_0_8_Val01.Image, New Rectangle(New Point(ch_Teki1_1_C_V5_Val0_0_0_x(i1, i2) - 20, ch_Teki1_1_C_V5_Val0_0_0_y(i1, i2) - 22), New Size(40, 44)), New Rectangle(New Point(0, 0), New Size(40, 44)), GraphicsUnit.Pixel)
+                        mg.Dispose()
+                        mat.Dispose()
                     End If
                 Next
             Next
@@ -83,6 +91,8 @@ Partial Public Class Form1
                         mg.Transform = mat
                         ' Offset by half of 14 × 36 to centre the sprite on (x, y).
                         mg.DrawImage(Me.PicTeki2_0_14_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_V5_Val0_0_0_x(i1, i2) - 7, ch_Teki1_1_C_V5_Val0_0_0_y(i1, i2) - 18), New Size(14, 36)), New Rectangle(New Point(0, 0), New Size(14, 36)), GraphicsUnit.Pixel)
+                        mg.Dispose()
+                        mat.Dispose()
                     End If
                 Next
             Next
