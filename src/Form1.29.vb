@@ -37,6 +37,8 @@ Partial Public Class Form1
             New Point(ch_Teki1_1_C_L_V5_Val0_0_0_x(i, j) - 10, ch_Teki1_1_C_L_V5_Val0_0_0_y(i, j) - 24), _
             New Size(20, 48)), _
             New Rectangle(New Point(0, 0), New Size(20, 48)), GraphicsUnit.Pixel)
+                        gr1.Dispose()
+                        tx1.Dispose()
                     End If
                 Next
             Next
