@@ -116,14 +116,16 @@ Partial Public Class Form1
             ' The image is treated as a 640 x 720 sheet split into four 320 x 360 quarters and
             ' drawn unscaled. Copies at Py - 720 and Py repeat it every 720 px, covering Py - 720
             ' to Py + 720, so the top stays filled while Py is at most 720.
-            Graphics.FromImage(CanvasWork).DrawImage(Img, New Rectangle(New Point(ch_Back0_0_0_Px, ch_Back0_0_0_Py - 720), New Size(320, 360)), New Rectangle(New Point(0, 0), New Size(320, 360)), GraphicsUnit.Pixel)
-            Graphics.FromImage(CanvasWork).DrawImage(Img, New Rectangle(New Point(ch_Back0_0_0_Px + 320, ch_Back0_0_0_Py - 720), New Size(320, 360)), New Rectangle(New Point(320, 0), New Size(320, 360)), GraphicsUnit.Pixel)
-            Graphics.FromImage(CanvasWork).DrawImage(Img, New Rectangle(New Point(ch_Back0_0_0_Px, ch_Back0_0_0_Py - 360), New Size(320, 360)), New Rectangle(New Point(0, 360), New Size(320, 360)), GraphicsUnit.Pixel)
-            Graphics.FromImage(CanvasWork).DrawImage(Img, New Rectangle(New Point(ch_Back0_0_0_Px + 320, ch_Back0_0_0_Py - 360), New Size(320, 360)), New Rectangle(New Point(320, 360), New Size(320, 360)), GraphicsUnit.Pixel)
-            Graphics.FromImage(CanvasWork).DrawImage(Img, New Rectangle(New Point(ch_Back0_0_0_Px, ch_Back0_0_0_Py), New Size(320, 360)), New Rectangle(New Point(0, 0), New Size(320, 360)), GraphicsUnit.Pixel)
-            Graphics.FromImage(CanvasWork).DrawImage(Img, New Rectangle(New Point(ch_Back0_0_0_Px + 320, ch_Back0_0_0_Py), New Size(320, 360)), New Rectangle(New Point(320, 0), New Size(320, 360)), GraphicsUnit.Pixel)
-            Graphics.FromImage(CanvasWork).DrawImage(Img, New Rectangle(New Point(ch_Back0_0_0_Px, ch_Back0_0_0_Py + 360), New Size(320, 360)), New Rectangle(New Point(0, 360), New Size(320, 360)), GraphicsUnit.Pixel)
-            Graphics.FromImage(CanvasWork).DrawImage(Img, New Rectangle(New Point(ch_Back0_0_0_Px + 320, ch_Back0_0_0_Py + 360), New Size(320, 360)), New Rectangle(New Point(320, 360), New Size(320, 360)), GraphicsUnit.Pixel)
+            Using g As Graphics = Graphics.FromImage(CanvasWork)
+            g.DrawImage(Img, New Rectangle(New Point(ch_Back0_0_0_Px, ch_Back0_0_0_Py - 720), New Size(320, 360)), New Rectangle(New Point(0, 0), New Size(320, 360)), GraphicsUnit.Pixel)
+            g.DrawImage(Img, New Rectangle(New Point(ch_Back0_0_0_Px + 320, ch_Back0_0_0_Py - 720), New Size(320, 360)), New Rectangle(New Point(320, 0), New Size(320, 360)), GraphicsUnit.Pixel)
+            g.DrawImage(Img, New Rectangle(New Point(ch_Back0_0_0_Px, ch_Back0_0_0_Py - 360), New Size(320, 360)), New Rectangle(New Point(0, 360), New Size(320, 360)), GraphicsUnit.Pixel)
+            g.DrawImage(Img, New Rectangle(New Point(ch_Back0_0_0_Px + 320, ch_Back0_0_0_Py - 360), New Size(320, 360)), New Rectangle(New Point(320, 360), New Size(320, 360)), GraphicsUnit.Pixel)
+            g.DrawImage(Img, New Rectangle(New Point(ch_Back0_0_0_Px, ch_Back0_0_0_Py), New Size(320, 360)), New Rectangle(New Point(0, 0), New Size(320, 360)), GraphicsUnit.Pixel)
+            g.DrawImage(Img, New Rectangle(New Point(ch_Back0_0_0_Px + 320, ch_Back0_0_0_Py), New Size(320, 360)), New Rectangle(New Point(320, 0), New Size(320, 360)), GraphicsUnit.Pixel)
+            g.DrawImage(Img, New Rectangle(New Point(ch_Back0_0_0_Px, ch_Back0_0_0_Py + 360), New Size(320, 360)), New Rectangle(New Point(0, 360), New Size(320, 360)), GraphicsUnit.Pixel)
+            g.DrawImage(Img, New Rectangle(New Point(ch_Back0_0_0_Px + 320, ch_Back0_0_0_Py + 360), New Size(320, 360)), New Rectangle(New Point(320, 360), New Size(320, 360)), GraphicsUnit.Pixel)
+            End Using
         Else
             ' Any m_Back_On other than 1 blanks x WG, width B270, height B480 instead.
             Graphics.FromImage(CanvasWork).FillRectangle(Brushes.Black, WG, 0, B270, B480)
@@ -177,7 +179,9 @@ Partial Public Class Form1
                 PY = CInt(360 - 1.8 * (m_GameTime - Suu501))
                 DX = CInt(3.2 * (m_GameTime - Suu501))
                 DY = CInt(3.6 * (m_GameTime - Suu501))
-                Graphics.FromImage(CanvasWork).DrawImage(PicBack6_0_1.Image, New Rectangle(New Point(PX, PY), New Size(DX, DY)), New Rectangle(New Point(0, 0), New Size(640, 720)), GraphicsUnit.Pixel)
+                Using g As Graphics = Graphics.FromImage(CanvasWork)
+                    g.DrawImage(PicBack6_0_1.Image, New Rectangle(New Point(PX, PY), New Size(DX, DY)), New Rectangle(New Point(0, 0), New Size(640, 720)), GraphicsUnit.Pixel)
+                End Using
             End If
         End If
         If (m_Screen_No = 1) Then
@@ -263,10 +267,12 @@ Partial Public Class Form1
         ' Only the side strips are copied, 0 to WG and WG + B270 to WG + 2 * WG, from the same x
         ' in the source. Rows at Py - B480 and Py repeat them every B480 px, using the same Py as
         ' the main scroll.
-        Graphics.FromImage(CanvasWork).DrawImage(Img00, New Rectangle(New Point(0, ch_Back0_0_0_Py - B480), New Size(WG, B480)), New Rectangle(New Point(0, 0), New Size(WG, B480)), GraphicsUnit.Pixel)
-        Graphics.FromImage(CanvasWork).DrawImage(Img00, New Rectangle(New Point(WG + B270, ch_Back0_0_0_Py - B480), New Size(WG, B480)), New Rectangle(New Point(WG + B270, 0), New Size(WG, B480)), GraphicsUnit.Pixel)
-        Graphics.FromImage(CanvasWork).DrawImage(Img00, New Rectangle(New Point(0, ch_Back0_0_0_Py), New Size(WG, B480)), New Rectangle(New Point(0, 0), New Size(WG, B480)), GraphicsUnit.Pixel)
-        Graphics.FromImage(CanvasWork).DrawImage(Img00, New Rectangle(New Point(WG + B270, ch_Back0_0_0_Py), New Size(WG, B480)), New Rectangle(New Point(WG + B270, 0), New Size(WG, B480)), GraphicsUnit.Pixel)
+        Using g As Graphics = Graphics.FromImage(CanvasWork)
+            g.DrawImage(Img00, New Rectangle(New Point(0, ch_Back0_0_0_Py - B480), New Size(WG, B480)), New Rectangle(New Point(0, 0), New Size(WG, B480)), GraphicsUnit.Pixel)
+            g.DrawImage(Img00, New Rectangle(New Point(WG + B270, ch_Back0_0_0_Py - B480), New Size(WG, B480)), New Rectangle(New Point(WG + B270, 0), New Size(WG, B480)), GraphicsUnit.Pixel)
+            g.DrawImage(Img00, New Rectangle(New Point(0, ch_Back0_0_0_Py), New Size(WG, B480)), New Rectangle(New Point(0, 0), New Size(WG, B480)), GraphicsUnit.Pixel)
+            g.DrawImage(Img00, New Rectangle(New Point(WG + B270, ch_Back0_0_0_Py), New Size(WG, B480)), New Rectangle(New Point(WG + B270, 0), New Size(WG, B480)), GraphicsUnit.Pixel)
+        End Using
     End Sub
 
     Private Sub DisplayBack_Wide_0_0_0(ByVal CanvasWork As Bitmap)
@@ -326,25 +332,29 @@ Partial Public Class Form1
             ' Its top-left moves 7.5 px per step, so it closes onto (WG + 320, 360), where its
             ' size reaches 0 at r = 200. The transform is set on this Graphics object only; the
             ' other draws each take a new one and stay unrotated.
-            Dim trans As New Drawing2D.Matrix()
+            Using trans As New Drawing2D.Matrix()
             trans.RotateAt(-10 * (m_GameTime - (Suu200 + 164)), New Point(640, 360)) ' 座標は適宜代入する。
-            Dim g = Graphics.FromImage(CanvasWork)
+            Using g As Graphics = Graphics.FromImage(CanvasWork)
             g.Transform = trans
             g.DrawImage(ImageCg2,
             CInt(WG + 50 + 7.5 * (m_GameTime - (Suu200 + 164))), CInt(90 + 7.5 * (m_GameTime - (Suu200 + 164))),
             540 - 15 * (m_GameTime - (Suu200 + 164)), 540 - 15 * (m_GameTime - (Suu200 + 164)))
+            End Using
+            End Using
         End If
         If (m_GameTime >= (Suu200 + 1)) And (m_GameTime <= (Suu200 + 36)) Then
             ' Spin-in: the square grows 15 px and turns 10 degrees per frame, centred on (640,
             ' 360). At r = 36 it is 525 px at 350 degrees; from r = 37 the still 540 px copy takes
             ' over.
-            Dim trans As New Drawing2D.Matrix()
+            Using trans As New Drawing2D.Matrix()
             trans.RotateAt(10 * (m_GameTime - (Suu200 + 1)), New Point(640, 360)) ' 座標は適宜代入する。
-            Dim g = Graphics.FromImage(CanvasWork)
+            Using g As Graphics = Graphics.FromImage(CanvasWork)
             g.Transform = trans
             g.DrawImage(ImageCg1,
             CInt(640 - 7.5 * (m_GameTime - (Suu200 + 1))), CInt(360 - 7.5 * (m_GameTime - (Suu200 + 1))),
             15 * (m_GameTime - (Suu200 + 1)), 15 * (m_GameTime - (Suu200 + 1)))
+            End Using
+            End Using
         End If
         If (m_GameTime >= (Suu200 + 37)) And (m_GameTime <= (Suu200 + 50)) Then
             Graphics.FromImage(CanvasWork).DrawImage(ImageCg1, WG + 50, 90, 540, 540)
