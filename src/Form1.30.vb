@@ -41,6 +41,8 @@ Partial Public Class Form1
                                     New Rectangle(New Point(0, 0), New Size(20, 48)), _
                                     GraphicsUnit.Pixel _
                                 )
+                        Gra1.Dispose()
+                        myMatrix.Dispose()
 
                     End If
 
@@ -75,6 +77,8 @@ Partial Public Class Form1
                                     New Rectangle(New Point(0, 0), New Size(24, 56)), _
                                     GraphicsUnit.Pixel _
                                 )
+                        Gra1.Dispose()
+                        myMatrix.Dispose()
 
                     End If
 
@@ -109,6 +113,8 @@ Partial Public Class Form1
                                     New Rectangle(New Point(0, 0), New Size(16, 42)), _
                                     GraphicsUnit.Pixel _
                                 )
+                        Gra1.Dispose()
+                        myMatrix.Dispose()
 
                     End If
 
@@ -162,6 +168,8 @@ Partial Public Class Form1
                                 )
 
                         End If
+                        Gra1.Dispose()
+                        myMatrix.Dispose()
 
 
                     End If
@@ -474,6 +482,8 @@ Partial Public Class Form1
                             New Rectangle(New Point(0, 0), New Size(26, 50)), _
                                 GraphicsUnit.Pixel _
                                 )
+                        Gra1.Dispose()
+                        myMatrix.Dispose()
 
 
                     End If
