@@ -68,6 +68,8 @@ Partial Public Class Form1
                         myGraphics = Graphics.FromImage(CanvasWork)
                         myGraphics.Transform = myMatrix
                         myGraphics.DrawImage(PicTeki2_0_11_Val04.Image, New Rectangle(New Point((ch_Teki1_1_C_L_V7_Val0_0_0_x(i, k)) - 10, (ch_Teki1_1_C_L_V7_Val0_0_0_y(i, k)) - 24), New Size(20, 48)), New Rectangle(New Point(0, 0), New Size(20, 48)), GraphicsUnit.Pixel)
+                        myGraphics.Dispose()
+                        myMatrix.Dispose()
                     End If
                 Next
             Next
@@ -275,6 +277,8 @@ Partial Public Class Form1
                         myGraphics = Graphics.FromImage(CanvasWork)
                         myGraphics.Transform = myMatrix
                         myGraphics.DrawImage(PicTeki2_0_11_Val04.Image, New Rectangle(New Point((ch_Teki1_1_C_R_V7_Val0_0_0_x(i, k)) - 10, (ch_Teki1_1_C_R_V7_Val0_0_0_y(i, k)) - 24), New Size(20, 48)), New Rectangle(New Point(0, 0), New Size(20, 48)), GraphicsUnit.Pixel)
+                        myGraphics.Dispose()
+                        myMatrix.Dispose()
                     End If
                 Next
             Next
