@@ -32,6 +32,8 @@ Partial Public Class Form1
                         CInt(ch_Teki1_1_Arm_L_V5_Val0_0_0_y(tk, mk) - 24)), New Size(16, 48)),
                         New Rectangle(New Point(0, 0), New Size(16, 48)),
                         GraphicsUnit.Pixel)
+                        canvasG.Dispose()
+                        mt.Dispose()
 
                     End If
                 Next
@@ -62,6 +64,8 @@ Partial Public Class Form1
                         CInt(ch_Teki1_1_Arm_L_V5_Val0_0_0_y(tk, mk) - 20)), New Size(14, 40)),
                         New Rectangle(New Point(0, 0), New Size(14, 40)),
                         GraphicsUnit.Pixel)
+                        canvasG.Dispose()
+                        mt.Dispose()
                     End If
                 Next
 
@@ -310,6 +314,8 @@ Partial Public Class Form1
                         CInt(ch_Teki1_1_Arm_R_V5_Val0_0_0_y(tk, mk) - 24)), New Size(16, 48)),
                         New Rectangle(New Point(0, 0), New Size(16, 48)),
                         GraphicsUnit.Pixel)
+                        canvasG.Dispose()
+                        mt.Dispose()
 
                     End If
                 Next
@@ -340,6 +346,8 @@ Partial Public Class Form1
                         CInt(ch_Teki1_1_Arm_R_V5_Val0_0_0_y(tk, mk) - 20)), New Size(14, 40)),
                         New Rectangle(New Point(0, 0), New Size(14, 40)),
                         GraphicsUnit.Pixel)
+                        canvasG.Dispose()
+                        mt.Dispose()
                     End If
                 Next
 
