@@ -65,6 +65,8 @@ Partial Public Class Form1
                         ' The destination rectangle is offset by half the sprite size (10, 22), so
                         ' the 20x44 image is centred on (x, y) and rotates about its middle.
                         g.DrawImage(PicSt6_Sfs4_3_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Arm_L_V7_Val0_0_0_x(i, j) - 10), CInt(ch_Teki1_1_Arm_L_V7_Val0_0_0_y(i, j) - 22)), New Size(20, 44)), New Rectangle(New Point(0, 0), New Size(20, 44)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        matrix.Dispose()
                     End If
                 Next
             Next
@@ -83,6 +85,8 @@ Partial Public Class Form1
                         If i = 25 Then g.DrawImage(PicSt7_Sfs6_4_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Arm_L_V7_Val0_0_0_x(i, j) - 11), CInt(ch_Teki1_1_Arm_L_V7_Val0_0_0_y(i, j) - 25)), New Size(22, 50)), New Rectangle(New Point(0, 0), New Size(22, 50)), GraphicsUnit.Pixel)
                         ' The 20x48 sprite is centred by offsets of 10 and 24.
                         If i = 26 Then g.DrawImage(PicSt7_Sfs7_4_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Arm_L_V7_Val0_0_0_x(i, j) - 10), CInt(ch_Teki1_1_Arm_L_V7_Val0_0_0_y(i, j) - 24)), New Size(20, 48)), New Rectangle(New Point(0, 0), New Size(20, 48)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        matrix.Dispose()
                     End If
                 Next
             Next
@@ -273,6 +277,8 @@ Partial Public Class Form1
                         Dim g As Graphics = Graphics.FromImage(CanvasWork)
                         g.Transform = matrix
                         g.DrawImage(PicSt6_Sfs4_3_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Arm_R_V7_Val0_0_0_x(i, j) - 10), CInt(ch_Teki1_1_Arm_R_V7_Val0_0_0_y(i, j) - 22)), New Size(20, 44)), New Rectangle(New Point(0, 0), New Size(20, 44)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        matrix.Dispose()
                     End If
                 Next
             Next
@@ -288,6 +294,8 @@ Partial Public Class Form1
                         g.Transform = matrix
                         If i = 25 Then g.DrawImage(PicSt7_Sfs6_4_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Arm_R_V7_Val0_0_0_x(i, j) - 11), CInt(ch_Teki1_1_Arm_R_V7_Val0_0_0_y(i, j) - 25)), New Size(22, 50)), New Rectangle(New Point(0, 0), New Size(22, 50)), GraphicsUnit.Pixel)
                         If i = 26 Then g.DrawImage(PicSt7_Sfs7_4_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Arm_R_V7_Val0_0_0_x(i, j) - 10), CInt(ch_Teki1_1_Arm_R_V7_Val0_0_0_y(i, j) - 24)), New Size(20, 48)), New Rectangle(New Point(0, 0), New Size(20, 48)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        matrix.Dispose()
                     End If
                 Next
             Next
