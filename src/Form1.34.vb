@@ -198,6 +198,8 @@ Partial Public Class Form1
 
                         If (i >= 8 And i <= 11) Then
                         End If
+                        fGraphics.Dispose()
+                        tMatrix.Dispose()
 
 
                     End If
@@ -225,6 +227,8 @@ Partial Public Class Form1
                         ' pivot and it spins in place. The source is the top-left 40×38 of the
                         ' image.
                         fGraphics1.DrawImage(PicSt7_Fbs0_4_Val00.Image, New Rectangle(New Point(ch_Teki1_1_YW_V2_Val0_0_0_x(i, j) - 20, ch_Teki1_1_YW_V2_Val0_0_0_y(i, j) - 19), New Size(40, 38)), New Rectangle(New Point(0, 0), New Size(40, 38)), GraphicsUnit.Pixel)
+                        fGraphics1.Dispose()
+                        tMatrix1.Dispose()
 
 
                     End If
@@ -484,6 +488,8 @@ Partial Public Class Form1
                         fGraphics1.Transform = tMatrix1
 
                         fGraphics1.DrawImage(PicSt7_Fbs0_4_Val00.Image, New Rectangle(New Point(ch_Teki1_1_YW_V2_Val1_0_0_x(i, j) - 20, ch_Teki1_1_YW_V2_Val1_0_0_y(i, j) - 19), New Size(40, 38)), New Rectangle(New Point(0, 0), New Size(40, 38)), GraphicsUnit.Pixel)
+                        fGraphics1.Dispose()
+                        tMatrix1.Dispose()
 
 
                     End If
