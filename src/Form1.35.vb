@@ -84,6 +84,8 @@ Partial Public Class Form1
                         New Rectangle(New Point(CInt(ch_Teki1_1_YW_V2_Val2_0_0_x(i1, i2) - 20), CInt(ch_Teki1_1_YW_V2_Val2_0_0_y(i1, i2) - 19)), New Size(40, 38)),
                         New Rectangle(0, 0, 40, 38),
                         GraphicsUnit.Pixel)
+                        myeg.Dispose()
+                        myMatrix.Dispose()
                     End If
                 Next
             Next
