@@ -123,6 +123,8 @@ Partial Public Class Form1
                         g.DrawImage(PicTeki2_0_11_Val02.Image, New Rectangle(
                             New Point(CInt(ch_Teki1_1_V36_Val0_0_0_x(k, m) - 10), CInt(ch_Teki1_1_V36_Val0_0_0_y(k, m) - 18)),
                             New Size(20, 36)), New Rectangle(New Point(0, 0), New Size(20, 36)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        matrix.Dispose()
 
                     End If
 
@@ -162,6 +164,8 @@ Partial Public Class Form1
                         g.DrawImage(PicTeki1_0_11_Val02.Image, New Rectangle(
                             New Point(CInt(ch_Teki1_1_V36_Val0_0_0_x(k, m) - 15), CInt(ch_Teki1_1_V36_Val0_0_0_y(k, m) - 15)),
                             New Size(30, 30)), New Rectangle(New Point(0, 0), New Size(30, 30)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        matrix.Dispose()
 
                     End If
 
@@ -190,6 +194,8 @@ Partial Public Class Form1
                         g.DrawImage(PicTeki2_0_12_Val02.Image, New Rectangle(
                             New Point(CInt(ch_Teki1_1_V36_Val0_0_0_x(k, m) - 15), CInt(ch_Teki1_1_V36_Val0_0_0_y(k, m) - 21)),
                             New Size(30, 42)), New Rectangle(New Point(0, 0), New Size(30, 42)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        matrix.Dispose()
 
                     End If
 
@@ -223,6 +229,8 @@ Partial Public Class Form1
                         g.DrawImage(PicTeki1_0_10_Val02.Image, New Rectangle(
                             New Point(CInt(ch_Teki1_1_V36_Val0_0_0_x(k, m) - 18), CInt(ch_Teki1_1_V36_Val0_0_0_y(k, m) - 16)),
                             New Size(36, 32)), New Rectangle(New Point(0, 0), New Size(36, 32)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        matrix.Dispose()
 
                     End If
 
@@ -249,6 +257,8 @@ Partial Public Class Form1
                         g.DrawImage(PicTeki2_0_13_Val02.Image, New Rectangle(
                             New Point(CInt(ch_Teki1_1_V36_Val0_0_0_x(k, m) - 15), CInt(ch_Teki1_1_V36_Val0_0_0_y(k, m) - 18)),
                             New Size(30, 36)), New Rectangle(New Point(0, 0), New Size(30, 36)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        matrix.Dispose()
 
                     End If
 
@@ -282,6 +292,8 @@ Partial Public Class Form1
                         g.DrawImage(PicTeki1_0_8_Val02.Image, New Rectangle(
                             New Point(CInt(ch_Teki1_1_V36_Val0_0_0_x(k, m) - 13), CInt(ch_Teki1_1_V36_Val0_0_0_y(k, m) - 16)),
                             New Size(26, 32)), New Rectangle(New Point(0, 0), New Size(26, 32)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        matrix.Dispose()
 
                     End If
 
@@ -308,6 +320,8 @@ Partial Public Class Form1
                         g.DrawImage(PicTeki2_0_14_Val02.Image, New Rectangle(
                             New Point(CInt(ch_Teki1_1_V36_Val0_0_0_x(k, m) - 11), CInt(ch_Teki1_1_V36_Val0_0_0_y(k, m) - 22)),
                             New Size(22, 44)), New Rectangle(New Point(0, 0), New Size(22, 44)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        matrix.Dispose()
 
                     End If
 
@@ -341,6 +355,8 @@ Partial Public Class Form1
                         g.DrawImage(PicTeki1_0_7_Val01.Image, New Rectangle(
                             New Point(CInt(ch_Teki1_1_V36_Val0_0_0_x(k, m) - 17), CInt(ch_Teki1_1_V36_Val0_0_0_y(k, m) - 19)),
                             New Size(34, 38)), New Rectangle(New Point(0, 0), New Size(34, 38)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        matrix.Dispose()
 
                     End If
 
@@ -367,6 +383,8 @@ Partial Public Class Form1
                         g.DrawImage(PicTeki2_0_15_Val01.Image, New Rectangle(
                             New Point(CInt(ch_Teki1_1_V36_Val0_0_0_x(k, m) - 18), CInt(ch_Teki1_1_V36_Val0_0_0_y(k, m) - 24)),
                             New Size(36, 48)), New Rectangle(New Point(0, 0), New Size(36, 48)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        matrix.Dispose()
 
                     End If
 
@@ -434,6 +452,8 @@ Partial Public Class Form1
                                 New Point(CInt(ch_Teki1_1_V36_Val0_0_0_x(k, m) - 11), CInt(ch_Teki1_1_V36_Val0_0_0_y(k, m) - 23)),
                                 New Size(22, 46)), New Rectangle(New Point(0, 0), New Size(22, 46)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        matrix.Dispose()
 
                     End If
 
@@ -462,6 +482,8 @@ Partial Public Class Form1
                         g.DrawImage(PicSt6_Sfs7_2o_Val01.Image, New Rectangle(
                          New Point(CInt(ch_Teki1_1_V36_Val0_0_0_x(k, m) - 9), CInt(ch_Teki1_1_V36_Val0_0_0_y(k, m) - 21)),
                          New Size(18, 42)), New Rectangle(New Point(0, 0), New Size(18, 42)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        matrix.Dispose()
 
                     End If
 
@@ -490,6 +512,8 @@ Partial Public Class Form1
                         g.DrawImage(PicSt6_Sfs7_0_Val01.Image, New Rectangle(
                          New Point(CInt(ch_Teki1_1_V36_Val0_0_0_x(k, m) - 9), CInt(ch_Teki1_1_V36_Val0_0_0_y(k, m) - 23)),
                          New Size(18, 46)), New Rectangle(New Point(0, 0), New Size(18, 46)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        matrix.Dispose()
 
                     End If
 
@@ -562,6 +586,8 @@ Partial Public Class Form1
                                 New Point(CInt(ch_Teki1_1_V36_Val0_0_0_x(k, m) - 6), CInt(ch_Teki1_1_V36_Val0_0_0_y(k, m) - 22)),
                                 New Size(12, 44)), New Rectangle(New Point(0, 0), New Size(12, 44)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        matrix.Dispose()
 
                     End If
 
@@ -601,6 +627,8 @@ Partial Public Class Form1
                                 New Point(CInt(ch_Teki1_1_V36_Val0_0_0_x(k, m) - 10), CInt(ch_Teki1_1_V36_Val0_0_0_y(k, m) - 30)),
                                 New Size(20, 60)), New Rectangle(New Point(0, 0), New Size(20, 60)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        matrix.Dispose()
 
                     End If
 
