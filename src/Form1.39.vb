@@ -47,6 +47,8 @@ Partial Public Class Form1
                         ' are used.
                         g.DrawImage(PicTeki2_0_11_Val02.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V36_Val0_0_1_x(i, j) - 10), CInt(ch_Teki1_1_V36_Val0_0_1_y(i, j) - 18)), _
                                                                     New Size(20, 36)), New Rectangle(0, 0, 20, 36), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        MyMatrix.Dispose()
                         '角度指定で回転描画///////////
 
                     End If
@@ -72,6 +74,8 @@ Partial Public Class Form1
 
                         g.DrawImage(PicTeki1_0_11_Val02.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V36_Val0_0_1_x(i, j) - 15), CInt(ch_Teki1_1_V36_Val0_0_1_y(i, j) - 15)), _
                                                                     New Size(30, 30)), New Rectangle(0, 0, 30, 30), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        MyMatrix.Dispose()
                         '角度指定で回転描画///////////
 
                     End If
@@ -93,6 +97,8 @@ Partial Public Class Form1
 
                         g.DrawImage(PicTeki2_0_12_Val02.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V36_Val0_0_1_x(i, j) - 15), CInt(ch_Teki1_1_V36_Val0_0_1_y(i, j) - 21)), _
                                                                     New Size(30, 42)), New Rectangle(0, 0, 30, 42), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        MyMatrix.Dispose()
                         '角度指定で回転描画///////////
 
                     End If
@@ -116,6 +122,8 @@ Partial Public Class Form1
 
                         g.DrawImage(PicTeki1_0_10_Val02.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V36_Val0_0_1_x(i, j) - 18), CInt(ch_Teki1_1_V36_Val0_0_1_y(i, j) - 16)), _
                                                                     New Size(36, 32)), New Rectangle(0, 0, 36, 32), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        MyMatrix.Dispose()
                         '角度指定で回転描画///////////
 
                     End If
@@ -135,6 +143,8 @@ Partial Public Class Form1
 
                         g.DrawImage(PicTeki2_0_13_Val02.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V36_Val0_0_1_x(i, j) - 15), CInt(ch_Teki1_1_V36_Val0_0_1_y(i, j) - 18)), _
                                                                     New Size(30, 36)), New Rectangle(0, 0, 30, 36), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        MyMatrix.Dispose()
                         '角度指定で回転描画///////////
 
                     End If
@@ -158,6 +168,8 @@ Partial Public Class Form1
 
                         g.DrawImage(PicTeki1_0_8_Val02.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V36_Val0_0_1_x(i, j) - 13), CInt(ch_Teki1_1_V36_Val0_0_1_y(i, j) - 16)), _
                                                                     New Size(26, 32)), New Rectangle(0, 0, 26, 32), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        MyMatrix.Dispose()
                         '角度指定で回転描画///////////
 
                     End If
@@ -177,6 +189,8 @@ Partial Public Class Form1
 
                         g.DrawImage(PicTeki2_0_14_Val02.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V36_Val0_0_1_x(i, j) - 11), CInt(ch_Teki1_1_V36_Val0_0_1_y(i, j) - 22)), _
                                                                     New Size(22, 44)), New Rectangle(0, 0, 22, 44), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        MyMatrix.Dispose()
                         '角度指定で回転描画///////////
 
                     End If
@@ -200,6 +214,8 @@ Partial Public Class Form1
 
                         g.DrawImage(PicTeki1_0_7_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V36_Val0_0_1_x(i, j) - 17), CInt(ch_Teki1_1_V36_Val0_0_1_y(i, j) - 19)), _
                                                                     New Size(34, 38)), New Rectangle(0, 0, 34, 38), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        MyMatrix.Dispose()
                         '角度指定で回転描画///////////
 
                     End If
@@ -219,6 +235,8 @@ Partial Public Class Form1
 
                         g.DrawImage(PicTeki2_0_15_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V36_Val0_0_1_x(i, j) - 18), CInt(ch_Teki1_1_V36_Val0_0_1_y(i, j) - 24)), _
                                                                     New Size(36, 48)), New Rectangle(0, 0, 36, 48), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        MyMatrix.Dispose()
                         '角度指定で回転描画///////////
 
                     End If
@@ -266,6 +284,8 @@ Partial Public Class Form1
                             g.DrawImage(PicSt6_Sfs6_2_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V36_Val0_0_1_x(i, j) - 11), CInt(ch_Teki1_1_V36_Val0_0_1_y(i, j) - 23)), _
                                                                         New Size(22, 46)), New Rectangle(0, 0, 22, 46), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        MyMatrix.Dispose()
                         '角度指定で回転描画///////////
 
                     End If
@@ -286,6 +306,8 @@ Partial Public Class Form1
 
                         g.DrawImage(PicSt6_Sfs7_2o_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V36_Val0_0_1_x(i, j) - 9), CInt(ch_Teki1_1_V36_Val0_0_1_y(i, j) - 21)), _
                                                                     New Size(18, 42)), New Rectangle(0, 0, 18, 42), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        MyMatrix.Dispose()
                         '角度指定で回転描画///////////
 
                     End If
@@ -305,6 +327,8 @@ Partial Public Class Form1
 
                         g.DrawImage(PicSt6_Sfs7_0_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V36_Val0_0_1_x(i, j) - 9), CInt(ch_Teki1_1_V36_Val0_0_1_y(i, j) - 23)), _
                                                                     New Size(18, 46)), New Rectangle(0, 0, 18, 46), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        MyMatrix.Dispose()
                         '角度指定で回転描画///////////
 
                     End If
@@ -355,6 +379,8 @@ Partial Public Class Form1
                             g.DrawImage(PicSt7_Sfs4_0_Val03.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V36_Val0_0_1_x(i, j) - 6), CInt(ch_Teki1_1_V36_Val0_0_1_y(i, j) - 22)), _
                                                                         New Size(12, 44)), New Rectangle(0, 0, 12, 44), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        MyMatrix.Dispose()
                         '角度指定で回転描画///////////
 
                     End If
@@ -382,6 +408,8 @@ Partial Public Class Form1
                             g.DrawImage(PicSt7_Sfs7_0_Val02.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V36_Val0_0_1_x(i, j) - 10), CInt(ch_Teki1_1_V36_Val0_0_1_y(i, j) - 30)), _
                                                                         New Size(20, 60)), New Rectangle(0, 0, 20, 60), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        MyMatrix.Dispose()
                         '角度指定で回転描画///////////
 
                     End If
