@@ -233,6 +233,8 @@ Partial Public Class Form1
                         ' The 42×40 source image is centred on the shot at (x - 21, y - 20), so
                         ' rotating about (x, y) spins it in place.
                         Gra.DrawImage(PicSt7_Fbs0_7_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Setuno_L_V3_Val0_0_0_x(i, k) - 21), CInt(ch_Teki1_1_Setuno_L_V3_Val0_0_0_y(i, k) - 20)), New System.Drawing.Size(42, 40)), New Rectangle(New Point(0, 0), New System.Drawing.Size(42, 40)), GraphicsUnit.Pixel)
+                        Gra.Dispose()
+                        Mat.Dispose()
 
                     End If
                 Next
@@ -439,6 +441,8 @@ Partial Public Class Form1
                         Gra = Graphics.FromImage(CanvasWork)
                         Gra.Transform = Mat
                         Gra.DrawImage(PicSt7_Fbs0_7_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Setuno_R_V3_Val0_0_0_x(i, k) - 21), CInt(ch_Teki1_1_Setuno_R_V3_Val0_0_0_y(i, k) - 20)), New System.Drawing.Size(42, 40)), New Rectangle(New Point(0, 0), New System.Drawing.Size(42, 40)), GraphicsUnit.Pixel)
+                        Gra.Dispose()
+                        Mat.Dispose()
 
                     End If
                 Next
