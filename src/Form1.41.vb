@@ -24,6 +24,8 @@ Partial Public Class Form1
 						' The 26 x 32 destination is offset by half its size so it is centred on
 						' (x, y).
 						g.DrawImage(PicSt6_Hou0_1_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Hou_C_V1_Val0_0_0_x(kaz0, kaz1) - 13), CInt(ch_Teki1_1_Hou_C_V1_Val0_0_0_y(kaz0, kaz1) - 16)), New Size(26, 32)), New Rectangle(New Point(0, 0), New Size(26, 32)), GraphicsUnit.Pixel)
+						g.Dispose()
+						myPEx.Dispose()
 					End If
 				Next
 			Next
@@ -39,6 +41,8 @@ Partial Public Class Form1
 						' Same as stage 6, but with a 36 x 48 sprite offset by half its size to
 						' centre it.
 						g.DrawImage(PicSt7_Sfs0_1_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Hou_C_V1_Val0_0_0_x(kaz0, kaz1) - 18), CInt(ch_Teki1_1_Hou_C_V1_Val0_0_0_y(kaz0, kaz1) - 24)), New Size(36, 48)), New Rectangle(New Point(0, 0), New Size(36, 48)), GraphicsUnit.Pixel)
+						g.Dispose()
+						myPEx.Dispose()
 					End If
 				Next
 			Next
@@ -178,6 +182,8 @@ Partial Public Class Form1
 						Dim g As Graphics = Graphics.FromImage(CanvasWork)
 						g.Transform = myPEx
 						g.DrawImage(PicSt6_Hou0_1_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Hou_C_V1_Val1_0_0_x(kaz0, kaz1) - 13), CInt(ch_Teki1_1_Hou_C_V1_Val1_0_0_y(kaz0, kaz1) - 16)), New Size(26, 32)), New Rectangle(New Point(0, 0), New Size(26, 32)), GraphicsUnit.Pixel)
+						g.Dispose()
+						myPEx.Dispose()
 					End If
 				Next
 			Next
