@@ -124,6 +124,8 @@ Partial Public Class Form1
                                                  CInt(ch_Teki1_1_Hou_R_V1_Val0_0_0_y(i, j) - 27)), New System.Drawing.Size(54, 54)),
                                                  New Rectangle(New Point(0, 0), New Size(54, 54)), GraphicsUnit.Pixel)
                         End If
+                        gh.Dispose()
+                        m.Dispose()
 
 
                     End If
@@ -176,6 +178,8 @@ Partial Public Class Form1
                                                  CInt(ch_Teki1_1_Hou_R_V1_Val0_0_0_y(i, j) - 26)), New System.Drawing.Size(36, 52)),
                                                  New Rectangle(New Point(0, 0), New Size(36, 52)), GraphicsUnit.Pixel)
                         End If
+                        gh.Dispose()
+                        m.Dispose()
 
 
                     End If
@@ -203,6 +207,8 @@ Partial Public Class Form1
                            New Rectangle(New Point(CInt(ch_Teki1_1_Hou_R_V1_Val0_0_0_x(i, j) - 32),
                                                    CInt(ch_Teki1_1_Hou_R_V1_Val0_0_0_y(i, j) - 29)), New System.Drawing.Size(64, 58)),
                                                New Rectangle(New Point(0, 0), New Size(64, 58)), GraphicsUnit.Pixel)
+                        gh.Dispose()
+                        m.Dispose()
 
 
                     End If
@@ -423,6 +429,8 @@ Partial Public Class Form1
                                                  CInt(ch_Teki1_1_Hou_R_V1_Val1_0_0_y(i, j) - 35)), New System.Drawing.Size(90, 70)),
                                                  New Rectangle(New Point(0, 0), New Size(90, 70)), GraphicsUnit.Pixel)
                         End If
+                        gh.Dispose()
+                        m.Dispose()
 
 
                     End If
