@@ -45,6 +45,8 @@ Partial Public Class Form1
                         ' the rotation pivot. The source rectangle is the same size, so the
                         ' top-left 18 x 40 pixels of the image are drawn 1:1 without scaling.
                         gs.DrawImage(PicTeki2_0_11_Val00.Image, New Rectangle(New Point(ch_Teki1_1_V18_108_En_C_Val0_0_0_x(c, a) - 9, ch_Teki1_1_V18_108_En_C_Val0_0_0_y(c, a) - 20), New Size(18, 40)), New Rectangle(New Point(0, 0), New Size(18, 40)), GraphicsUnit.Pixel)
+                        gs.Dispose()
+                        mx.Dispose()
 
                     End If
                 Next
@@ -69,6 +71,8 @@ Partial Public Class Form1
                         gs.Transform = mx
 
                         gs.DrawImage(PicTeki1_0_11_Val01.Image, New Rectangle(New Point(ch_Teki1_1_V18_108_En_C_Val0_0_0_x(c, a) - 14, ch_Teki1_1_V18_108_En_C_Val0_0_0_y(c, a) - 19), New Size(28, 38)), New Rectangle(New Point(0, 0), New Size(28, 38)), GraphicsUnit.Pixel)
+                        gs.Dispose()
+                        mx.Dispose()
 
                     End If
                 Next
@@ -90,6 +94,8 @@ Partial Public Class Form1
                         gs.Transform = mx
 
                         gs.DrawImage(PicTeki2_0_12_Val00.Image, New Rectangle(New Point(ch_Teki1_1_V18_108_En_C_Val0_0_0_x(c, a) - 11, ch_Teki1_1_V18_108_En_C_Val0_0_0_y(c, a) - 18), New Size(22, 36)), New Rectangle(New Point(0, 0), New Size(22, 36)), GraphicsUnit.Pixel)
+                        gs.Dispose()
+                        mx.Dispose()
 
                     End If
                 Next
@@ -112,6 +118,8 @@ Partial Public Class Form1
                         gs.Transform = mx
 
                         gs.DrawImage(PicTeki1_0_10_Val00.Image, New Rectangle(New Point(ch_Teki1_1_V18_108_En_C_Val0_0_0_x(c, a) - 12, ch_Teki1_1_V18_108_En_C_Val0_0_0_y(c, a) - 20), New Size(24, 40)), New Rectangle(New Point(0, 0), New Size(24, 40)), GraphicsUnit.Pixel)
+                        gs.Dispose()
+                        mx.Dispose()
 
                     End If
                 Next
@@ -131,6 +139,8 @@ Partial Public Class Form1
                         gs.Transform = mx
 
                         gs.DrawImage(PicTeki2_0_13_Val01.Image, New Rectangle(New Point(ch_Teki1_1_V18_108_En_C_Val0_0_0_x(c, a) - 12, ch_Teki1_1_V18_108_En_C_Val0_0_0_y(c, a) - 23), New Size(24, 46)), New Rectangle(New Point(0, 0), New Size(24, 46)), GraphicsUnit.Pixel)
+                        gs.Dispose()
+                        mx.Dispose()
 
                     End If
                 Next
@@ -153,7 +163,9 @@ Partial Public Class Form1
                         gs = Graphics.FromImage(CanvasWork)
                         gs.Transform = mx
 
-                        gs.DrawImage(PicTeki1_0_8_Val00.Image, New Rectangle(New Point(ch_Teki1_1_V18_108_En_C_Val0_0_0_x(c, a) - 24, ch_Teki1_1_V18_108_En_C_Val0_0_0_y(c, a) - 21), New Size(28, 42)), New Rectangle(New Point(0, 0), New Size(28, 42)), GraphicsUnit.Pixel)
+                        gs.DrawImage(PicTeki1_0_8_Val00.Image, New Rectangle(New Point(ch_Teki1_1_V18_108_En_C_Val0_0_0_x(c, a) - 14, ch_Teki1_1_V18_108_En_C_Val0_0_0_y(c, a) - 21), New Size(28, 42)), New Rectangle(New Point(0, 0), New Size(28, 42)), GraphicsUnit.Pixel)
+                        gs.Dispose()
+                        mx.Dispose()
 
                     End If
                 Next
@@ -173,6 +185,8 @@ Partial Public Class Form1
                         gs.Transform = mx
 
                         gs.DrawImage(PicTeki2_0_14_Val01.Image, New Rectangle(New Point(ch_Teki1_1_V18_108_En_C_Val0_0_0_x(c, a) - 10, ch_Teki1_1_V18_108_En_C_Val0_0_0_y(c, a) - 23), New Size(20, 46)), New Rectangle(New Point(0, 0), New Size(20, 46)), GraphicsUnit.Pixel)
+                        gs.Dispose()
+                        mx.Dispose()
 
                     End If
                 Next
@@ -195,6 +209,8 @@ Partial Public Class Form1
                         gs.Transform = mx
 
                         gs.DrawImage(PicTeki1_0_7_Val00.Image, New Rectangle(New Point(ch_Teki1_1_V18_108_En_C_Val0_0_0_x(c, a) - 13, ch_Teki1_1_V18_108_En_C_Val0_0_0_y(c, a) - 22), New Size(26, 44)), New Rectangle(New Point(0, 0), New Size(26, 44)), GraphicsUnit.Pixel)
+                        gs.Dispose()
+                        mx.Dispose()
 
                     End If
                 Next
@@ -214,6 +230,8 @@ Partial Public Class Form1
                         gs.Transform = mx
 
                         gs.DrawImage(PicTeki2_0_15_Val00.Image, New Rectangle(New Point(ch_Teki1_1_V18_108_En_C_Val0_0_0_x(c, a) - 12, ch_Teki1_1_V18_108_En_C_Val0_0_0_y(c, a) - 23), New Size(24, 46)), New Rectangle(New Point(0, 0), New Size(24, 46)), GraphicsUnit.Pixel)
+                        gs.Dispose()
+                        mx.Dispose()
 
                     End If
                 Next
@@ -247,6 +265,8 @@ Partial Public Class Form1
                             gs.DrawImage(PicSt6_Sfs0_0_Val00.Image, New Rectangle(New Point(ch_Teki1_1_V18_108_En_C_Val0_0_0_x(c, a) - 8, ch_Teki1_1_V18_108_En_C_Val0_0_0_y(c, a) - 23), New Size(16, 46)), New Rectangle(New Point(0, 0), New Size(16, 46)), GraphicsUnit.Pixel)
 
                         End If
+                        gs.Dispose()
+                        mx.Dispose()
 
                     End If
                 Next
@@ -282,6 +302,8 @@ Partial Public Class Form1
                             gs.DrawImage(PicSt6_Sfs0_0_Val00.Image, New Rectangle(New Point(ch_Teki1_1_V18_108_En_C_Val0_0_0_x(c, a) - 8, ch_Teki1_1_V18_108_En_C_Val0_0_0_y(c, a) - 23), New Size(16, 46)), New Rectangle(New Point(0, 0), New Size(16, 46)), GraphicsUnit.Pixel)
 
                         End If
+                        gs.Dispose()
+                        mx.Dispose()
 
                     End If
                 Next
@@ -300,6 +322,8 @@ Partial Public Class Form1
                         gs = Graphics.FromImage(CanvasWork)
                         gs.Transform = mx
                         gs.DrawImage(PicSt6_Sfs7_2o_Val00.Image, New Rectangle(New Point(ch_Teki1_1_V18_108_En_C_Val0_0_0_x(c, a) - 8, ch_Teki1_1_V18_108_En_C_Val0_0_0_y(c, a) - 21), New Size(16, 42)), New Rectangle(New Point(0, 0), New Size(16, 42)), GraphicsUnit.Pixel)
+                        gs.Dispose()
+                        mx.Dispose()
 
                     End If
                 Next
@@ -320,6 +344,8 @@ Partial Public Class Form1
 
                         ' Same image, size and offsets as group 54 in stage 5.
                         gs.DrawImage(PicTeki2_0_15_Val00.Image, New Rectangle(New Point(ch_Teki1_1_V18_108_En_C_Val0_0_0_x(c, a) - 12, ch_Teki1_1_V18_108_En_C_Val0_0_0_y(c, a) - 23), New Size(24, 46)), New Rectangle(New Point(0, 0), New Size(24, 46)), GraphicsUnit.Pixel)
+                        gs.Dispose()
+                        mx.Dispose()
 
                     End If
                 Next
@@ -395,6 +421,8 @@ Partial Public Class Form1
                             gs.DrawImage(PicSt7_Sfs7_0_Val01.Image, New Rectangle(New Point(ch_Teki1_1_V18_108_En_C_Val0_0_0_x(c, a) - 7, ch_Teki1_1_V18_108_En_C_Val0_0_0_y(c, a) - 22), New Size(14, 44)), New Rectangle(New Point(0, 0), New Size(14, 44)), GraphicsUnit.Pixel)
 
                         End If
+                        gs.Dispose()
+                        mx.Dispose()
 
 
                     End If
