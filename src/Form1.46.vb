@@ -431,6 +431,8 @@ Partial Public Class Form1
             New Rectangle(New Point(0, 0), New Size(16, 42)),
             GraphicsUnit.Pixel)
                         End If
+                        gh.Dispose()
+                        Mt1.Dispose()
                     End If
                 Next j
             Next i
@@ -503,6 +505,8 @@ Partial Public Class Form1
             GraphicsUnit.Pixel)
                         End If
 
+                        gh.Dispose()
+                        Mt1.Dispose()
                     End If
                 Next j
             Next i
@@ -534,6 +538,8 @@ Partial Public Class Form1
         New Rectangle(New Point(0, 0), New Size(14, 40)),
         GraphicsUnit.Pixel)
 
+                        gh.Dispose()
+                        Mt1.Dispose()
                     End If
                 Next j
             Next i
