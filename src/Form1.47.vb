@@ -225,6 +225,8 @@ Partial Public Class Form1
                                                 CType(ch_Teki1_1_V18_108_En_R_Val0_0_0_y(i, i1) - 21, Int32)), New System.Drawing.Size(16, 42)), _
                                                 New Rectangle(New Point(0, 0), New System.Drawing.Size(16, 42)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        df.Dispose()
 
                     End If
                 Next
@@ -266,6 +268,8 @@ Partial Public Class Form1
                                                 CType(ch_Teki1_1_V18_108_En_R_Val0_0_0_y(i, i1) - 23, Int32)), New System.Drawing.Size(14, 46)), _
                                                 New Rectangle(New Point(0, 0), New System.Drawing.Size(14, 46)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        df.Dispose()
 
                     End If
                 Next
@@ -286,6 +290,8 @@ Partial Public Class Form1
                                             New Rectangle(New Point(CType(ch_Teki1_1_V18_108_En_R_Val0_0_0_x(i, i1) - 7, Int32), _
                                             CType(ch_Teki1_1_V18_108_En_R_Val0_0_0_y(i, i1) - 20, Int32)), New System.Drawing.Size(14, 40)), _
                                             New Rectangle(New Point(0, 0), New System.Drawing.Size(14, 40)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        df.Dispose()
 
                     End If
                 Next
