@@ -65,6 +65,8 @@ Private Sub DrawTeki1_1_BW_V2_Val0_0_0(ByVal CanvasWork As Bitmap)
                                                              ch_Teki1_1_BW_V2_Val0_0_0_y(ie0, ie1) - 1 * 24), New Size(1 * 14, 1 * 48)), _
                                      New Rectangle(New Point(0, 0), New Size(1 * 14, 1 * 48)), GraphicsUnit.Pixel)
                     End If
+                    g2.Dispose()
+                    img_mat.Dispose()
 
                 End If
 
@@ -105,6 +107,8 @@ Private Sub DrawTeki1_1_BW_V2_Val0_0_0(ByVal CanvasWork As Bitmap)
                                                              ch_Teki1_1_BW_V2_Val0_0_0_y(ie0, ie1) - 1 * 22), New Size(1 * 16, 1 * 44)),
                                                 New Rectangle(New Point(0, 0), New Size(1 * 16, 1 * 44)), GraphicsUnit.Pixel)
                     End If
+                    g2.Dispose()
+                    img_mat.Dispose()
                 End If
 
             Next ie1
@@ -140,6 +144,8 @@ Private Sub DrawTeki1_1_BW_V2_Val0_0_0(ByVal CanvasWork As Bitmap)
                                                              ch_Teki1_1_BW_V2_Val0_0_0_y(ie0, ie1) - 1 * 24), New Size(1 * 18, 1 * 48)),
                                              New Rectangle(New Point(0, 0), New Size(1 * 18, 1 * 48)), GraphicsUnit.Pixel)
                     End If
+                    g2.Dispose()
+                    img_mat.Dispose()
                 End If
 
             Next ie1
