@@ -76,19 +76,25 @@ Partial Public Class Form1
                     myPoint11 = New Point(WG + ch_StaffRoll1_1_Px + Rnd.Next(10) - Rnd.Next(10), ch_StaffRoll1_1_Py + 1100 + Rnd.Next(10) - Rnd.Next(10))
                     myPoint12 = New Point(WG + ch_StaffRoll1_1_Px + Rnd.Next(10) - Rnd.Next(10), ch_StaffRoll1_1_Py + 1200 + Rnd.Next(10) - Rnd.Next(10))
 
-                    Call Graphics.FromImage(CanvasWork).DrawString("STAFF ROLL", Font9, myBrush1, myPoint0)
-                    Call Graphics.FromImage(CanvasWork).DrawString("Programing   H. Sorano", Font9, myBrush1, myPoint1)
-                    Call Graphics.FromImage(CanvasWork).DrawString("CG   Hiro Sorano", Font9, myBrush1, myPoint2)
-                    Call Graphics.FromImage(CanvasWork).DrawString("BGM  Hiroa Silent", Font9, myBrush1, myPoint3)
-                    Call Graphics.FromImage(CanvasWork).DrawString("Produce  Hironn Beam", Font9, myBrush1, myPoint4)
-                    Call Graphics.FromImage(CanvasWork).DrawString("Text  Hirsho", Font9, myBrush1, myPoint5)
-                    Call Graphics.FromImage(CanvasWork).DrawString("Test Play   Layer Ray", Font9, myBrush1, myPoint6)
-                    Call Graphics.FromImage(CanvasWork).DrawString("Hp  SKYFINCH GAME WORLD", Font9, myBrush1, myPoint7)
-                    Call Graphics.FromImage(CanvasWork).DrawString("Hp  SKYFINCH STG COM", Font9, myBrush1, myPoint8)
-                    Call Graphics.FromImage(CanvasWork).DrawString("Hp  ONLINE LAYER RAY RHYTHM", Font9, myBrush1, myPoint9)
-                    Call Graphics.FromImage(CanvasWork).DrawString("Blog  SKYFINCH BLOG", Font9, myBrush1, myPoint10)
-                    Call Graphics.FromImage(CanvasWork).DrawString("Ci-en  SKYFINCH", Font9, myBrush1, myPoint11)
-                    Call Graphics.FromImage(CanvasWork).DrawString("(c)2026  SKYFINCH", Font9, myBrush1, myPoint12)
+                    Using g As Graphics = Graphics.FromImage(CanvasWork)
+                        Call g.DrawString("STAFF ROLL", Font9, myBrush1, myPoint0)
+                        Call g.DrawString("Programing   H. Sorano", Font9, myBrush1, myPoint1)
+                        Call g.DrawString("CG   Hiro Sorano", Font9, myBrush1, myPoint2)
+                        Call g.DrawString("BGM  Hiroa Silent", Font9, myBrush1, myPoint3)
+                        Call g.DrawString("Produce  Hironn Beam", Font9, myBrush1, myPoint4)
+                        Call g.DrawString("Text  Hirsho", Font9, myBrush1, myPoint5)
+                        Call g.DrawString("Test Play   Layer Ray", Font9, myBrush1, myPoint6)
+                        Call g.DrawString("Hp  SKYFINCH GAME WORLD", Font9, myBrush1, myPoint7)
+                        Call g.DrawString("Hp  SKYFINCH STG COM", Font9, myBrush1, myPoint8)
+                        Call g.DrawString("Hp  ONLINE LAYER RAY RHYTHM", Font9, myBrush1, myPoint9)
+                        Call g.DrawString("Blog  SKYFINCH BLOG", Font9, myBrush1, myPoint10)
+                        Call g.DrawString("Ci-en  SKYFINCH", Font9, myBrush1, myPoint11)
+                        Call g.DrawString("(c)2026  SKYFINCH", Font9, myBrush1, myPoint12)
+                    End Using
+
+                    Font9.Dispose()
+                    Font10.Dispose()
+                    myBrush1.Dispose()
 
                     ' Each decoration sits 165 pixels left of and 36 pixels above its line's base
                     ' point. It draws fresh random numbers, so it shakes separately from its text.
