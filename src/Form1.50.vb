@@ -392,6 +392,8 @@ Partial Public Class Form1
                             New Rectangle(New Point(CInt(ch_Teki1_1_BW_V2_Val2_0_0_x(i, j) - 8), CInt(ch_Teki1_1_BW_V2_Val2_0_0_y(i, j) - 23)), New Size(16, 46)), _
                             New Rectangle(New Point(0, 0), New Size(16, 46)), GraphicsUnit.Pixel)
                         End If
+                        g2.Dispose()
+                        m.Dispose()
                     End If
                 Next
             Next
