@@ -370,9 +370,9 @@ Partial Public Class Form1
 			i_Buki0 = 19
 			Dim Num233 As Integer
 			For Num233 = i_Buki0 To 21
-				' Slots 19 to 21 have no horizontal test. They fire BW_V2_Val0 at any Px in either
-				' screen mode, while slots 22 to 24 and the mode blocks require the Px range.
-				If (m_GameTime >= 500) And (m_GameTime <= 5200) And (ch_Teki1_1_Py(Num233) >= 120) And (ch_Teki1_1_Py(Num233) <= B480 + 100) Then
+				' Slots 19 to 21 use the same Px range as slots 22 to 24. They fire BW_V2_Val0
+				' only inside that range in either screen mode, as slots 22 to 24 do.
+				If (m_GameTime >= 500) And (m_GameTime <= 5200) And (ch_Teki1_1_Px(Num233) >= 10 + WG) And (ch_Teki1_1_Px(Num233) <= B270 - 10 + WG) And (ch_Teki1_1_Py(Num233) >= 120) And (ch_Teki1_1_Py(Num233) <= B480 + 100) Then
 					
 					SetTeki1_1_BW_V2_Val0_0_0(Num233)
 					
