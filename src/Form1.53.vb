@@ -563,43 +563,45 @@ Partial Public Class Form1
     ''' Img07 then holds for 20 ticks (21 to 180). Ticks 181 to 200 shrink Img07 away.
     ''' </summary>
     Private Sub PtnDrawPlayText1_1_1(ByVal CanvasWork As Bitmap, ByVal Img00 As Image, ByVal Img01 As Image, ByVal Img02 As Image, ByVal Img03 As Image, ByVal Img04 As Image, ByVal Img05 As Image, ByVal Img06 As Image, ByVal Img07 As Image)
+        Dim g = System.Drawing.Graphics.FromImage(CanvasWork)
         If m_GameTime >= (0 + 1) And m_GameTime <= (19 + 1) Then
             ' The image grows 32 by 36 per tick around x = WG + 320, y = 360. Tick 1 has zero
             ' size. At tick 20 the box is 608 by 684 at (WG + 16, 18).
-            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Img00, WG + 320 - 16 * (m_GameTime - 1), 360 - 18 * (m_GameTime - 1), 32 * (m_GameTime - 1), 36 * (m_GameTime - 1))
+            g.DrawImage(Img00, WG + 320 - 16 * (m_GameTime - 1), 360 - 18 * (m_GameTime - 1), 32 * (m_GameTime - 1), 36 * (m_GameTime - 1))
         End If
         ' Hold windows are 21-40 Img00, 41-60 Img01, and so on to 161-180 Img07, with no gap or
         ' overlap between them.
         If m_GameTime >= (0 + 20 + 1) And m_GameTime <= (19 + 20 + 1) Then
-            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Img00, WG + 0, 0, B270, B480)
+            g.DrawImage(Img00, WG + 0, 0, B270, B480)
         End If
         If m_GameTime >= (0 + 40 + 1) And m_GameTime <= (19 + 40 + 1) Then
-            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Img01, WG + 0, 0, B270, B480)
+            g.DrawImage(Img01, WG + 0, 0, B270, B480)
         End If
         If m_GameTime >= (0 + 60 + 1) And m_GameTime <= (19 + 60 + 1) Then
-            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Img02, WG + 0, 0, B270, B480)
+            g.DrawImage(Img02, WG + 0, 0, B270, B480)
         End If
         If m_GameTime >= (0 + 80 + 1) And m_GameTime <= (19 + 80 + 1) Then
-            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Img03, WG + 0, 0, B270, B480)
+            g.DrawImage(Img03, WG + 0, 0, B270, B480)
         End If
         If m_GameTime >= (0 + 100 + 1) And m_GameTime <= (19 + 100 + 1) Then
-            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Img04, WG + 0, 0, B270, B480)
+            g.DrawImage(Img04, WG + 0, 0, B270, B480)
         End If
         If m_GameTime >= (0 + 120 + 1) And m_GameTime <= (19 + 120 + 1) Then
-            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Img05, WG + 0, 0, B270, B480)
+            g.DrawImage(Img05, WG + 0, 0, B270, B480)
         End If
         If m_GameTime >= (0 + 140 + 1) And m_GameTime <= (19 + 140 + 1) Then
-            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Img06, WG + 0, 0, B270, B480)
+            g.DrawImage(Img06, WG + 0, 0, B270, B480)
         End If
         If m_GameTime >= (0 + 160 + 1) And m_GameTime <= (19 + 160 + 1) Then
-            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Img07, WG + 0, 0, B270, B480)
+            g.DrawImage(Img07, WG + 0, 0, B270, B480)
         End If
 
         ' Each tick moves each side in by 32 horizontally and 18 vertically. For example, at tick
         ' 190 (step 9) the box starts at (WG + 288, 162) and is B270 - 576 by B480 - 324.
         If m_GameTime >= (180 + 1) And m_GameTime <= (180 + 19 + 1) Then
-            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Img07, WG + 32 * (m_GameTime - 180 - 1), 18 * (m_GameTime - 180 - 1), B270 - 64 * (m_GameTime - 180 - 1), B480 - 36 * (m_GameTime - 180 - 1))
+            g.DrawImage(Img07, WG + 32 * (m_GameTime - 180 - 1), 18 * (m_GameTime - 180 - 1), B270 - 64 * (m_GameTime - 180 - 1), B480 - 36 * (m_GameTime - 180 - 1))
         End If
+        g.Dispose()
     End Sub
 
     ''' <summary>
@@ -608,7 +610,9 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub DisplayPlayText1_1_1(ByVal CanvasWork As Bitmap)
         If m_GameTime >= (0 + 1) And m_GameTime <= (180 + 19 + 1) Then
-            System.Drawing.Graphics.FromImage(CanvasWork).FillRectangle(Brushes.Black, 0, 0, B1280, B480)
+            Using g = System.Drawing.Graphics.FromImage(CanvasWork)
+                g.FillRectangle(Brushes.Black, 0, 0, B1280, B480)
+            End Using
             If m_Back_No = 0 Then
                 PtnDrawPlayText1_1_1(CanvasWork, PicPlayText00.Image, PicPlayText01.Image, PicPlayText02.Image, PicPlayText03.Image, PicPlayText04.Image, PicPlayText05.Image, PicPlayText06.Image, PicPlayText07.Image)
             End If
@@ -620,10 +624,14 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub DisplayStart_Text00(ByVal CanvasWork As Bitmap)
         If m_GameTime >= (-999) And m_GameTime <= (-999 + 99) Then
-            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicStartText00.Image, WG + 0, 0, B270, B480)
+            Using g = System.Drawing.Graphics.FromImage(CanvasWork)
+                g.DrawImage(PicStartText00.Image, WG + 0, 0, B270, B480)
+            End Using
         End If
         If m_GameTime >= (-999 + 100) And m_GameTime <= (-999 + 199) Then
-            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicStartText01.Image, WG + 0, 0, B270, B480)
+            Using g = System.Drawing.Graphics.FromImage(CanvasWork)
+                g.DrawImage(PicStartText01.Image, WG + 0, 0, B270, B480)
+            End Using
         End If
         ' The counter is reset to 0 on the last caption tick, so code that runs later in the same
         ' tick sees 0. If the counter never equals -800 exactly, the reset never happens.
@@ -638,7 +646,9 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub DisplayTitle1_2(ByVal CanvasWork As Bitmap, ByVal Img00 As Image)
         If m_GameTime >= -((9 + 1) * 120) And m_GameTime <= -((9 + 1) * 120 - (9 + 1) * 20) Then
-            System.Drawing.Graphics.FromImage(CanvasWork).FillRectangle(Brushes.Black, 0, 0, B1280, B480)
+            Using g = System.Drawing.Graphics.FromImage(CanvasWork)
+                g.FillRectangle(Brushes.Black, 0, 0, B1280, B480)
+            End Using
         End If
         ' Spin phase: elapsed t = m_GameTime + 1200 runs from 0 to 36.
         If m_GameTime >= -((9 + 1) * 120) And m_GameTime <= -((9 + 1) * 120 - (9 + 1) * 4 + 4) Then
@@ -653,11 +663,15 @@ Partial Public Class Form1
             ' The draw box shrinks from (0, -360, B1280, 2*B480) as t grows. At t = 36: x =
             ' CInt(318.6) = 319, y = 0, width = CInt(B1280 - 637.2), height = 2*B480 - 720.
             org_g.DrawImage(Img00, CInt(0 + 8.85 * (m_GameTime + ((9 + 1) * 120))), CInt(-360 + 10 * (m_GameTime + ((9 + 1) * 120))), CInt(B1280 - 17.7 * (m_GameTime + ((9 + 1) * 120))), B480 * 2 - 20 * (m_GameTime + ((9 + 1) * 120)))
+            org_g.Dispose()
+            matrix0_1.Dispose()
         End If
         ' The still frame starts at -1163, one tick after the last spin tick (-1164), so the two
         ' phases neither overlap nor leave a gap.
         If m_GameTime >= -((9 + 1) * 120 - (9 + 1) * 4 + 4 - 1) And m_GameTime <= -((9 + 1) * 120 - (9 + 1) * 20) Then
-            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Img00, WG + 0, 0, B270, B480)
+            Using g = System.Drawing.Graphics.FromImage(CanvasWork)
+                g.DrawImage(Img00, WG + 0, 0, B270, B480)
+            End Using
         End If
     End Sub
     ''' <summary>
@@ -672,8 +686,10 @@ Partial Public Class Form1
             Else
                 ' The left band is x 0 to 320 and the right band is x 960 to 1280, both B480 tall.
                 ' These widths are fixed numbers and do not follow B1280 or WG.
-                System.Drawing.Graphics.FromImage(CanvasWork).FillRectangle(Brushes.Black, 0, 0, 0 + (320 - 0), B480)
-                System.Drawing.Graphics.FromImage(CanvasWork).FillRectangle(Brushes.Black, (960 - 320) + (320 - 0), 0, 1280 - 960, B480)
+                Dim g = System.Drawing.Graphics.FromImage(CanvasWork)
+                g.FillRectangle(Brushes.Black, 0, 0, 0 + (320 - 0), B480)
+                g.FillRectangle(Brushes.Black, (960 - 320) + (320 - 0), 0, 1280 - 960, B480)
+                g.Dispose()
             End If
         End If
         If m_Screen_No = 1 Then
