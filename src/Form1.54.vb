@@ -291,6 +291,8 @@ Partial Public Class Form1
             ' The size grows 6.6 by 2.2 per tick while the corner moves by half that, keeping the
             ' centre at (320+WG, 360). At k = 35 the text is 231 x 77 at x = 204.5+WG.
             My2dGraphics.DrawImage(ImageCg, CSng(320 + WG - 3.3 * (m_GameTime - (1 + Suu200))), CSng(360 - 1.1 * (m_GameTime - (1 + Suu200))), CSng(6.6 * (m_GameTime - (1 + Suu200))), CSng(2.2 * (m_GameTime - (1 + Suu200))))
+            My2dGraphics.Dispose()
+            rotationMatrix.Dispose()
 
         End If
 
@@ -298,7 +300,9 @@ Partial Public Class Form1
         ' point.
         If m_GameTime >= 37 + Suu200 And m_GameTime <= 163 + Suu200 Then
 
-            Graphics.FromImage(CanvasWork).DrawImage(ImageCg, 200 + WG, 320, 240, 80)
+            Using My2dGraphics As Graphics = Graphics.FromImage(CanvasWork)
+                My2dGraphics.DrawImage(ImageCg, 200 + WG, 320, 240, 80)
+            End Using
 
         End If
 
@@ -312,6 +316,8 @@ Partial Public Class Form1
             My2dGraphics.Transform = rotationMatrix
             ' The mirror of the spin-in. At k = 36 (tick 200+Suu200) the width is down to 2.4.
             My2dGraphics.DrawImage(ImageCg, CSng(200 + WG + 3.3 * (m_GameTime - (164 + Suu200))), CSng(320 + 1.1 * (m_GameTime - (164 + Suu200))), CSng(240 - 6.6 * (m_GameTime - (164 + Suu200))), CSng(80 - 2.2 * (m_GameTime - (164 + Suu200))))
+            My2dGraphics.Dispose()
+            rotationMatrix.Dispose()
 
         End If
 
@@ -334,12 +340,16 @@ Partial Public Class Form1
             My2dGraphics = Graphics.FromImage(CanvasWork)
             My2dGraphics.Transform = rotationMatrix
             My2dGraphics.DrawImage(ImageCg, CSng(320 + WG - 3.3 * (m_GameTime - (1 + Suu200))), CSng(360 - 1.1 * (m_GameTime - (1 + Suu200)) + SuuY), CSng(6.6 * (m_GameTime - (1 + Suu200))), CSng(2.2 * (m_GameTime - (1 + Suu200))))
+            My2dGraphics.Dispose()
+            rotationMatrix.Dispose()
 
         End If
 
         If m_GameTime >= 37 + Suu200 And m_GameTime <= 163 + Suu200 Then
 
-            Graphics.FromImage(CanvasWork).DrawImage(ImageCg, 200 + WG, 320 + SuuY, 240, 80)
+            Using My2dGraphics As Graphics = Graphics.FromImage(CanvasWork)
+                My2dGraphics.DrawImage(ImageCg, 200 + WG, 320 + SuuY, 240, 80)
+            End Using
 
         End If
 
@@ -352,6 +362,8 @@ Partial Public Class Form1
             My2dGraphics = Graphics.FromImage(CanvasWork)
             My2dGraphics.Transform = rotationMatrix
             My2dGraphics.DrawImage(ImageCg, CSng(200 + WG + 3.3 * (m_GameTime - (164 + Suu200))), CSng(320 + 1.1 * (m_GameTime - (164 + Suu200)) + SuuY), CSng(240 - 6.6 * (m_GameTime - (164 + Suu200))), CSng(80 - 2.2 * (m_GameTime - (164 + Suu200))))
+            My2dGraphics.Dispose()
+            rotationMatrix.Dispose()
 
         End If
 
@@ -861,7 +873,7 @@ Partial Public Class Form1
 
             Case Keys.Y
 
-                m_Laser_On = 0
+                m_Laser_On = 1
 
             Case Keys.U
 
