@@ -13,6 +13,9 @@ Partial Public Class Form1
             Dim g1 As Graphics
             g1 = Graphics.FromImage(CanvasWork)
             g1.DrawString("JIKI SUU : ▲ * " & Str(m_Jiki_Suu), fnt, brh, pp)
+            g1.Dispose()
+            brh.Dispose()
+            fnt.Dispose()
         End If
 
         If m_Jiki_No = 2 Then
@@ -22,6 +25,9 @@ Partial Public Class Form1
             Dim g1 As Graphics
             g1 = Graphics.FromImage(CanvasWork)
             g1.DrawString("JIKI SUU : ▲ * " & Str(m_Jiki_Suu), fnt, brh, pp)
+            g1.Dispose()
+            brh.Dispose()
+            fnt.Dispose()
         End If
 
         If m_Jiki_No = 3 Then
@@ -31,6 +37,9 @@ Partial Public Class Form1
             Dim g1 As Graphics
             g1 = Graphics.FromImage(CanvasWork)
             g1.DrawString("JIKI SUU : ▲ * " & Str(m_Jiki_Suu), fnt, brh, pp)
+            g1.Dispose()
+            brh.Dispose()
+            fnt.Dispose()
         End If
 
         If m_Jiki_No = 4 Then
@@ -40,6 +49,9 @@ Partial Public Class Form1
             Dim g1 As Graphics
             g1 = Graphics.FromImage(CanvasWork)
             g1.DrawString("JIKI SUU : ▲ * " & Str(m_Jiki_Suu), fnt, brh, pp)
+            g1.Dispose()
+            brh.Dispose()
+            fnt.Dispose()
         End If
     End Sub
 
@@ -63,111 +75,132 @@ Partial Public Class Form1
                         ' PicJikiSuu1234 therefore needs four 16×16 cells side by side, at least
                         ' 64 pixels wide.
                         G.DrawImage(PicJikiSuu1234.Image, New Rectangle(New Point(100 + S_WG, 41), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
+                        G.Dispose()
                     End If
                     If m_Jiki_Suu = 6 Then
                         Dim G As Graphics
                         G = Graphics.FromImage(CanvasWork)
                         G.DrawImage(PicJikiSuu1234.Image, New Rectangle(New Point(120 + S_WG, 41), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
+                        G.Dispose()
                     End If
                     If m_Jiki_Suu = 6 Then
                         Dim G As Graphics
                         G = Graphics.FromImage(CanvasWork)
                         G.DrawImage(PicJikiSuu1234.Image, New Rectangle(New Point(140 + S_WG, 41), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
+                        G.Dispose()
                     End If
                     If m_Jiki_Suu = 6 Then
                         Dim G As Graphics
                         G = Graphics.FromImage(CanvasWork)
                         G.DrawImage(PicJikiSuu1234.Image, New Rectangle(New Point(160 + S_WG, 41), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
+                        G.Dispose()
                     End If
                     If m_Jiki_Suu = 6 Then
                         Dim G As Graphics
                         G = Graphics.FromImage(CanvasWork)
                         G.DrawImage(PicJikiSuu1234.Image, New Rectangle(New Point(180 + S_WG, 41), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
+                        G.Dispose()
                     End If
                     If m_Jiki_Suu = 6 Then
                         Dim G As Graphics
                         G = Graphics.FromImage(CanvasWork)
                         G.DrawImage(PicJikiSuu1234.Image, New Rectangle(New Point(200 + S_WG, 41), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
+                        G.Dispose()
                     End If
 
                     If m_Jiki_Suu = 5 Then
                         Dim G As Graphics
                         G = Graphics.FromImage(CanvasWork)
                         G.DrawImage(PicJikiSuu1234.Image, New Rectangle(New Point(100 + S_WG, 41), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
+                        G.Dispose()
                     End If
                     If m_Jiki_Suu = 5 Then
                         Dim G As Graphics
                         G = Graphics.FromImage(CanvasWork)
                         G.DrawImage(PicJikiSuu1234.Image, New Rectangle(New Point(120 + S_WG, 41), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
+                        G.Dispose()
                     End If
                     If m_Jiki_Suu = 5 Then
                         Dim G As Graphics
                         G = Graphics.FromImage(CanvasWork)
                         G.DrawImage(PicJikiSuu1234.Image, New Rectangle(New Point(140 + S_WG, 41), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
+                        G.Dispose()
                     End If
                     If m_Jiki_Suu = 5 Then
                         Dim G As Graphics
                         G = Graphics.FromImage(CanvasWork)
                         G.DrawImage(PicJikiSuu1234.Image, New Rectangle(New Point(160 + S_WG, 41), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
+                        G.Dispose()
                     End If
                     If m_Jiki_Suu = 5 Then
                         Dim G As Graphics
                         G = Graphics.FromImage(CanvasWork)
                         G.DrawImage(PicJikiSuu1234.Image, New Rectangle(New Point(180 + S_WG, 41), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
+                        G.Dispose()
                     End If
 
                     If m_Jiki_Suu = 4 Then
                         Dim G As Graphics
                         G = Graphics.FromImage(CanvasWork)
                         G.DrawImage(PicJikiSuu1234.Image, New Rectangle(New Point(100 + S_WG, 41), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
+                        G.Dispose()
                     End If
                     If m_Jiki_Suu = 4 Then
                         Dim G As Graphics
                         G = Graphics.FromImage(CanvasWork)
                         G.DrawImage(PicJikiSuu1234.Image, New Rectangle(New Point(120 + S_WG, 41), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
+                        G.Dispose()
                     End If
                     If m_Jiki_Suu = 4 Then
                         Dim G As Graphics
                         G = Graphics.FromImage(CanvasWork)
                         G.DrawImage(PicJikiSuu1234.Image, New Rectangle(New Point(140 + S_WG, 41), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
+                        G.Dispose()
                     End If
                     If m_Jiki_Suu = 4 Then
                         Dim G As Graphics
                         G = Graphics.FromImage(CanvasWork)
                         G.DrawImage(PicJikiSuu1234.Image, New Rectangle(New Point(160 + S_WG, 41), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
+                        G.Dispose()
                     End If
 
                     If m_Jiki_Suu = 3 Then
                         Dim G As Graphics
                         G = Graphics.FromImage(CanvasWork)
                         G.DrawImage(PicJikiSuu1234.Image, New Rectangle(New Point(100 + S_WG, 41), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
+                        G.Dispose()
                     End If
                     If m_Jiki_Suu = 3 Then
                         Dim G As Graphics
                         G = Graphics.FromImage(CanvasWork)
                         G.DrawImage(PicJikiSuu1234.Image, New Rectangle(New Point(120 + S_WG, 41), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
+                        G.Dispose()
                     End If
                     If m_Jiki_Suu = 3 Then
                         Dim G As Graphics
                         G = Graphics.FromImage(CanvasWork)
                         G.DrawImage(PicJikiSuu1234.Image, New Rectangle(New Point(140 + S_WG, 41), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
+                        G.Dispose()
                     End If
 
                     If m_Jiki_Suu = 2 Then
                         Dim G As Graphics
                         G = Graphics.FromImage(CanvasWork)
                         G.DrawImage(PicJikiSuu1234.Image, New Rectangle(New Point(100 + S_WG, 41), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
+                        G.Dispose()
                     End If
                     If m_Jiki_Suu = 2 Then
                         Dim G As Graphics
                         G = Graphics.FromImage(CanvasWork)
                         G.DrawImage(PicJikiSuu1234.Image, New Rectangle(New Point(120 + S_WG, 41), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
+                        G.Dispose()
                     End If
 
                     If m_Jiki_Suu = 1 Then
                         Dim G As Graphics
                         G = Graphics.FromImage(CanvasWork)
                         G.DrawImage(PicJikiSuu1234.Image, New Rectangle(New Point(100 + S_WG, 41), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
+                        G.Dispose()
                     End If
 
 
@@ -183,6 +216,9 @@ Partial Public Class Form1
                         If m_Jiki_Suu >= 0 And m_Jiki_Suu <= 6 Then
                             g1.DrawString("JIKI SUU : ", fnt, brh, pp)
                         End If
+                        g1.Dispose()
+                        brh.Dispose()
+                        fnt.Dispose()
                     End If
 
                     If m_Jiki_No = 2 Then
@@ -194,6 +230,9 @@ Partial Public Class Form1
                         If m_Jiki_Suu >= 0 And m_Jiki_Suu <= 6 Then
                             g1.DrawString("JIKI SUU : ", fnt, brh, pp)
                         End If
+                        g1.Dispose()
+                        brh.Dispose()
+                        fnt.Dispose()
                     End If
 
                     If m_Jiki_No = 3 Then
@@ -205,6 +244,9 @@ Partial Public Class Form1
                         If m_Jiki_Suu >= 0 And m_Jiki_Suu <= 6 Then
                             g1.DrawString("JIKI SUU : ", fnt, brh, pp)
                         End If
+                        g1.Dispose()
+                        brh.Dispose()
+                        fnt.Dispose()
                     End If
 
                     If m_Jiki_No = 4 Then
@@ -216,6 +258,9 @@ Partial Public Class Form1
                         If m_Jiki_Suu >= 0 And m_Jiki_Suu <= 6 Then
                             g1.DrawString("JIKI SUU : ", fnt, brh, pp)
                         End If
+                        g1.Dispose()
+                        brh.Dispose()
+                        fnt.Dispose()
                     End If
                 End If
             End If
@@ -252,6 +297,11 @@ Partial Public Class Form1
                     Dim g2 As Graphics
                     g2 = Graphics.FromImage(CanvasWork)
                     g2.DrawString("1P HISCORE : " & Str(m_HiScore_p1), fnt, brh1, pp1)
+                    g2.Dispose()
+                    brh1.Dispose()
+                    g1.Dispose()
+                    brh.Dispose()
+                    fnt.Dispose()
                 End If
             End If
         End If
@@ -272,6 +322,8 @@ Partial Public Class Form1
         BackW1 = Graphics.FromImage(CanvasWork)
         BackW1.DrawImage(Img00, New Rectangle(New Point(WG + B270, 0), New Size(WG, B480)),
                             New Rectangle(New Point(WG + B270, 0), New Size(WG, B480)), GraphicsUnit.Pixel)
+        BackW1.Dispose()
+        BackW.Dispose()
     End Sub
 
     ''' <summary>
