@@ -288,6 +288,7 @@ Partial Public Class Form1
     End Sub
     'Jiki1_1_Shot1_1の表示処理をする
     Private Sub DisplayJiki1_1Shot1_1(ByVal CanvasWork As Bitmap)
+        Dim g As Graphics = Graphics.FromImage(CanvasWork)
         ' Draws every active shot onto CanvasWork, rotated about its own Px, Py.
         Dim i, j As Integer
         For i = 0 To ch_Jiki1_1_Shot1_1_MAX
@@ -324,11 +325,13 @@ Partial Public Class Form1
                             ' the flash shows for one frame.
                             If ch_Jiki1_1_Shot1_1_Stf(i) = 1 Then
                                 'ch_Jiki1_1_Shot1_1_Cshotmaxの発射タイミング
-                                Graphics.FromImage(CanvasWork).DrawImage(PicJiki1_1_Shot00_Stf00.Image, ch_Jiki1_1_Px + 1, ch_Jiki1_1_Py - 29, 48, 32)
+                                g.DrawImage(PicJiki1_1_Shot00_Stf00.Image, ch_Jiki1_1_Px + 1, ch_Jiki1_1_Py - 29, 48, 32)
                                 ch_Jiki1_1_Shot1_1_Stf(i) = 0
                             End If
                         End If
+                        .Dispose()
                     End With
+                    myMatrix.Dispose()
                 End If
                 If m_Jiki_No = 2 Then
                     Dim myMatrix As New Drawing2D.Matrix
@@ -346,11 +349,13 @@ Partial Public Class Form1
                             End If
                             If ch_Jiki1_1_Shot1_1_Stf(i) = 1 Then
                                 'ch_Jiki1_1_Shot1_1_Cshotmaxの発射タイミング
-                                Graphics.FromImage(CanvasWork).DrawImage(PicJiki1_1_Shot10_Stf00.Image, ch_Jiki1_1_Px - 12, ch_Jiki1_1_Py - 29, 74, 52)
+                                g.DrawImage(PicJiki1_1_Shot10_Stf00.Image, ch_Jiki1_1_Px - 12, ch_Jiki1_1_Py - 29, 74, 52)
                                 ch_Jiki1_1_Shot1_1_Stf(i) = 0
                             End If
                         End If
+                        .Dispose()
                     End With
+                    myMatrix.Dispose()
                 End If
                 If m_Jiki_No = 3 Then
                     Dim myMatrix As New Drawing2D.Matrix
@@ -368,11 +373,13 @@ Partial Public Class Form1
                             End If
                             If ch_Jiki1_1_Shot1_1_Stf(i) = 1 Then
                                 'ch_Jiki1_1_Shot1_1_Cshotmaxの発射タイミング
-                                Graphics.FromImage(CanvasWork).DrawImage(PicJiki1_1_Shot20_Stf00.Image, ch_Jiki1_1_Px - 12, ch_Jiki1_1_Py - 29, 74, 52)
+                                g.DrawImage(PicJiki1_1_Shot20_Stf00.Image, ch_Jiki1_1_Px - 12, ch_Jiki1_1_Py - 29, 74, 52)
                                 ch_Jiki1_1_Shot1_1_Stf(i) = 0
                             End If
                         End If
+                        .Dispose()
                     End With
+                    myMatrix.Dispose()
                 End If
                 If m_Jiki_No = 4 Then
                     Dim myMatrix As New Drawing2D.Matrix
@@ -388,12 +395,14 @@ Partial Public Class Form1
                             End If
                             If ch_Jiki1_1_Shot1_1_Stf(i) = 1 Then
                                 'ch_Jiki1_1_Shot1_1_Cshotmaxの発射タイミング
-                                Graphics.FromImage(CanvasWork).DrawImage(PicJiki1_1_Shot30_Stf00.Image, ch_Jiki1_1_Px - 12, ch_Jiki1_1_Py - 29, 74, 52)
+                                g.DrawImage(PicJiki1_1_Shot30_Stf00.Image, ch_Jiki1_1_Px - 12, ch_Jiki1_1_Py - 29, 74, 52)
                                 ch_Jiki1_1_Shot1_1_Stf(i) = 0
                             End If
                         End If
 
+                        .Dispose()
                     End With
+                    myMatrix.Dispose()
                 End If
 
 
@@ -416,12 +425,14 @@ Partial Public Class Form1
                                     .DrawImage(PicMyshot1ygy.Image, CInt(ch_Jiki1_1_Shot1_1_Px(i) + 24 - 12), ch_Teki1_1_Py(j) + 30, 24, 38)
                                     .DrawImage(PicMyshot1ygy.Image, CInt(ch_Jiki1_1_Shot1_1_Px(i) - 12 - 12), ch_Teki1_1_Py(j) + 20, 24, 38)
                                     .DrawImage(PicMyshot1ygy.Image, CInt(ch_Jiki1_1_Shot1_1_Px(i) + 12 - 12), ch_Teki1_1_Py(j) + 20, 24, 38)
+                                    .Dispose()
                                 End With
 
                                 ' Clearing both the shot and its mark means the sparks for this
                                 ' pair are drawn only once.
                                 ch_Jiki1_1_Shot1_1_Active(i) = 0
                                 ch_Jiki1_1_Shot1_1_Stb(i, j) = 0
+                                myMatrix.Dispose()
                             End If
                         End If
 
@@ -433,6 +444,7 @@ Partial Public Class Form1
 
         Next i
 
+        g.Dispose()
     End Sub
     'Jiki1_1_Stb1_1_Shot1_1の初期化処理をする
     Private Sub InitJiki1_1_Stb1_1_Shot1_1()

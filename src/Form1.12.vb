@@ -232,16 +232,24 @@ Partial Public Class Form1
                             End Using
                         End If
                         If n01 >= 65 And n01 <= 79 Then
-                            Graphics.FromImage(CanvasWork).DrawImage(PicZbak5bb.Image, New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(n01) - 10, ch_Jiki1_1_Bakuhatuen1_1_0_y(n01) - 10), New Size(20, 20)), New Rectangle(New Point(80, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                            Using g As Graphics = Graphics.FromImage(CanvasWork)
+                                g.DrawImage(PicZbak5bb.Image, New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(n01) - 10, ch_Jiki1_1_Bakuhatuen1_1_0_y(n01) - 10), New Size(20, 20)), New Rectangle(New Point(80, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                            End Using
                         End If
                         If n01 >= 80 And n01 <= 96 Then
-                            Graphics.FromImage(CanvasWork).DrawImage(PicZbak5bb.Image, New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(n01) - 20, ch_Jiki1_1_Bakuhatuen1_1_0_y(n01) - 20), New Size(40, 40)), New Rectangle(New Point(160, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                            Using g As Graphics = Graphics.FromImage(CanvasWork)
+                                g.DrawImage(PicZbak5bb.Image, New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(n01) - 20, ch_Jiki1_1_Bakuhatuen1_1_0_y(n01) - 20), New Size(40, 40)), New Rectangle(New Point(160, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                            End Using
                         End If
                         If n01 >= 98 And n01 <= 109 Then
-                            Graphics.FromImage(CanvasWork).DrawImage(PicZbak5bb.Image, New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(n01) - 30, ch_Jiki1_1_Bakuhatuen1_1_0_y(n01) - 30), New Size(60, 60)), New Rectangle(New Point(240, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                            Using g As Graphics = Graphics.FromImage(CanvasWork)
+                                g.DrawImage(PicZbak5bb.Image, New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(n01) - 30, ch_Jiki1_1_Bakuhatuen1_1_0_y(n01) - 30), New Size(60, 60)), New Rectangle(New Point(240, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                            End Using
                         End If
                         If n01 >= 110 And n01 <= ch_Teki1_1_54_Bakuhatuen1_1_0_MAX Then
-                            Graphics.FromImage(CanvasWork).DrawImage(PicZbak5bb.Image, New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(n01) - 40, ch_Jiki1_1_Bakuhatuen1_1_0_y(n01) - 40), New Size(80, 80)), New Rectangle(New Point(400, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                            Using g As Graphics = Graphics.FromImage(CanvasWork)
+                                g.DrawImage(PicZbak5bb.Image, New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(n01) - 40, ch_Jiki1_1_Bakuhatuen1_1_0_y(n01) - 40), New Size(80, 80)), New Rectangle(New Point(400, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                            End Using
                         End If
 
                     End If

@@ -11,6 +11,7 @@ Partial Public Class Form1
     ''' which is why flames are drawn before the parts they sit behind.
     ''' </summary>
     Private Sub DisplayEnemy0_55_St6(ByVal CanvasWork As Bitmap)
+        Dim g As Graphics = Graphics.FromImage(CanvasWork)
         Dim i As Integer
         ' Nothing is drawn unless m_Back_No is 6.
         If (m_Back_No = 6) Then
@@ -27,22 +28,20 @@ Partial Public Class Form1
                             '【ステージ１－１】メカメカ
 
                             'kurumaasi
-                            Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
-                                gCanvas.DrawImage(PicSt6_Hou0_0_Bkf00.Image, ch_Teki1_1_Px(i) - 2, ch_Teki1_1_Py(i) - 12 + 16 - 7 * ch_Teki1_1_BkfCnt1_1(i), 34, 7 * CInt(ch_Teki1_1_BkfCnt1_1(i)))
-                                ' Drawn after the flame so the hull covers its root. The flame's
-                                ' bottom is held at Py + 4; at BkfCnt1_1 = 3 it is 21 px tall and
-                                ' reaches Py − 17.
-                                gCanvas.DrawImage(PicSt6_Hou0_0.Image, ch_Teki1_1_Px(i) - 11, ch_Teki1_1_Py(i) - 12, 52, 54)
-                            End Using
+                            g.DrawImage(PicSt6_Hou0_0_Bkf00.Image, ch_Teki1_1_Px(i) - 2, ch_Teki1_1_Py(i) - 12 + 16 - 7 * ch_Teki1_1_BkfCnt1_1(i), 34, 7 * CInt(ch_Teki1_1_BkfCnt1_1(i)))
+                            ' Drawn after the flame so the hull covers its root. The flame's
+                            ' bottom is held at Py + 4; at BkfCnt1_1 = 3 it is 21 px tall and
+                            ' reaches Py − 17.
+                            g.DrawImage(PicSt6_Hou0_0.Image, ch_Teki1_1_Px(i) - 11, ch_Teki1_1_Py(i) - 12, 52, 54)
 
                             'Hover
                             If (ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= B480 - 100) Then
                                 ' Within 80 ≤ Py ≤ B480 − 100 the lower sprite is raised by
                                 ' Rnd.Next(12) each frame. Outside that band it rests 36 px below
                                 ' the hull top.
-                                Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Hou0_1.Image, ch_Teki1_1_Px(i) + 1, ch_Teki1_1_Py(i) - 12 + 36 - Rnd.Next(12), 28, 48)
+                                g.DrawImage(PicSt6_Hou0_1.Image, ch_Teki1_1_Px(i) + 1, ch_Teki1_1_Py(i) - 12 + 36 - Rnd.Next(12), 28, 48)
                             Else
-                                Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Hou0_1.Image, ch_Teki1_1_Px(i) + 1, ch_Teki1_1_Py(i) - 12 + 36, 28, 48)
+                                g.DrawImage(PicSt6_Hou0_1.Image, ch_Teki1_1_Px(i) + 1, ch_Teki1_1_Py(i) - 12 + 36, 28, 48)
                             End If
 
                         End If
@@ -57,29 +56,29 @@ Partial Public Class Form1
                             Teki1_1_Kaihei2_6((i))
 
                             'hane(oyaSita)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs0_1.Image, CInt(ch_Teki1_1_Px(i) - 5 - 20 - 0.2 * CDbl(ch_Teki1_1_Rt1_2(i))), CInt(ch_Teki1_1_Py(i) - 12 + 21 - 20 + 2 * CDbl(ch_Teki1_1_Rt1_3(i))), 40, 60)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs0_1.Image, CInt(ch_Teki1_1_Px(i) - 5 + 20 + 0.2 * CDbl(ch_Teki1_1_Rt1_2(i))), CInt(ch_Teki1_1_Py(i) - 12 + 21 - 20 + 2 * CDbl(ch_Teki1_1_Rt1_3(i))), 40, 60)
+                            g.DrawImage(PicSt6_Sfs0_1.Image, CInt(ch_Teki1_1_Px(i) - 5 - 20 - 0.2 * CDbl(ch_Teki1_1_Rt1_2(i))), CInt(ch_Teki1_1_Py(i) - 12 + 21 - 20 + 2 * CDbl(ch_Teki1_1_Rt1_3(i))), 40, 60)
+                            g.DrawImage(PicSt6_Sfs0_1.Image, CInt(ch_Teki1_1_Px(i) - 5 + 20 + 0.2 * CDbl(ch_Teki1_1_Rt1_2(i))), CInt(ch_Teki1_1_Py(i) - 12 + 21 - 20 + 2 * CDbl(ch_Teki1_1_Rt1_3(i))), 40, 60)
 
                             'kurumaasi
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Hou0_0.Image, ch_Teki1_1_Px(i) - 11, ch_Teki1_1_Py(i) - 12, 52, 54)
+                            g.DrawImage(PicSt6_Hou0_0.Image, ch_Teki1_1_Px(i) - 11, ch_Teki1_1_Py(i) - 12, 52, 54)
                             ' Turret flames are mirrored within their 52 px turrets. This one sits
                             ' 34 px from the left edge of the left turret, and the right one sits
                             ' 8 px in (52 − 34 − 10). Each flame's bottom stays at Py − 21, 8 px
                             ' below its turret top, while its height is 7 × BkfCnt1_1.
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs0_0_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 11 - 26 - 0.4 * CDbl(ch_Teki1_1_Rt1_2(i)) + 21 + 13), ch_Teki1_1_Py(i) - 12 - 17 + 8 - 7 * ch_Teki1_1_BkfCnt1_1(i), 10, 7 * CInt(ch_Teki1_1_BkfCnt1_1(i)))
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Hou0_0.Image, CInt(ch_Teki1_1_Px(i) - 11 - 26 - 0.4 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 12 - 17, 52, 54)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs0_0_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 11 + 26 + 0.4 * CDbl(ch_Teki1_1_Rt1_2(i)) + 21 - 13), ch_Teki1_1_Py(i) - 12 - 17 + 8 - 7 * ch_Teki1_1_BkfCnt1_1(i), 10, 7 * CInt(ch_Teki1_1_BkfCnt1_1(i)))
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Hou0_0.Image, CInt(ch_Teki1_1_Px(i) - 11 + 26 + 0.4 * CDbl(ch_Teki1_1_Rt1_2(i))), ch_Teki1_1_Py(i) - 12 - 17, 52, 54)
+                            g.DrawImage(PicSt6_Sfs0_0_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 11 - 26 - 0.4 * CDbl(ch_Teki1_1_Rt1_2(i)) + 21 + 13), ch_Teki1_1_Py(i) - 12 - 17 + 8 - 7 * ch_Teki1_1_BkfCnt1_1(i), 10, 7 * CInt(ch_Teki1_1_BkfCnt1_1(i)))
+                            g.DrawImage(PicSt6_Hou0_0.Image, CInt(ch_Teki1_1_Px(i) - 11 - 26 - 0.4 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 12 - 17, 52, 54)
+                            g.DrawImage(PicSt6_Sfs0_0_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 11 + 26 + 0.4 * CDbl(ch_Teki1_1_Rt1_2(i)) + 21 - 13), ch_Teki1_1_Py(i) - 12 - 17 + 8 - 7 * ch_Teki1_1_BkfCnt1_1(i), 10, 7 * CInt(ch_Teki1_1_BkfCnt1_1(i)))
+                            g.DrawImage(PicSt6_Hou0_0.Image, CInt(ch_Teki1_1_Px(i) - 11 + 26 + 0.4 * CDbl(ch_Teki1_1_Rt1_2(i))), ch_Teki1_1_Py(i) - 12 - 17, 52, 54)
 
                             ' Pod flames are 4.4 × BkfCnt1_1 wide and shifted left by half that,
                             ' so they stay centred 35 px into the 70 px pod. Their height is 14 ×
                             ' BkfCnt1_1, with the bottom fixed 28 px below the pod top. At
                             ' BkfCnt1_1 = 5 a flame is 22 × 70, with its left edge 11 px before
                             ' the pod centre.
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs0_2_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 20 - 35 - 0.4 * CDbl(ch_Teki1_1_Rt1_2(i)) - 2.4 * CDbl(ch_Teki1_1_Rt1_3(i)) + 13 + 22 - 2.2 * ch_Teki1_1_BkfCnt1_1(i)), ch_Teki1_1_Py(i) - 12 - 17 - 47 + 28 - 14 * CInt(ch_Teki1_1_BkfCnt1_1(i)), CInt(4.4 * ch_Teki1_1_BkfCnt1_1(i)), 14 * CInt(ch_Teki1_1_BkfCnt1_1(i)))
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs0_2.Image, CInt(ch_Teki1_1_Px(i) - 20 - 35 - 0.4 * CDbl(ch_Teki1_1_Rt1_2(i)) - 2.4 * CDbl(ch_Teki1_1_Rt1_3(i))), ch_Teki1_1_Py(i) - 12 - 17 - 47, 70, 140)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs0_2_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 20 + 35 + 0.4 * CDbl(ch_Teki1_1_Rt1_2(i)) + 2.4 * CDbl(ch_Teki1_1_Rt1_3(i)) + 13 + 22 - 2.2 * ch_Teki1_1_BkfCnt1_1(i)), ch_Teki1_1_Py(i) - 12 - 17 - 47 + 28 - 14 * CInt(ch_Teki1_1_BkfCnt1_1(i)), CInt(4.4 * ch_Teki1_1_BkfCnt1_1(i)), 14 * CInt(ch_Teki1_1_BkfCnt1_1(i)))
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs0_2.Image, CInt(ch_Teki1_1_Px(i) - 20 + 35 + 0.4 * CDbl(ch_Teki1_1_Rt1_2(i)) + 2.4 * CDbl(ch_Teki1_1_Rt1_3(i))), ch_Teki1_1_Py(i) - 12 - 17 - 47, 70, 140)
+                            g.DrawImage(PicSt6_Sfs0_2_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 20 - 35 - 0.4 * CDbl(ch_Teki1_1_Rt1_2(i)) - 2.4 * CDbl(ch_Teki1_1_Rt1_3(i)) + 13 + 22 - 2.2 * ch_Teki1_1_BkfCnt1_1(i)), ch_Teki1_1_Py(i) - 12 - 17 - 47 + 28 - 14 * CInt(ch_Teki1_1_BkfCnt1_1(i)), CInt(4.4 * ch_Teki1_1_BkfCnt1_1(i)), 14 * CInt(ch_Teki1_1_BkfCnt1_1(i)))
+                            g.DrawImage(PicSt6_Sfs0_2.Image, CInt(ch_Teki1_1_Px(i) - 20 - 35 - 0.4 * CDbl(ch_Teki1_1_Rt1_2(i)) - 2.4 * CDbl(ch_Teki1_1_Rt1_3(i))), ch_Teki1_1_Py(i) - 12 - 17 - 47, 70, 140)
+                            g.DrawImage(PicSt6_Sfs0_2_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 20 + 35 + 0.4 * CDbl(ch_Teki1_1_Rt1_2(i)) + 2.4 * CDbl(ch_Teki1_1_Rt1_3(i)) + 13 + 22 - 2.2 * ch_Teki1_1_BkfCnt1_1(i)), ch_Teki1_1_Py(i) - 12 - 17 - 47 + 28 - 14 * CInt(ch_Teki1_1_BkfCnt1_1(i)), CInt(4.4 * ch_Teki1_1_BkfCnt1_1(i)), 14 * CInt(ch_Teki1_1_BkfCnt1_1(i)))
+                            g.DrawImage(PicSt6_Sfs0_2.Image, CInt(ch_Teki1_1_Px(i) - 20 + 35 + 0.4 * CDbl(ch_Teki1_1_Rt1_2(i)) + 2.4 * CDbl(ch_Teki1_1_Rt1_3(i))), ch_Teki1_1_Py(i) - 12 - 17 - 47, 70, 140)
 
                             If (i >= 17 And i <= 20) Then
 
@@ -88,7 +87,7 @@ Partial Public Class Form1
                                 Teki1_1_Kaihei9_10((i))
 
                                 'youyokuri
-                                Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs0_3.Image, ch_Teki1_1_Px(i) - 30, ch_Teki1_1_Py(i) - 12 + 51, 90, 282)
+                                g.DrawImage(PicSt6_Sfs0_3.Image, ch_Teki1_1_Px(i) - 30, ch_Teki1_1_Py(i) - 12 + 51, 90, 282)
 
                                 ' Transform applies to every later draw on a Graphics, so each
                                 ' swivelling turret gets its own Graphics from FromImage. The
@@ -132,6 +131,10 @@ Partial Public Class Form1
                                     bCopy.DrawImage(PicSt6_Hou0_1.Image, ch_Teki1_1_Px(i) + 1, ch_Teki1_1_Py(i) - 12 + 51 + 14 + 32, 28, 48)
                                 End If
 
+                                r.Dispose()
+                                bCopy2.Dispose()
+                                q.Dispose()
+                                bCopy.Dispose()
                             End If
 
                         End If
@@ -145,20 +148,20 @@ Partial Public Class Form1
                             ' bottoms at Py − 56. The 168 × 198 base is also centred on Px + 15
                             ' and is drawn after the flames, so it covers their roots.
                             If (i = 23 Or i = 26 Or i = 29) Then
-                                Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs0_2_Bkf00.Image, CInt(ch_Teki1_1_Px(i) + 15 - 22 - 2.2 * ch_Teki1_1_BkfCnt1_1(i)), ch_Teki1_1_Py(i) - 84 + 28 - 16 * CInt(ch_Teki1_1_BkfCnt1_1(i)), CInt(4.4 * ch_Teki1_1_BkfCnt1_1(i)), 16 * CInt(ch_Teki1_1_BkfCnt1_1(i)))
+                                g.DrawImage(PicSt6_Sfs0_2_Bkf00.Image, CInt(ch_Teki1_1_Px(i) + 15 - 22 - 2.2 * ch_Teki1_1_BkfCnt1_1(i)), ch_Teki1_1_Py(i) - 84 + 28 - 16 * CInt(ch_Teki1_1_BkfCnt1_1(i)), CInt(4.4 * ch_Teki1_1_BkfCnt1_1(i)), 16 * CInt(ch_Teki1_1_BkfCnt1_1(i)))
 
 
-                                Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs0_2_Bkf00.Image, CInt(ch_Teki1_1_Px(i) + 15 + 22 - 2.2 * ch_Teki1_1_BkfCnt1_1(i)), ch_Teki1_1_Py(i) - 84 + 28 - 16 * CInt(ch_Teki1_1_BkfCnt1_1(i)), CInt(4.4 * ch_Teki1_1_BkfCnt1_1(i)), 16 * CInt(ch_Teki1_1_BkfCnt1_1(i)))
-                                Graphics.FromImage(CanvasWork).DrawImage(PicK_Hou_0_000.Image, ch_Teki1_1_Px(i) - 69, ch_Teki1_1_Py(i) - 84, 168, 198)
+                                g.DrawImage(PicSt6_Sfs0_2_Bkf00.Image, CInt(ch_Teki1_1_Px(i) + 15 + 22 - 2.2 * ch_Teki1_1_BkfCnt1_1(i)), ch_Teki1_1_Py(i) - 84 + 28 - 16 * CInt(ch_Teki1_1_BkfCnt1_1(i)), CInt(4.4 * ch_Teki1_1_BkfCnt1_1(i)), 16 * CInt(ch_Teki1_1_BkfCnt1_1(i)))
+                                g.DrawImage(PicK_Hou_0_000.Image, ch_Teki1_1_Px(i) - 69, ch_Teki1_1_Py(i) - 84, 168, 198)
 
                             End If
 
                             'kurumaasi
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Hou0_0_Bkf00.Image, ch_Teki1_1_Px(i) - 2, ch_Teki1_1_Py(i) - 28 + 16 - 7 * ch_Teki1_1_BkfCnt1_1(i), 34, 7 * CInt(ch_Teki1_1_BkfCnt1_1(i)))
+                            g.DrawImage(PicSt6_Hou0_0_Bkf00.Image, ch_Teki1_1_Px(i) - 2, ch_Teki1_1_Py(i) - 28 + 16 - 7 * ch_Teki1_1_BkfCnt1_1(i), 34, 7 * CInt(ch_Teki1_1_BkfCnt1_1(i)))
                             ' The fixed lower turret is 86 px tall from Py − 28, so its centre is
                             ' (Px + 15, Py + 15). That is the same centre the swivelling turret
                             ' drawn next turns about.
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Hou0_0_0.Image, ch_Teki1_1_Px(i) - 11, ch_Teki1_1_Py(i) - 28, 52, 86)
+                            g.DrawImage(PicSt6_Hou0_0_0.Image, ch_Teki1_1_Px(i) - 11, ch_Teki1_1_Py(i) - 28, 52, 86)
 
                             Dim bCopy As Graphics
                             Dim r As New Drawing2D.Matrix
@@ -178,6 +181,8 @@ Partial Public Class Form1
                                 bCopy.DrawImage(PicSt6_Hou0_1.Image, ch_Teki1_1_Px(i) + 1, ch_Teki1_1_Py(i) - 12 + 36, 28, 48)
                             End If
 
+                            r.Dispose()
+                            bCopy.Dispose()
                         End If
 
                         If (i >= 30 And i <= 33) Then
@@ -186,25 +191,25 @@ Partial Public Class Form1
                             Teki1_1_Kaihei9_10((i))
 
                             'hane(oya)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs4_1.Image, CInt(ch_Teki1_1_Px(i) - 45 - 60 - 0.5 * CDbl(ch_Teki1_1_Rt1_2(i))), ch_Teki1_1_Py(i) - 125 + 141, 120, 190)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs4_1.Image, CInt(ch_Teki1_1_Px(i) - 45 + 60 + 0.5 * CDbl(ch_Teki1_1_Rt1_2(i))), ch_Teki1_1_Py(i) - 125 + 141, 120, 190)
+                            g.DrawImage(PicSt6_Sfs4_1.Image, CInt(ch_Teki1_1_Px(i) - 45 - 60 - 0.5 * CDbl(ch_Teki1_1_Rt1_2(i))), ch_Teki1_1_Py(i) - 125 + 141, 120, 190)
+                            g.DrawImage(PicSt6_Sfs4_1.Image, CInt(ch_Teki1_1_Px(i) - 45 + 60 + 0.5 * CDbl(ch_Teki1_1_Rt1_2(i))), ch_Teki1_1_Py(i) - 125 + 141, 120, 190)
 
                             ' The body flame is 42 × (12 × BkfCnt1_1) with its bottom fixed at Py
                             ' − 6, under the body drawn next.
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs4_0_Bkf00.Image, ch_Teki1_1_Px(i) - 6, ch_Teki1_1_Py(i) - 125 + 119 - 12 * ch_Teki1_1_BkfCnt1_1(i), 42, 12 * CInt(ch_Teki1_1_BkfCnt1_1(i)))
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs4_0.Image, ch_Teki1_1_Px(i) - 105, ch_Teki1_1_Py(i) - 125, 240, 280)
+                            g.DrawImage(PicSt6_Sfs4_0_Bkf00.Image, ch_Teki1_1_Px(i) - 6, ch_Teki1_1_Py(i) - 125 + 119 - 12 * ch_Teki1_1_BkfCnt1_1(i), 42, 12 * CInt(ch_Teki1_1_BkfCnt1_1(i)))
+                            g.DrawImage(PicSt6_Sfs4_0.Image, ch_Teki1_1_Px(i) - 105, ch_Teki1_1_Py(i) - 125, 240, 280)
 
 
                             'youyokuri
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs4_3.Image, CInt(ch_Teki1_1_Px(i) - 15 - 30 - 0.5 * CDbl(ch_Teki1_1_Rt1_2(i)) - 7.9 * CDbl(ch_Teki1_1_Rt1_3(i)) - 7.5 * CDbl(ch_Teki1_1_Rt1_4(i))), ch_Teki1_1_Py(i) - 125 + 43 + 54, 60, 300)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs4_3.Image, CInt(ch_Teki1_1_Px(i) - 15 + 30 + 0.5 * CDbl(ch_Teki1_1_Rt1_2(i)) + 7.9 * CDbl(ch_Teki1_1_Rt1_3(i)) + 7.5 * CDbl(ch_Teki1_1_Rt1_4(i))), ch_Teki1_1_Py(i) - 125 + 43 + 54, 60, 300)
+                            g.DrawImage(PicSt6_Sfs4_3.Image, CInt(ch_Teki1_1_Px(i) - 15 - 30 - 0.5 * CDbl(ch_Teki1_1_Rt1_2(i)) - 7.9 * CDbl(ch_Teki1_1_Rt1_3(i)) - 7.5 * CDbl(ch_Teki1_1_Rt1_4(i))), ch_Teki1_1_Py(i) - 125 + 43 + 54, 60, 300)
+                            g.DrawImage(PicSt6_Sfs4_3.Image, CInt(ch_Teki1_1_Px(i) - 15 + 30 + 0.5 * CDbl(ch_Teki1_1_Rt1_2(i)) + 7.9 * CDbl(ch_Teki1_1_Rt1_3(i)) + 7.5 * CDbl(ch_Teki1_1_Rt1_4(i))), ch_Teki1_1_Py(i) - 125 + 43 + 54, 60, 300)
 
                             '左
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs4_5.Image, CInt(ch_Teki1_1_Px(i) - 43 - 58 - 0.5 * CDbl(ch_Teki1_1_Rt1_2(i)) - 7.9 * CDbl(ch_Teki1_1_Rt1_3(i)) - 38), ch_Teki1_1_Py(i) - 125 + 43 - 201, 116, 286)   '画像の横１枚分の幅
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs4_6.Image, CInt(ch_Teki1_1_Px(i) - 43 + 58 + 0.5 * CDbl(ch_Teki1_1_Rt1_2(i)) + 7.9 * CDbl(ch_Teki1_1_Rt1_3(i)) + 38), ch_Teki1_1_Py(i) - 125 + 43 - 201, 116, 286)   '画像の横１枚分の幅
+                            g.DrawImage(PicSt6_Sfs4_5.Image, CInt(ch_Teki1_1_Px(i) - 43 - 58 - 0.5 * CDbl(ch_Teki1_1_Rt1_2(i)) - 7.9 * CDbl(ch_Teki1_1_Rt1_3(i)) - 38), ch_Teki1_1_Py(i) - 125 + 43 - 201, 116, 286)   '画像の横１枚分の幅
+                            g.DrawImage(PicSt6_Sfs4_6.Image, CInt(ch_Teki1_1_Px(i) - 43 + 58 + 0.5 * CDbl(ch_Teki1_1_Rt1_2(i)) + 7.9 * CDbl(ch_Teki1_1_Rt1_3(i)) + 38), ch_Teki1_1_Py(i) - 125 + 43 - 201, 116, 286)   '画像の横１枚分の幅
                             ' The side pods sit 59 px either side of Px + 15 before spreading.
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs4_2.Image, CInt(ch_Teki1_1_Px(i) - 44 - 59 - 0.5 * CDbl(ch_Teki1_1_Rt1_2(i)) - 7.9 * CDbl(ch_Teki1_1_Rt1_3(i))), ch_Teki1_1_Py(i) - 125 + 43, 118, 188)   '画像の横１枚分の幅
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs4_2.Image, CInt(ch_Teki1_1_Px(i) - 44 + 59 + 0.5 * CDbl(ch_Teki1_1_Rt1_2(i)) + 7.9 * CDbl(ch_Teki1_1_Rt1_3(i))), ch_Teki1_1_Py(i) - 125 + 43, 118, 188)   '画像の横１枚分の幅
+                            g.DrawImage(PicSt6_Sfs4_2.Image, CInt(ch_Teki1_1_Px(i) - 44 - 59 - 0.5 * CDbl(ch_Teki1_1_Rt1_2(i)) - 7.9 * CDbl(ch_Teki1_1_Rt1_3(i))), ch_Teki1_1_Py(i) - 125 + 43, 118, 188)   '画像の横１枚分の幅
+                            g.DrawImage(PicSt6_Sfs4_2.Image, CInt(ch_Teki1_1_Px(i) - 44 + 59 + 0.5 * CDbl(ch_Teki1_1_Rt1_2(i)) + 7.9 * CDbl(ch_Teki1_1_Rt1_3(i))), ch_Teki1_1_Py(i) - 125 + 43, 118, 188)   '画像の横１枚分の幅
 
 
                             Dim bCopy2 As Graphics
@@ -242,11 +247,15 @@ Partial Public Class Form1
                             ' The top parts sit 70 px either side of Px + 15 and spread by 0.5 ×
                             ' Rt1_2 + 2.6 × Rt1_3. Each flame is 50 wide, 45 px into its part,
                             ' with its bottom fixed at Py − 168 and height 21 × BkfCnt1_1.
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs4_4_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 55 - 70 - 0.5 * CDbl(ch_Teki1_1_Rt1_2(i)) - 2.6 * CDbl(ch_Teki1_1_Rt1_3(i)) + 45), ch_Teki1_1_Py(i) - 125 + 43 - 164 + 78 - 21 * CInt(ch_Teki1_1_BkfCnt1_1(i)), 50, 21 * CInt(ch_Teki1_1_BkfCnt1_1(i)))
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs4_4.Image, CInt(ch_Teki1_1_Px(i) - 55 - 70 - 0.5 * CDbl(ch_Teki1_1_Rt1_2(i)) - 2.6 * CDbl(ch_Teki1_1_Rt1_3(i))), ch_Teki1_1_Py(i) - 125 + 43 - 164, 140, 240)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs4_4_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 55 + 70 + 0.5 * CDbl(ch_Teki1_1_Rt1_2(i)) + 2.6 * CDbl(ch_Teki1_1_Rt1_3(i)) + 45), ch_Teki1_1_Py(i) - 125 + 43 - 164 + 78 - 21 * CInt(ch_Teki1_1_BkfCnt1_1(i)), 50, 21 * CInt(ch_Teki1_1_BkfCnt1_1(i)))
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs4_4.Image, CInt(ch_Teki1_1_Px(i) - 55 + 70 + 0.5 * CDbl(ch_Teki1_1_Rt1_2(i)) + 2.6 * CDbl(ch_Teki1_1_Rt1_3(i))), ch_Teki1_1_Py(i) - 125 + 43 - 164, 140, 240)
+                            g.DrawImage(PicSt6_Sfs4_4_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 55 - 70 - 0.5 * CDbl(ch_Teki1_1_Rt1_2(i)) - 2.6 * CDbl(ch_Teki1_1_Rt1_3(i)) + 45), ch_Teki1_1_Py(i) - 125 + 43 - 164 + 78 - 21 * CInt(ch_Teki1_1_BkfCnt1_1(i)), 50, 21 * CInt(ch_Teki1_1_BkfCnt1_1(i)))
+                            g.DrawImage(PicSt6_Sfs4_4.Image, CInt(ch_Teki1_1_Px(i) - 55 - 70 - 0.5 * CDbl(ch_Teki1_1_Rt1_2(i)) - 2.6 * CDbl(ch_Teki1_1_Rt1_3(i))), ch_Teki1_1_Py(i) - 125 + 43 - 164, 140, 240)
+                            g.DrawImage(PicSt6_Sfs4_4_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 55 + 70 + 0.5 * CDbl(ch_Teki1_1_Rt1_2(i)) + 2.6 * CDbl(ch_Teki1_1_Rt1_3(i)) + 45), ch_Teki1_1_Py(i) - 125 + 43 - 164 + 78 - 21 * CInt(ch_Teki1_1_BkfCnt1_1(i)), 50, 21 * CInt(ch_Teki1_1_BkfCnt1_1(i)))
+                            g.DrawImage(PicSt6_Sfs4_4.Image, CInt(ch_Teki1_1_Px(i) - 55 + 70 + 0.5 * CDbl(ch_Teki1_1_Rt1_2(i)) + 2.6 * CDbl(ch_Teki1_1_Rt1_3(i))), ch_Teki1_1_Py(i) - 125 + 43 - 164, 140, 240)
 
+                            r1.Dispose()
+                            bCopy2.Dispose()
+                            r2.Dispose()
+                            bCopy3.Dispose()
                         End If
 
                         If (i = 34) Then
@@ -258,29 +267,29 @@ Partial Public Class Form1
                             Teki1_1_Kaihei9_10((i))
 
                             'hane
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs5_1_Bkf00.Image, ch_Teki1_1_Px(i) - 13, ch_Teki1_1_Py(i) - 52 - 46 + 49 - 14 * CInt(ch_Teki1_1_BkfCnt1_1(i)), 56, 14 * CInt(ch_Teki1_1_BkfCnt1_1(i)))
+                            g.DrawImage(PicSt6_Sfs5_1_Bkf00.Image, ch_Teki1_1_Px(i) - 13, ch_Teki1_1_Py(i) - 52 - 46 + 49 - 14 * CInt(ch_Teki1_1_BkfCnt1_1(i)), 56, 14 * CInt(ch_Teki1_1_BkfCnt1_1(i)))
                             ' The flame above is 56 wide and centred on Px + 15, with its bottom
                             ' fixed at Py − 49.
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs5_1.Image, ch_Teki1_1_Px(i) - 62, ch_Teki1_1_Py(i) - 52 - 46, 154, 200)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs5_0.Image, ch_Teki1_1_Px(i) - 84, ch_Teki1_1_Py(i) - 52, 198, 134)
+                            g.DrawImage(PicSt6_Sfs5_1.Image, ch_Teki1_1_Px(i) - 62, ch_Teki1_1_Py(i) - 52 - 46, 154, 200)
+                            g.DrawImage(PicSt6_Sfs5_0.Image, ch_Teki1_1_Px(i) - 84, ch_Teki1_1_Py(i) - 52, 198, 134)
 
                             'youyokuri
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs5_2.Image, CInt(ch_Teki1_1_Px(i) - 44 - 59 - 5.5 * CDbl(ch_Teki1_1_Rt1_2(i))), ch_Teki1_1_Py(i) - 52 - 100, 118, 188)   '画像の横１枚分の幅
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs5_2.Image, CInt(ch_Teki1_1_Px(i) - 44 + 59 + 5.5 * CDbl(ch_Teki1_1_Rt1_2(i))), ch_Teki1_1_Py(i) - 52 - 100, 118, 188)   '画像の横１枚分の幅
+                            g.DrawImage(PicSt6_Sfs5_2.Image, CInt(ch_Teki1_1_Px(i) - 44 - 59 - 5.5 * CDbl(ch_Teki1_1_Rt1_2(i))), ch_Teki1_1_Py(i) - 52 - 100, 118, 188)   '画像の横１枚分の幅
+                            g.DrawImage(PicSt6_Sfs5_2.Image, CInt(ch_Teki1_1_Px(i) - 44 + 59 + 5.5 * CDbl(ch_Teki1_1_Rt1_2(i))), ch_Teki1_1_Py(i) - 52 - 100, 118, 188)   '画像の横１枚分の幅
 
                             '上
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs5_5.Image, CInt(ch_Teki1_1_Px(i) - 95 - 110 - 3 * CDbl(ch_Teki1_1_Rt1_2(i)) - 68), ch_Teki1_1_Py(i) - 52 - 100 + 19 - 113, 220, 358)   '画像の横１枚分の幅
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs5_6.Image, CInt(ch_Teki1_1_Px(i) - 95 + 110 + 3 * CDbl(ch_Teki1_1_Rt1_2(i)) + 68), ch_Teki1_1_Py(i) - 52 - 100 + 19 - 113, 220, 358)   '画像の横１枚分の幅
+                            g.DrawImage(PicSt6_Sfs5_5.Image, CInt(ch_Teki1_1_Px(i) - 95 - 110 - 3 * CDbl(ch_Teki1_1_Rt1_2(i)) - 68), ch_Teki1_1_Py(i) - 52 - 100 + 19 - 113, 220, 358)   '画像の横１枚分の幅
+                            g.DrawImage(PicSt6_Sfs5_6.Image, CInt(ch_Teki1_1_Px(i) - 95 + 110 + 3 * CDbl(ch_Teki1_1_Rt1_2(i)) + 68), ch_Teki1_1_Py(i) - 52 - 100 + 19 - 113, 220, 358)   '画像の横１枚分の幅
                             '左
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs5_3.Image, CInt(ch_Teki1_1_Px(i) - 70 - 85 - 3 * CDbl(ch_Teki1_1_Rt1_2(i))), ch_Teki1_1_Py(i) - 52 - 100 + 19, 170, 460)   '画像の横１枚分の幅
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs5_3.Image, CInt(ch_Teki1_1_Px(i) - 70 + 85 + 3 * CDbl(ch_Teki1_1_Rt1_2(i))), ch_Teki1_1_Py(i) - 52 - 100 + 19, 170, 460)   '画像の横１枚分の幅
+                            g.DrawImage(PicSt6_Sfs5_3.Image, CInt(ch_Teki1_1_Px(i) - 70 - 85 - 3 * CDbl(ch_Teki1_1_Rt1_2(i))), ch_Teki1_1_Py(i) - 52 - 100 + 19, 170, 460)   '画像の横１枚分の幅
+                            g.DrawImage(PicSt6_Sfs5_3.Image, CInt(ch_Teki1_1_Px(i) - 70 + 85 + 3 * CDbl(ch_Teki1_1_Rt1_2(i))), ch_Teki1_1_Py(i) - 52 - 100 + 19, 170, 460)   '画像の横１枚分の幅
 
                             ' Flames are centred on each Sfs5_4 (left + 100), 6 × BkfCnt1_1 wide,
                             ' with bottoms fixed at Py − 205.
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs5_4_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 85 - 100 - 1.5 * CDbl(ch_Teki1_1_Rt1_2(i)) + 70 + 30 - 3 * ch_Teki1_1_BkfCnt1_1(i)), ch_Teki1_1_Py(i) - 52 - 100 + 19 - 151 + 79 - 18 * CInt(ch_Teki1_1_BkfCnt1_1(i)), 6 * ch_Teki1_1_BkfCnt1_1(i), 18 * CInt(ch_Teki1_1_BkfCnt1_1(i)))
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs5_4.Image, CInt(ch_Teki1_1_Px(i) - 85 - 100 - 1.5 * CDbl(ch_Teki1_1_Rt1_2(i))), ch_Teki1_1_Py(i) - 52 - 100 + 19 - 151, 200, 250)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs5_4_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 85 + 100 + 1.5 * CDbl(ch_Teki1_1_Rt1_2(i)) + 70 + 30 - 3 * ch_Teki1_1_BkfCnt1_1(i)), ch_Teki1_1_Py(i) - 52 - 100 + 19 - 151 + 79 - 18 * CInt(ch_Teki1_1_BkfCnt1_1(i)), 6 * ch_Teki1_1_BkfCnt1_1(i), 18 * CInt(ch_Teki1_1_BkfCnt1_1(i)))
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs5_4.Image, CInt(ch_Teki1_1_Px(i) - 85 + 100 + 1.5 * CDbl(ch_Teki1_1_Rt1_2(i))), ch_Teki1_1_Py(i) - 52 - 100 + 19 - 151, 200, 250)
+                            g.DrawImage(PicSt6_Sfs5_4_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 85 - 100 - 1.5 * CDbl(ch_Teki1_1_Rt1_2(i)) + 70 + 30 - 3 * ch_Teki1_1_BkfCnt1_1(i)), ch_Teki1_1_Py(i) - 52 - 100 + 19 - 151 + 79 - 18 * CInt(ch_Teki1_1_BkfCnt1_1(i)), 6 * ch_Teki1_1_BkfCnt1_1(i), 18 * CInt(ch_Teki1_1_BkfCnt1_1(i)))
+                            g.DrawImage(PicSt6_Sfs5_4.Image, CInt(ch_Teki1_1_Px(i) - 85 - 100 - 1.5 * CDbl(ch_Teki1_1_Rt1_2(i))), ch_Teki1_1_Py(i) - 52 - 100 + 19 - 151, 200, 250)
+                            g.DrawImage(PicSt6_Sfs5_4_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 85 + 100 + 1.5 * CDbl(ch_Teki1_1_Rt1_2(i)) + 70 + 30 - 3 * ch_Teki1_1_BkfCnt1_1(i)), ch_Teki1_1_Py(i) - 52 - 100 + 19 - 151 + 79 - 18 * CInt(ch_Teki1_1_BkfCnt1_1(i)), 6 * ch_Teki1_1_BkfCnt1_1(i), 18 * CInt(ch_Teki1_1_BkfCnt1_1(i)))
+                            g.DrawImage(PicSt6_Sfs5_4.Image, CInt(ch_Teki1_1_Px(i) - 85 + 100 + 1.5 * CDbl(ch_Teki1_1_Rt1_2(i))), ch_Teki1_1_Py(i) - 52 - 100 + 19 - 151, 200, 250)
 
 
                             Dim bCopy2 As Graphics
@@ -309,6 +318,10 @@ Partial Public Class Form1
                                 bCopy3.DrawImage(PicSt6_Sfs5_8.Image, CInt(ch_Teki1_1_Px(i) - 85 + 100 + 1.5 * CDbl(ch_Teki1_1_Rt1_2(i)) + 65 + 6), ch_Teki1_1_Py(i) - 52 - 100 + 19 - 151 + 162 + 38, 58, 67)
                             End If
 
+                            r1.Dispose()
+                            bCopy2.Dispose()
+                            r2.Dispose()
+                            bCopy3.Dispose()
                         End If
 
                         If (i = 35 Or i = 36) Then
@@ -316,13 +329,13 @@ Partial Public Class Form1
 
                             ' The flames are centred 24 px either side of Px + 15, with bottoms
                             ' fixed at Py − 63.
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs6_0_Bkf01.Image, ch_Teki1_1_Px(i) - 24, ch_Teki1_1_Py(i) - 84 + 21 - 19 * ch_Teki1_1_BkfCnt1_1(i), 30, 19 * CInt(ch_Teki1_1_BkfCnt1_1(i)))
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs6_0_Bkf01.Image, ch_Teki1_1_Px(i) + 24, ch_Teki1_1_Py(i) - 84 + 21 - 19 * ch_Teki1_1_BkfCnt1_1(i), 30, 19 * CInt(ch_Teki1_1_BkfCnt1_1(i)))
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs6_3o.Image, ch_Teki1_1_Px(i) - 69, ch_Teki1_1_Py(i) - 84, 168, 198)
+                            g.DrawImage(PicSt6_Sfs6_0_Bkf01.Image, ch_Teki1_1_Px(i) - 24, ch_Teki1_1_Py(i) - 84 + 21 - 19 * ch_Teki1_1_BkfCnt1_1(i), 30, 19 * CInt(ch_Teki1_1_BkfCnt1_1(i)))
+                            g.DrawImage(PicSt6_Sfs6_0_Bkf01.Image, ch_Teki1_1_Px(i) + 24, ch_Teki1_1_Py(i) - 84 + 21 - 19 * ch_Teki1_1_BkfCnt1_1(i), 30, 19 * CInt(ch_Teki1_1_BkfCnt1_1(i)))
+                            g.DrawImage(PicSt6_Sfs6_3o.Image, ch_Teki1_1_Px(i) - 69, ch_Teki1_1_Py(i) - 84, 168, 198)
                             ' The side parts start centred on the same x as the flames, then
                             ' spread apart by 2.1 × Rt1_2.
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs6_4o.Image, CInt(ch_Teki1_1_Px(i) - 9 - 24 - 2.1 * CDbl(ch_Teki1_1_Rt1_2(i))), ch_Teki1_1_Py(i) - 84 + 63, 48, 190)  '856 270
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs6_5o.Image, CInt(ch_Teki1_1_Px(i) - 9 + 24 + 2.1 * CDbl(ch_Teki1_1_Rt1_2(i))), ch_Teki1_1_Py(i) - 84 + 63, 48, 190)  '730 270
+                            g.DrawImage(PicSt6_Sfs6_4o.Image, CInt(ch_Teki1_1_Px(i) - 9 - 24 - 2.1 * CDbl(ch_Teki1_1_Rt1_2(i))), ch_Teki1_1_Py(i) - 84 + 63, 48, 190)  '856 270
+                            g.DrawImage(PicSt6_Sfs6_5o.Image, CInt(ch_Teki1_1_Px(i) - 9 + 24 + 2.1 * CDbl(ch_Teki1_1_Rt1_2(i))), ch_Teki1_1_Py(i) - 84 + 63, 48, 190)  '730 270
                         End If
 
                         If (i = 37) Then
@@ -331,12 +344,12 @@ Partial Public Class Form1
                             ' The centre flame is 64 wide on Px + 15 with its bottom at Py − 83.
                             ' The outer pair sits 82 px either side with bottoms at Py − 113. All
                             ' three sit under the body drawn after them.
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs6_0_Bkf00.Image, ch_Teki1_1_Px(i) - 17, ch_Teki1_1_Py(i) - 134 + 51 - 15 * ch_Teki1_1_BkfCnt1_1(i), 64, 15 * CInt(ch_Teki1_1_BkfCnt1_1(i)))
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs6_0_Bkf01.Image, ch_Teki1_1_Px(i) - 82, ch_Teki1_1_Py(i) - 134 + 21 - 19 * ch_Teki1_1_BkfCnt1_1(i), 30, 19 * CInt(ch_Teki1_1_BkfCnt1_1(i)))
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs6_0_Bkf01.Image, ch_Teki1_1_Px(i) + 82, ch_Teki1_1_Py(i) - 134 + 21 - 19 * ch_Teki1_1_BkfCnt1_1(i), 30, 19 * CInt(ch_Teki1_1_BkfCnt1_1(i)))
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs6_0.Image, ch_Teki1_1_Px(i) - 105, ch_Teki1_1_Py(i) - 134, 240, 298)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs6_1.Image, ch_Teki1_1_Px(i) - 67, ch_Teki1_1_Py(i) - 134 + 150, 164, 200)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs6_2.Image, ch_Teki1_1_Px(i) - 118, ch_Teki1_1_Py(i) - 134 + 99, 266, 380)
+                            g.DrawImage(PicSt6_Sfs6_0_Bkf00.Image, ch_Teki1_1_Px(i) - 17, ch_Teki1_1_Py(i) - 134 + 51 - 15 * ch_Teki1_1_BkfCnt1_1(i), 64, 15 * CInt(ch_Teki1_1_BkfCnt1_1(i)))
+                            g.DrawImage(PicSt6_Sfs6_0_Bkf01.Image, ch_Teki1_1_Px(i) - 82, ch_Teki1_1_Py(i) - 134 + 21 - 19 * ch_Teki1_1_BkfCnt1_1(i), 30, 19 * CInt(ch_Teki1_1_BkfCnt1_1(i)))
+                            g.DrawImage(PicSt6_Sfs6_0_Bkf01.Image, ch_Teki1_1_Px(i) + 82, ch_Teki1_1_Py(i) - 134 + 21 - 19 * ch_Teki1_1_BkfCnt1_1(i), 30, 19 * CInt(ch_Teki1_1_BkfCnt1_1(i)))
+                            g.DrawImage(PicSt6_Sfs6_0.Image, ch_Teki1_1_Px(i) - 105, ch_Teki1_1_Py(i) - 134, 240, 298)
+                            g.DrawImage(PicSt6_Sfs6_1.Image, ch_Teki1_1_Px(i) - 67, ch_Teki1_1_Py(i) - 134 + 150, 164, 200)
+                            g.DrawImage(PicSt6_Sfs6_2.Image, ch_Teki1_1_Px(i) - 118, ch_Teki1_1_Py(i) - 134 + 99, 266, 380)
 
                         End If
 
@@ -399,6 +412,8 @@ Partial Public Class Form1
                                 bCopy2.DrawImage(PicSt6_Sfs7_3o.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Teki1_1_Px(i) - 44, ch_Teki1_1_Py(i) - 52 + 14), New System.Drawing.Size(118, 188)), New Rectangle(New Point(0, 0), New Size(118, 188)), GraphicsUnit.Pixel)
                                 bCopy2.DrawImage(PicSt6_Sfs7_2o.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Teki1_1_Px(i) - 99, ch_Teki1_1_Py(i) - 52), New System.Drawing.Size(218, 134)), New Rectangle(New Point(0, 0), New Size(218, 134)), GraphicsUnit.Pixel)
 
+                                r1.Dispose()
+                                bCopy2.Dispose()
                             End If
 
                         End If
@@ -454,6 +469,8 @@ Partial Public Class Form1
                                     bCopy2.DrawImage(PicSt6_Sfs7_0.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Teki1_1_Px(i) - 105, ch_Teki1_1_Py(i) - 134), New System.Drawing.Size(240, 298)), New Rectangle(New Point(0, 0), New Size(240, 298)), GraphicsUnit.Pixel)
                                     bCopy2.DrawImage(PicSt6_Sfs7_1.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Teki1_1_Px(i) - 66, ch_Teki1_1_Py(i) - 134 + 85), New System.Drawing.Size(162, 424)), New Rectangle(New Point(0, 0), New Size(162, 424)), GraphicsUnit.Pixel)
 
+                                    r1.Dispose()
+                                    bCopy2.Dispose()
                                 Else
 
                                     ' In this branch no transform is set, so nothing turns with
@@ -461,13 +478,13 @@ Partial Public Class Form1
                                     ' 15 and grow upward from a bottom held at Py − 4. At
                                     ' BkfCnt1_1 = 0 they are still 1 px tall. Only the top-left 12
                                     ' × 8 pixels of the image are used.
-                                    Graphics.FromImage(CanvasWork).DrawImage(picMyshot1yg.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Teki1_1_Px(i) + 10 - 11, ch_Teki1_1_Py(i) - 5 - 10 * CInt(ch_Teki1_1_BkfCnt1_1(i))), New System.Drawing.Size(10, 1 + 10 * CInt(ch_Teki1_1_BkfCnt1_1(i)))), New Rectangle(New Point(0, 0), New Size(12, 8)), GraphicsUnit.Pixel)
+                                    g.DrawImage(picMyshot1yg.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Teki1_1_Px(i) + 10 - 11, ch_Teki1_1_Py(i) - 5 - 10 * CInt(ch_Teki1_1_BkfCnt1_1(i))), New System.Drawing.Size(10, 1 + 10 * CInt(ch_Teki1_1_BkfCnt1_1(i)))), New Rectangle(New Point(0, 0), New Size(12, 8)), GraphicsUnit.Pixel)
                                     '音符の位置
-                                    Graphics.FromImage(CanvasWork).DrawImage(picMyshot1yg.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Teki1_1_Px(i) + 10 + 11, ch_Teki1_1_Py(i) - 5 - 10 * CInt(ch_Teki1_1_BkfCnt1_1(i))), New System.Drawing.Size(10, 1 + 10 * CInt(ch_Teki1_1_BkfCnt1_1(i)))), New Rectangle(New Point(0, 0), New Size(12, 8)), GraphicsUnit.Pixel)
+                                    g.DrawImage(picMyshot1yg.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Teki1_1_Px(i) + 10 + 11, ch_Teki1_1_Py(i) - 5 - 10 * CInt(ch_Teki1_1_BkfCnt1_1(i))), New System.Drawing.Size(10, 1 + 10 * CInt(ch_Teki1_1_BkfCnt1_1(i)))), New Rectangle(New Point(0, 0), New Size(12, 8)), GraphicsUnit.Pixel)
                                     '体
                                     '見かけ上の大きさ
-                                    Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs7_0.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Teki1_1_Px(i) - 105, ch_Teki1_1_Py(i) - 134), New System.Drawing.Size(240, 298)), New Rectangle(New Point(0, 0), New Size(240, 298)), GraphicsUnit.Pixel)
-                                    Graphics.FromImage(CanvasWork).DrawImage(PicSt6_Sfs7_1.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Teki1_1_Px(i) - 66, ch_Teki1_1_Py(i) - 134 + 85), New System.Drawing.Size(162, 424)), New Rectangle(New Point(0, 0), New Size(162, 424)), GraphicsUnit.Pixel)
+                                    g.DrawImage(PicSt6_Sfs7_0.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Teki1_1_Px(i) - 105, ch_Teki1_1_Py(i) - 134), New System.Drawing.Size(240, 298)), New Rectangle(New Point(0, 0), New Size(240, 298)), GraphicsUnit.Pixel)
+                                    g.DrawImage(PicSt6_Sfs7_1.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Teki1_1_Px(i) - 66, ch_Teki1_1_Py(i) - 134 + 85), New System.Drawing.Size(162, 424)), New Rectangle(New Point(0, 0), New Size(162, 424)), GraphicsUnit.Pixel)
                                 End If
                             End If
 
@@ -487,6 +504,7 @@ Partial Public Class Form1
 
         End If
 
+        g.Dispose()
     End Sub
 
 

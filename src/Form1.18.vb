@@ -131,6 +131,12 @@ Partial Public Class Form1
                                           36, 64)   '*20200209
                             End If
 
+                            g23.Dispose()
+                            g24.Dispose()
+                            g25.Dispose()
+                            g26.Dispose()
+                            m1.Dispose()
+                            g1.Dispose()
                         End If
 
                         '---------------------------------------------------
@@ -178,6 +184,10 @@ Partial Public Class Form1
                                                ch_Teki1_1_Px(i) - 66, ch_Teki1_1_Py(i) - 79 + 38,
                                              162, 424)   '*20200301
 
+                            g3.Dispose()
+                            g4.Dispose()
+                            g5.Dispose()
+                            g6.Dispose()
                         End If
 
                         '-----------------------------------------------------
@@ -219,6 +229,10 @@ Partial Public Class Form1
                                             ch_Teki1_1_Px(i) - 118, ch_Teki1_1_Py(i) - 79 + 64,
                                           266, 380)   '*20200301
 
+                            g7.Dispose()
+                            g8.Dispose()
+                            g9.Dispose()
+                            g10.Dispose()
                         End If
 
 
@@ -272,6 +286,11 @@ Partial Public Class Form1
                                               ch_Teki1_1_Px(i) - 29 - 15, ch_Teki1_1_Py(i) - 79,
                                               118, 188)   '*20200212
 
+                            g11.Dispose()
+                            g12.Dispose()
+                            g13.Dispose()
+                            g14.Dispose()
+                            g15.Dispose()
                         End If
 
                         '----------------------------------------------------
@@ -336,6 +355,13 @@ Partial Public Class Form1
                                           CInt(ch_Teki1_1_Px(i) - 36 + 51 + 0.3 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 79 - 42,
                                           102, 188)   '*20200215
 
+                            g16.Dispose()
+                            g17.Dispose()
+                            g18.Dispose()
+                            g19.Dispose()
+                            g20.Dispose()
+                            g21.Dispose()
+                            g22.Dispose()
                         End If
 
                         '----------------------------------------------------
@@ -382,6 +408,10 @@ Partial Public Class Form1
                             g37.DrawImage(PicSt7_Sfs3_0.Image,
                                         ch_Teki1_1_Px(i) - 29 - 65, ch_Teki1_1_Py(i) - 52,
                                         218, 134)   '*20200209
+                            g34.Dispose()
+                            g35.Dispose()
+                            g36.Dispose()
+                            g37.Dispose()
                         End If
 
                         '--------------------------------------------------
@@ -516,6 +546,18 @@ Partial Public Class Form1
                                              CInt(ch_Teki1_1_Px(i) - 29 - 65 + 109 + 1.7 * ch_Teki1_1_Rt1_2(i) + 74 + 7), ch_Teki1_1_Py(i) - 52 - 52 + 100 - 10 * (ch_Teki1_1_Rt1_4(i)) + 22 + 53,
                                              56, 64)   '*20200719
                             End If
+                            g43.Dispose()
+                            g44.Dispose()
+                            g45.Dispose()
+                            g46.Dispose()
+                            g47.Dispose()
+                            g48.Dispose()
+                            m10.Dispose()
+                            g49.Dispose()
+                            g51.Dispose()
+                            g52.Dispose()
+                            m11.Dispose()
+                            g53.Dispose()
                         End If
 
                         '--------------------------------------------------
@@ -701,6 +743,25 @@ Partial Public Class Form1
                                         78, 96)    '*20200315
 
                             End If
+                            g54.Dispose()
+                            g55.Dispose()
+                            g56.Dispose()
+                            g57.Dispose()
+                            g58.Dispose()
+                            g59.Dispose()
+                            g60.Dispose()
+                            g61.Dispose()
+                            g62.Dispose()
+                            g63.Dispose()
+                            g64.Dispose()
+                            m15.Dispose()
+                            g66.Dispose()
+                            g67.Dispose()
+                            g68.Dispose()
+                            g69.Dispose()
+                            g70.Dispose()
+                            m18.Dispose()
+                            g71.Dispose()
                         End If
 
                         '--------------------------------------------------
@@ -944,6 +1005,30 @@ Partial Public Class Form1
                                         72, 88)  '*20200326
                             End If
 
+                            g72.Dispose()
+                            g73.Dispose()
+                            g74.Dispose()
+                            g75.Dispose()
+                            g76.Dispose()
+                            g77.Dispose()
+                            g78.Dispose()
+                            g79.Dispose()
+                            g80.Dispose()
+                            m19.Dispose()
+                            g81.Dispose()
+                            g83.Dispose()
+                            g84.Dispose()
+                            g85.Dispose()
+                            m20.Dispose()
+                            g86.Dispose()
+                            g87.Dispose()
+                            g88.Dispose()
+                            m21.Dispose()
+                            g89.Dispose()
+                            g90.Dispose()
+                            g91.Dispose()
+                            m22.Dispose()
+                            g92.Dispose()
                         End If
 
                         '----------------------------------------------------------
@@ -1174,6 +1259,29 @@ Partial Public Class Form1
                                        CInt(ch_Teki1_1_Px(i) - 39 - 21 + 120 + 1.7 * ch_Teki1_1_Rt1_2(i) + 1.9 * ch_Teki1_1_Rt1_3(i) + 12.2 * ch_Teki1_1_Rt1_4(i) + 16 + 13), ch_Teki1_1_Py(i) - 52 - 52 + 100 - 10 * (ch_Teki1_1_Rt1_4(i)) - 180 - 117 + 124 + 129,
                                        92, 106)   '*20200405
                             End If
+                            g93.Dispose()
+                            g94.Dispose()
+                            g95.Dispose()
+                            g96.Dispose()
+                            g97.Dispose()
+                            g98.Dispose()
+                            g99.Dispose()
+                            g100.Dispose()
+                            g101.Dispose()
+                            g102.Dispose()
+                            m24.Dispose()
+                            g103.Dispose()
+                            g104.Dispose()
+                            g105.Dispose()
+                            g106.Dispose()
+                            m25.Dispose()
+                            g107.Dispose()
+                            g108.Dispose()
+                            m26.Dispose()
+                            g109.Dispose()
+                            g110.Dispose()
+                            m27.Dispose()
+                            g111.Dispose()
                         End If
 
                         '--------------------------------------------------
@@ -1429,6 +1537,37 @@ Partial Public Class Form1
                         CInt(ch_Teki1_1_Px(i) - 75 + 90 + 1.1 * ch_Teki1_1_Rt1_2(i) + (66 - 13) + 3), ch_Teki1_1_Py(i) - 46 - 31 - 67 - 115 + 135 + 70,
                         68, 102)   '*20200421
                             End If
+                            m28.Dispose()
+                            g112.Dispose()
+                            m29.Dispose()
+                            g113.Dispose()
+                            m30.Dispose()
+                            g114.Dispose()
+                            m31.Dispose()
+                            g115.Dispose()
+                            g116.Dispose()
+                            g117.Dispose()
+                            g118.Dispose()
+                            g119.Dispose()
+                            g120.Dispose()
+                            m32.Dispose()
+                            g121.Dispose()
+                            m33.Dispose()
+                            g122.Dispose()
+                            m34.Dispose()
+                            g123.Dispose()
+                            m35.Dispose()
+                            g124.Dispose()
+                            m36.Dispose()
+                            g125.Dispose()
+                            m38.Dispose()
+                            g127.Dispose()
+                            m39.Dispose()
+                            g128.Dispose()
+                            m40.Dispose()
+                            g129.Dispose()
+                            m41.Dispose()
+                            g130.Dispose()
                         End If
                         '-------------------------------------------
                         '20210626

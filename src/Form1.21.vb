@@ -113,6 +113,7 @@ Partial Public Class Form1
                             g.DrawImage(PicSt6_Sfs6_1_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_V1_Val0_0_0_x(i, j) - 5, ch_Teki1_1_C_V1_Val0_0_0_y(i, j) - 17), New Size(10, 34)), New Rectangle(New Point(0, 0), New Size(10, 34)), GraphicsUnit.Pixel)
                         End If
                         g.Dispose()
+                        rt.Dispose()
                     End If
                 Next j
             Next i

@@ -200,6 +200,8 @@ Partial Public Class Form1
 							drawSrc = New Rectangle(New Point(0, 0), New Size(16, 46))
 							objGraphics.DrawImage(Me.PicSt7_Sfs2_2_Val00.Image, New Rectangle(drawSp, drawSz), drawSrc, GraphicsUnit.Pixel)
 						End If
+						mat.Dispose()
+						objGraphics.Dispose()
 					End If
 					
 				Next
@@ -217,6 +219,8 @@ Partial Public Class Form1
 							drawSrc = New Rectangle(New Point(0, 0), New Size(16, 42))
 							objGraphics.DrawImage(Me.PicSt7_Sfs7_0_Val03.Image, New Rectangle(drawSp, drawSz), drawSrc, GraphicsUnit.Pixel)
 						End If
+						mat.Dispose()
+						objGraphics.Dispose()
 					End If
 					
 				Next

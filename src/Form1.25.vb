@@ -122,6 +122,8 @@ Partial Public Class Form1
                             )
                         End If
 
+                        mt.Dispose()
+                        g.Dispose()
                     End If
                 Next j0
             Next i0
@@ -145,6 +147,8 @@ Partial Public Class Form1
                             )
                         End If
 
+                        mt.Dispose()
+                        g.Dispose()
                     End If
                 Next j0
             Next i0
@@ -166,6 +170,8 @@ Partial Public Class Form1
                             GraphicsUnit.Pixel
                             )
                         End If
+                        mt.Dispose()
+                        g.Dispose()
                     End If
                 Next j0
             Next i0

@@ -56,6 +56,8 @@ Partial Public Class Form1
             New Point(ch_Teki1_1_C_L_V5_Val0_0_0_x(i, j) - 12, ch_Teki1_1_C_L_V5_Val0_0_0_y(i, j) - 28), _
             New Size(24, 56)), _
             New Rectangle(New Point(0, 0), New Size(24, 56)), GraphicsUnit.Pixel)
+                        tx1.Dispose()
+                        gr1.Dispose()
                     End If
                 Next
             Next
@@ -73,6 +75,8 @@ Partial Public Class Form1
             New Point(ch_Teki1_1_C_L_V5_Val0_0_0_x(i, j) - 8, ch_Teki1_1_C_L_V5_Val0_0_0_y(i, j) - 21), _
             New Size(16, 42)), _
             New Rectangle(New Point(0, 0), New Size(16, 42)), GraphicsUnit.Pixel)
+                        tx1.Dispose()
+                        gr1.Dispose()
                     End If
                 Next
             Next
@@ -100,6 +104,8 @@ Partial Public Class Form1
             New Size(16, 42)), _
             New Rectangle(New Point(0, 0), New Size(16, 42)), GraphicsUnit.Pixel)
                         End If
+                        tx1.Dispose()
+                        gr1.Dispose()
                     End If
                 Next
             Next

@@ -128,7 +128,9 @@ Partial Public Class Form1
             End Using
         Else
             ' Any m_Back_On other than 1 blanks x WG, width B270, height B480 instead.
-            Graphics.FromImage(CanvasWork).FillRectangle(Brushes.Black, WG, 0, B270, B480)
+            Using g As Graphics = Graphics.FromImage(CanvasWork)
+                g.FillRectangle(Brushes.Black, WG, 0, B270, B480)
+            End Using
         End If
     End Sub
 
@@ -196,7 +198,9 @@ Partial Public Class Form1
                 PY = CInt(360 - 2.8800000000000003 * (m_GameTime - Suu501))
                 DX = CInt(5.120000000000001 * (m_GameTime - Suu501))
                 DY = CInt(5.760000000000001 * (m_GameTime - Suu501))
-                Graphics.FromImage(CanvasWork).DrawImage(PicBack6_0_1.Image, New Rectangle(New Point(PX, PY), New Size(DX, DY)), New Rectangle(New Point(0, 0), New Size(640, 720)), GraphicsUnit.Pixel)
+                Using g As Graphics = Graphics.FromImage(CanvasWork)
+                    g.DrawImage(PicBack6_0_1.Image, New Rectangle(New Point(PX, PY), New Size(DX, DY)), New Rectangle(New Point(0, 0), New Size(640, 720)), GraphicsUnit.Pixel)
+                End Using
             End If
         End If
     End Sub
@@ -276,6 +280,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub DisplayBack_Wide_0_0_0(ByVal CanvasWork As Bitmap)
+        Dim g As Graphics = Graphics.FromImage(CanvasWork)
         ' Drawn only when m_Screen_No is 1. Background 0 has no wide image here.
         If (m_Screen_No = 1) Then
             If (m_Back_On = 1) Then
@@ -306,10 +311,11 @@ Partial Public Class Form1
             Else
                 ' These bands are a fixed 320 px wide at x 0 and x 960, independent of WG and
                 ' B270.
-                Graphics.FromImage(CanvasWork).FillRectangle(Brushes.Black, 0, 0, 320, B480)
-                Graphics.FromImage(CanvasWork).FillRectangle(Brushes.Black, 960, 0, 320, B480)
+                g.FillRectangle(Brushes.Black, 0, 0, 320, B480)
+                g.FillRectangle(Brushes.Black, 960, 0, 320, B480)
             End If
         End If
+        g.Dispose()
     End Sub
 
     ''' <summary>
@@ -325,7 +331,9 @@ Partial Public Class Form1
         ' Drawn before ImageCg1, so it stays underneath until the slide clears it. At r = 164 this
         ' and the first spin-out frame both draw the same unrotated square.
         If (m_GameTime >= (Suu200 + 37)) And (m_GameTime <= (Suu200 + 164)) Then
-            Graphics.FromImage(CanvasWork).DrawImage(ImageCg2, WG + 50, 90, 540, 540)
+            Using g As Graphics = Graphics.FromImage(CanvasWork)
+                g.DrawImage(ImageCg2, WG + 50, 90, 540, 540)
+            End Using
         End If
         If (m_GameTime >= (Suu200 + 164)) And (m_GameTime <= (Suu200 + 200)) Then
             ' Spin-out: the square shrinks 15 px and turns -10 degrees per frame about (640, 360).
@@ -357,23 +365,33 @@ Partial Public Class Form1
             End Using
         End If
         If (m_GameTime >= (Suu200 + 37)) And (m_GameTime <= (Suu200 + 50)) Then
-            Graphics.FromImage(CanvasWork).DrawImage(ImageCg1, WG + 50, 90, 540, 540)
+            Using g As Graphics = Graphics.FromImage(CanvasWork)
+                g.DrawImage(ImageCg1, WG + 50, 90, 540, 540)
+            End Using
         End If
         ' M_St sets the slide direction: 0 left and 2 right at 70 px per frame, 1 up and 3 down at
         ' 50. By r = 70 the picture has moved 1330 or 950 px. Any other M_St makes ImageCg1 vanish
         ' after r = 50.
         If (m_GameTime >= (Suu200 + 51)) And (m_GameTime <= (Suu200 + 70)) Then
             If (M_St = 0) Then
-                Graphics.FromImage(CanvasWork).DrawImage(ImageCg1, WG + 50 - 70 * (m_GameTime - (Suu200 + 51)), 90, 540, 540)
+                Using g As Graphics = Graphics.FromImage(CanvasWork)
+                    g.DrawImage(ImageCg1, WG + 50 - 70 * (m_GameTime - (Suu200 + 51)), 90, 540, 540)
+                End Using
             End If
             If (M_St = 1) Then
-                Graphics.FromImage(CanvasWork).DrawImage(ImageCg1, WG + 50, 90 - 50 * (m_GameTime - (Suu200 + 51)), 540, 540)
+                Using g As Graphics = Graphics.FromImage(CanvasWork)
+                    g.DrawImage(ImageCg1, WG + 50, 90 - 50 * (m_GameTime - (Suu200 + 51)), 540, 540)
+                End Using
             End If
             If (M_St = 2) Then
-                Graphics.FromImage(CanvasWork).DrawImage(ImageCg1, WG + 50 + 70 * (m_GameTime - (Suu200 + 51)), 90, 540, 540)
+                Using g As Graphics = Graphics.FromImage(CanvasWork)
+                    g.DrawImage(ImageCg1, WG + 50 + 70 * (m_GameTime - (Suu200 + 51)), 90, 540, 540)
+                End Using
             End If
             If (M_St = 3) Then
-                Graphics.FromImage(CanvasWork).DrawImage(ImageCg1, WG + 50, 90 + 50 * (m_GameTime - (Suu200 + 51)), 540, 540)
+                Using g As Graphics = Graphics.FromImage(CanvasWork)
+                    g.DrawImage(ImageCg1, WG + 50, 90 + 50 * (m_GameTime - (Suu200 + 51)), 540, 540)
+                End Using
             End If
         End If
     End Sub
@@ -416,23 +434,25 @@ Partial Public Class Form1
     End Sub
 
     Private Sub DisplayPtnLayerImage1_1_1(ByVal CanvasWork As Bitmap, ByVal Img As Image)
+        Dim g As Graphics = Graphics.FromImage(CanvasWork)
         ' Slides in from 600 px right of rest at 3 px per frame; at frame 400 it is still 3 px
         ' right, then from 401 to 1200 it sits at rest.
         If (m_GameTime >= 201) And (m_GameTime <= 400) Then
-            Graphics.FromImage(CanvasWork).DrawImage(Img, New Rectangle(New Point(CInt((B270 - 360) / 2 + WG + 200 + 600 - 3 * (m_GameTime - 201)), CInt((B480 - 800) / 2 + 200)), New Size(360, 800)), New Rectangle(New Point(0, 0), New Size(360, 800)), GraphicsUnit.Pixel)
+            g.DrawImage(Img, New Rectangle(New Point(CInt((B270 - 360) / 2 + WG + 200 + 600 - 3 * (m_GameTime - 201)), CInt((B480 - 800) / 2 + 200)), New Size(360, 800)), New Rectangle(New Point(0, 0), New Size(360, 800)), GraphicsUnit.Pixel)
         End If
 
         If (m_GameTime >= 401) And (m_GameTime <= 1200) Then
             ' Rest position centres the 360 x 800 image within B270 by B480 from WG, then shifts
             ' it 200 right and 200 down.
-            Graphics.FromImage(CanvasWork).DrawImage(Img, New Rectangle(New Point(CInt((B270 - 360) / 2 + WG + 200), CInt((B480 - 800) / 2 + 200)), New Size(360, 800)), New Rectangle(New Point(0, 0), New Size(360, 800)), GraphicsUnit.Pixel)
+            g.DrawImage(Img, New Rectangle(New Point(CInt((B270 - 360) / 2 + WG + 200), CInt((B480 - 800) / 2 + 200)), New Size(360, 800)), New Rectangle(New Point(0, 0), New Size(360, 800)), GraphicsUnit.Pixel)
         End If
 
         ' Moves left 3 px per frame, reaching 1197 px by frame 1600; after that it is not drawn.
         If (m_GameTime >= 1201) And (m_GameTime <= 1600) Then
-            Graphics.FromImage(CanvasWork).DrawImage(Img, New Rectangle(New Point(CInt((B270 - 360) / 2 + WG + 200 - 3 * (m_GameTime - 1201)), CInt((B480 - 800) / 2 + 200)), New Size(360, 800)), New Rectangle(New Point(0, 0), New Size(360, 800)), GraphicsUnit.Pixel)
+            g.DrawImage(Img, New Rectangle(New Point(CInt((B270 - 360) / 2 + WG + 200 - 3 * (m_GameTime - 1201)), CInt((B480 - 800) / 2 + 200)), New Size(360, 800)), New Rectangle(New Point(0, 0), New Size(360, 800)), GraphicsUnit.Pixel)
         End If
 
+        g.Dispose()
     End Sub
 
 End Class

@@ -9,6 +9,7 @@ Partial Public Class Form1
 	
 	'+++++++++++++++263 to 457
 	Private Sub DrawScoreRanking1_1_1(ByVal CanvasWork As System.Drawing.Bitmap)
+		Dim g As Graphics = Graphics.FromImage(CanvasWork)
 		'+++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++
 		'スコアランキングの表示（２）＃＃＃　＜＊＜＊＜＊＜＊＜＊＜＊＜＃＃＃
 		'リザルト表示へ移行は実行しないのでここでスコアランキングの表示を行う。
@@ -44,16 +45,16 @@ Partial Public Class Form1
 				' window. After 720 this method draws only the layer image.
 				If (m_GameTime >= 221 + S2 And m_GameTime <= 1120 - S1 + S2) Then
 					If m_Jiki_No = 1 Then
-						Graphics.FromImage(CanvasWork).DrawString("1P SCORE RANKING", F1, Br1, myPointf)
+						g.DrawString("1P SCORE RANKING", F1, Br1, myPointf)
 					End If
 					If m_Jiki_No = 2 Then
-						Graphics.FromImage(CanvasWork).DrawString("2P SCORE RANKING", F1, Br1, myPointf)
+						g.DrawString("2P SCORE RANKING", F1, Br1, myPointf)
 					End If
 					If m_Jiki_No = 3 Then
-						Graphics.FromImage(CanvasWork).DrawString("3P SCORE RANKING", F1, Br1, myPointf)
+						g.DrawString("3P SCORE RANKING", F1, Br1, myPointf)
 					End If
 					If m_Jiki_No = 4 Then
-						Graphics.FromImage(CanvasWork).DrawString("4P SCORE RANKING", F1, Br1, myPointf)
+						g.DrawString("4P SCORE RANKING", F1, Br1, myPointf)
 					End If
 				End If
 				Dim F2 As New Font("Geneva", 8, FontStyle.Bold)
@@ -100,140 +101,147 @@ Partial Public Class Form1
 				' Row k (0 to 11) appears at 241 + 20k and goes at 710 - 10k, so rows enter top
 				' down and leave bottom up. Row 11 shows only from 461 to 600.
 				If (m_GameTime >= 241 + S2 And m_GameTime <= 1110 - S1 + S2) Then
-					Graphics.FromImage(CanvasWork).DrawString("SC_NO_01 : " & Str(m_Score), F2, FB, P0)
+					g.DrawString("SC_NO_01 : " & Str(m_Score), F2, FB, P0)
 				End If
 				If (m_GameTime >= 261 + S2 And m_GameTime <= 1100 - S1 + S2) Then
 					' Each row shows the score less 322 per step, so row 3 shows m_Score - 966. A
 					' score below the step gives a negative value. Str puts a leading space before
 					' non-negative numbers and a minus sign before negative ones.
-					Graphics.FromImage(CanvasWork).DrawString("SC_NO_02 : " & Str(m_Score - 322), F2, FB, P1)
+					g.DrawString("SC_NO_02 : " & Str(m_Score - 322), F2, FB, P1)
 				End If
 				If (m_GameTime >= 281 + S2 And m_GameTime <= 1090 - S1 + S2) Then
-					Graphics.FromImage(CanvasWork).DrawString("SC_NO_03 : " & Str(m_Score - 644), F2, FB, P2)
+					g.DrawString("SC_NO_03 : " & Str(m_Score - 644), F2, FB, P2)
 				End If
 				If (m_GameTime >= 301 + S2 And m_GameTime <= 1080 - S1 + S2) Then
-					Graphics.FromImage(CanvasWork).DrawString("SC_NO_04 : " & Str(m_Score - 966), F2, FB, P3)
+					g.DrawString("SC_NO_04 : " & Str(m_Score - 966), F2, FB, P3)
 				End If
 				If (m_GameTime >= 321 + S2 And m_GameTime <= 1070 - S1 + S2) Then
-					Graphics.FromImage(CanvasWork).DrawString("SC_NO_05 : " & Str(m_Score - 1288), F2, FB, P4)
+					g.DrawString("SC_NO_05 : " & Str(m_Score - 1288), F2, FB, P4)
 				End If
 				If (m_GameTime >= 341 + S2 And m_GameTime <= 1060 - S1 + S2) Then
-					Graphics.FromImage(CanvasWork).DrawString("SC_NO_06 : " & Str(m_Score - 1610), F2, FB, P5)
+					g.DrawString("SC_NO_06 : " & Str(m_Score - 1610), F2, FB, P5)
 				End If
 				If (m_GameTime >= 361 + S2 And m_GameTime <= 1050 - S1 + S2) Then
-					Graphics.FromImage(CanvasWork).DrawString("SC_NO_07 : " & Str(m_Score - 1932), F2, FB, P6)
+					g.DrawString("SC_NO_07 : " & Str(m_Score - 1932), F2, FB, P6)
 				End If
 				If (m_GameTime >= 381 + S2 And m_GameTime <= 1040 - S1 + S2) Then
-					Graphics.FromImage(CanvasWork).DrawString("SC_NO_08 : " & Str(m_Score - 2254), F2, FB, P7)
+					g.DrawString("SC_NO_08 : " & Str(m_Score - 2254), F2, FB, P7)
 				End If
 				If (m_GameTime >= 401 + S2 And m_GameTime <= 1030 - S1 + S2) Then
-					Graphics.FromImage(CanvasWork).DrawString("SC_NO_09 : " & Str(m_Score - 2576), F2, FB, P8)
+					g.DrawString("SC_NO_09 : " & Str(m_Score - 2576), F2, FB, P8)
 				End If
 				If (m_GameTime >= 421 + S2 And m_GameTime <= 1020 - S1 + S2) Then
-					Graphics.FromImage(CanvasWork).DrawString("SC_NO_10 : " & Str(m_Score - 2898), F2, FB, P9)
+					g.DrawString("SC_NO_10 : " & Str(m_Score - 2898), F2, FB, P9)
 				End If
 				If (m_GameTime >= 441 + S2 And m_GameTime <= 1010 - S1 + S2) Then
-					Graphics.FromImage(CanvasWork).DrawString("SC_NO_11 : " & Str(m_Score - 3220), F2, FB, P10)
+					g.DrawString("SC_NO_11 : " & Str(m_Score - 3220), F2, FB, P10)
 				End If
 				If (m_GameTime >= 461 + S2 And m_GameTime <= 1000 - S1 + S2) Then
-					Graphics.FromImage(CanvasWork).DrawString("SC_NO_12 : " & Str(m_Score - 3542), F2, FB, P11)
+					g.DrawString("SC_NO_12 : " & Str(m_Score - 3542), F2, FB, P11)
 				End If
 				' The Q and R columns repeat the P column's values and timing, 150 and 300 pixels
 				' further right.
 				If (m_GameTime >= 241 + S2 And m_GameTime <= 1110 - S1 + S2) Then
-					Graphics.FromImage(CanvasWork).DrawString("SC_NO_13 : " & Str(m_Score), F2, FB, Q0)
+					g.DrawString("SC_NO_13 : " & Str(m_Score), F2, FB, Q0)
 				End If
 				If (m_GameTime >= 261 + S2 And m_GameTime <= 1100 - S1 + S2) Then
-					Graphics.FromImage(CanvasWork).DrawString("SC_NO_14 : " & Str(m_Score - 322), F2, FB, Q1)
+					g.DrawString("SC_NO_14 : " & Str(m_Score - 322), F2, FB, Q1)
 				End If
 				If (m_GameTime >= 281 + S2 And m_GameTime <= 1090 - S1 + S2) Then
-					Graphics.FromImage(CanvasWork).DrawString("SC_NO_15 : " & Str(m_Score - 644), F2, FB, Q2)
+					g.DrawString("SC_NO_15 : " & Str(m_Score - 644), F2, FB, Q2)
 				End If
 				If (m_GameTime >= 301 + S2 And m_GameTime <= 1080 - S1 + S2) Then
-					Graphics.FromImage(CanvasWork).DrawString("SC_NO_16 : " & Str(m_Score - 966), F2, FB, Q3)
+					g.DrawString("SC_NO_16 : " & Str(m_Score - 966), F2, FB, Q3)
 				End If
 				If (m_GameTime >= 321 + S2 And m_GameTime <= 1070 - S1 + S2) Then
-					Graphics.FromImage(CanvasWork).DrawString("SC_NO_17 : " & Str(m_Score - 1288), F2, FB, Q4)
+					g.DrawString("SC_NO_17 : " & Str(m_Score - 1288), F2, FB, Q4)
 				End If
 				If (m_GameTime >= 341 + S2 And m_GameTime <= 1060 - S1 + S2) Then
-					Graphics.FromImage(CanvasWork).DrawString("SC_NO_18 : " & Str(m_Score - 1610), F2, FB, Q5)
+					g.DrawString("SC_NO_18 : " & Str(m_Score - 1610), F2, FB, Q5)
 				End If
 				If (m_GameTime >= 361 + S2 And m_GameTime <= 1050 - S1 + S2) Then
-					Graphics.FromImage(CanvasWork).DrawString("SC_NO_19 : " & Str(m_Score - 1932), F2, FB, Q6)
+					g.DrawString("SC_NO_19 : " & Str(m_Score - 1932), F2, FB, Q6)
 				End If
 				If (m_GameTime >= 381 + S2 And m_GameTime <= 1040 - S1 + S2) Then
-					Graphics.FromImage(CanvasWork).DrawString("SC_NO_20 : " & Str(m_Score - 2254), F2, FB, Q7)
+					g.DrawString("SC_NO_20 : " & Str(m_Score - 2254), F2, FB, Q7)
 				End If
 				If (m_GameTime >= 401 + S2 And m_GameTime <= 1030 - S1 + S2) Then
-					Graphics.FromImage(CanvasWork).DrawString("SC_NO_21 : " & Str(m_Score - 2576), F2, FB, Q8)
+					g.DrawString("SC_NO_21 : " & Str(m_Score - 2576), F2, FB, Q8)
 				End If
 				If (m_GameTime >= 421 + S2 And m_GameTime <= 1020 - S1 + S2) Then
-					Graphics.FromImage(CanvasWork).DrawString("SC_NO_22 : " & Str(m_Score - 2898), F2, FB, Q9)
+					g.DrawString("SC_NO_22 : " & Str(m_Score - 2898), F2, FB, Q9)
 				End If
 				If (m_GameTime >= 441 + S2 And m_GameTime <= 1010 - S1 + S2) Then
-					Graphics.FromImage(CanvasWork).DrawString("SC_NO_23 : " & Str(m_Score - 3220), F2, FB, Q10)
+					g.DrawString("SC_NO_23 : " & Str(m_Score - 3220), F2, FB, Q10)
 				End If
 				If (m_GameTime >= 461 + S2 And m_GameTime <= 1000 - S1 + S2) Then
-					Graphics.FromImage(CanvasWork).DrawString("SC_NO_24 : " & Str(m_Score - 3542), F2, FB, Q11)
+					g.DrawString("SC_NO_24 : " & Str(m_Score - 3542), F2, FB, Q11)
 				End If
 				If (m_GameTime >= 241 + S2 And m_GameTime <= 1110 - S1 + S2) Then
-					Graphics.FromImage(CanvasWork).DrawString("SC_NO_25 : " & Str(m_Score), F2, FB, R0)
+					g.DrawString("SC_NO_25 : " & Str(m_Score), F2, FB, R0)
 				End If
 				If (m_GameTime >= 261 + S2 And m_GameTime <= 1100 - S1 + S2) Then
-					Graphics.FromImage(CanvasWork).DrawString("SC_NO_26 : " & Str(m_Score - 322), F2, FB, R1)
+					g.DrawString("SC_NO_26 : " & Str(m_Score - 322), F2, FB, R1)
 				End If
 				If (m_GameTime >= 281 + S2 And m_GameTime <= 1090 - S1 + S2) Then
-					Graphics.FromImage(CanvasWork).DrawString("SC_NO_27 : " & Str(m_Score - 644), F2, FB, R2)
+					g.DrawString("SC_NO_27 : " & Str(m_Score - 644), F2, FB, R2)
 				End If
 				If (m_GameTime >= 301 + S2 And m_GameTime <= 1080 - S1 + S2) Then
-					Graphics.FromImage(CanvasWork).DrawString("SC_NO_28 : " & Str(m_Score - 966), F2, FB, R3)
+					g.DrawString("SC_NO_28 : " & Str(m_Score - 966), F2, FB, R3)
 				End If
 				If (m_GameTime >= 321 + S2 And m_GameTime <= 1070 - S1 + S2) Then
-					Graphics.FromImage(CanvasWork).DrawString("SC_NO_29 : " & Str(m_Score - 1288), F2, FB, R4)
+					g.DrawString("SC_NO_29 : " & Str(m_Score - 1288), F2, FB, R4)
 				End If
 				If (m_GameTime >= 341 + S2 And m_GameTime <= 1060 - S1 + S2) Then
-					Graphics.FromImage(CanvasWork).DrawString("SC_NO_30 : " & Str(m_Score - 1610), F2, FB, R5)
+					g.DrawString("SC_NO_30 : " & Str(m_Score - 1610), F2, FB, R5)
 				End If
 				If (m_GameTime >= 361 + S2 And m_GameTime <= 1050 - S1 + S2) Then
-					Graphics.FromImage(CanvasWork).DrawString("SC_NO_31 : " & Str(m_Score - 1932), F2, FB, R6)
+					g.DrawString("SC_NO_31 : " & Str(m_Score - 1932), F2, FB, R6)
 				End If
 				If (m_GameTime >= 381 + S2 And m_GameTime <= 1040 - S1 + S2) Then
-					Graphics.FromImage(CanvasWork).DrawString("SC_NO_32 : " & Str(m_Score - 2254), F2, FB, R7)
+					g.DrawString("SC_NO_32 : " & Str(m_Score - 2254), F2, FB, R7)
 				End If
 				If (m_GameTime >= 401 + S2 And m_GameTime <= 1030 - S1 + S2) Then
-					Graphics.FromImage(CanvasWork).DrawString("SC_NO_33 : " & Str(m_Score - 2576), F2, FB, R8)
+					g.DrawString("SC_NO_33 : " & Str(m_Score - 2576), F2, FB, R8)
 				End If
 				If (m_GameTime >= 421 + S2 And m_GameTime <= 1020 - S1 + S2) Then
-					Graphics.FromImage(CanvasWork).DrawString("SC_NO_34 : " & Str(m_Score - 2898), F2, FB, R9)
+					g.DrawString("SC_NO_34 : " & Str(m_Score - 2898), F2, FB, R9)
 				End If
 				If (m_GameTime >= 441 + S2 And m_GameTime <= 1010 - S1 + S2) Then
-					Graphics.FromImage(CanvasWork).DrawString("SC_NO_35 : " & Str(m_Score - 3220), F2, FB, R10)
+					g.DrawString("SC_NO_35 : " & Str(m_Score - 3220), F2, FB, R10)
 				End If
 				If (m_GameTime >= 461 + S2 And m_GameTime <= 1000 - S1 + S2) Then
-					Graphics.FromImage(CanvasWork).DrawString("SC_NO_36 : " & Str(m_Score - 3542), F2, FB, R11)
+					g.DrawString("SC_NO_36 : " & Str(m_Score - 3542), F2, FB, R11)
 				End If
+				F1.Dispose()
+				Br1.Dispose()
+				F2.Dispose()
+				F3.Dispose()
+				FB.Dispose()
 			End If
 		End If
+		g.Dispose()
 	End Sub
 	''' <summary>
 	''' This is the ending sequence, run only while m_Back_No is 5: four stills, then three texts
 	''' that spin and grow in, then three text calls.
 	''' </summary>
 	Private Sub Draw_Cd_End_CG1_1(ByVal CanvasWork As System.Drawing.Bitmap) '251114
+		Dim g As Graphics = Graphics.FromImage(CanvasWork)
 		If m_Back_No = 5 Then
 			' Four stills take 100 ticks each from 4501 to 4900. They share the same 360 by 480
 			' box, so each one replaces the last in place.
 			If m_GameTime >= 4501 And m_GameTime <= 4600 Then
-				Graphics.FromImage(CanvasWork).DrawImage(PicCd_Im_0_1.Image, WG + 140, 120, 360, 480) '251102
+				g.DrawImage(PicCd_Im_0_1.Image, WG + 140, 120, 360, 480) '251102
 			End If
 			If m_GameTime >= 4601 And m_GameTime <= 4700 Then
-				Graphics.FromImage(CanvasWork).DrawImage(PicCd_Im_0_2.Image, WG + 140, 120, 360, 480) '251102
+				g.DrawImage(PicCd_Im_0_2.Image, WG + 140, 120, 360, 480) '251102
 			End If
 			If m_GameTime >= 4701 And m_GameTime <= 4800 Then
-				Graphics.FromImage(CanvasWork).DrawImage(PicCd_Im_0_3.Image, WG + 140, 120, 360, 480) '251102
+				g.DrawImage(PicCd_Im_0_3.Image, WG + 140, 120, 360, 480) '251102
 			End If
 			If m_GameTime >= 4801 And m_GameTime <= 4900 Then
-				Graphics.FromImage(CanvasWork).DrawImage(PicCd_Im_0_4.Image, WG + 140, 120, 360, 480) '251102
+				g.DrawImage(PicCd_Im_0_4.Image, WG + 140, 120, 360, 480) '251102
 			End If
 			If (m_GameTime >= 4901 And m_GameTime <= 5100) Then
 				If (m_Back_No < 0) Then
@@ -254,10 +262,12 @@ Partial Public Class Form1
 							' centred while it grows. At t = 36 the size would be 360 by 478.8,
 							' close to the 360 by 480 drawn from 4937.
 							.DrawImage(PicEndText0_1.Image, CSng(WG + B270 / 2 - 5.0# * (m_GameTime - 4901)), CSng(B480 / 2 - 6.65 * (m_GameTime - 4901)), 10 * (m_GameTime - 4901), CSng(13.3 * (m_GameTime - 4901)))
+							.Dispose()
 						End With
+						M1.Dispose()
 					End If
 					If (m_GameTime >= 4937 And m_GameTime <= 5100) Then
-						Graphics.FromImage(CanvasWork).DrawImage(PicEndText0_1.Image, WG + 140, 120, 360, 480) '251102
+						g.DrawImage(PicEndText0_1.Image, WG + 140, 120, 360, 480) '251102
 					End If
 				End If
 			End If
@@ -272,10 +282,12 @@ Partial Public Class Form1
 						With Graphics.FromImage(CanvasWork)
 							.Transform = M1
 							.DrawImage(PicEndText0_2.Image, CSng(WG + B270 / 2 - 5.0# * (m_GameTime - 5101)), CSng(B480 / 2 - 6.65 * (m_GameTime - 5101)), 10 * (m_GameTime - 5101), CSng(13.3 * (m_GameTime - 5101)))
+							.Dispose()
 						End With
+						M1.Dispose()
 					End If
 					If (m_GameTime >= 5137 And m_GameTime <= 5300) Then
-						Graphics.FromImage(CanvasWork).DrawImage(PicEndText0_2.Image, WG + 140, 120, 360, 480) '251102
+						g.DrawImage(PicEndText0_2.Image, WG + 140, 120, 360, 480) '251102
 					End If
 				End If
 			End If
@@ -288,10 +300,12 @@ Partial Public Class Form1
 						With Graphics.FromImage(CanvasWork)
 							.Transform = M1
 							.DrawImage(PicEndText0_3.Image, CSng(WG + B270 / 2 - 5.0# * (m_GameTime - 5301)), CSng(B480 / 2 - 6.65 * (m_GameTime - 5301)), 10 * (m_GameTime - 5301), CSng(13.3 * (m_GameTime - 5301)))
+							.Dispose()
 						End With
+						M1.Dispose()
 					End If
 					If (m_GameTime >= 5337 And m_GameTime <= 5500) Then
-						Graphics.FromImage(CanvasWork).DrawImage(PicEndText0_3.Image, WG + 140, 120, 360, 480) '251102
+						g.DrawImage(PicEndText0_3.Image, WG + 140, 120, 360, 480) '251102
 					End If
 				End If
 			End If
@@ -304,37 +318,42 @@ Partial Public Class Form1
 			Draw_Text_2dCg1_1_1(CanvasWork, PicText_GoodShooter_1_1.Image, 5700)
 			Draw_Text_2dCg1_1_1(CanvasWork, PicText_CGCA_1_1.Image, 5900)
 		End If
+		g.Dispose()
 	End Sub
 	''' <summary>
 	''' The layer image grows in from a point (4001 to 4100), holds (4101 to 4300), then shrinks
 	''' back (4301 to 4400).
 	''' </summary>
 	Private Sub Draw_LayerImage1_1(ByVal CanvasWork As System.Drawing.Bitmap) '251102
+		Dim g As Graphics = Graphics.FromImage(CanvasWork)
 		'Ｓノーマルタイプのアニメ
 		If m_Back_No = 5 Then
 			If m_GameTime >= 4001 And m_GameTime <= 4100 Then
 				' With t = m_GameTime - 4001, the image grows 3.6 by 8 pixels per tick out of the
 				' point 180 right of the centred left edge at y 440. At t = 100 it would be 360 by
 				' 800 at y 40, which matches the hold frame from 4101.
-				Graphics.FromImage(CanvasWork).DrawImage(PicLayerImage1_1.Image, CSng(WG + (B270 - 360) / 2 + 180 - (9.0# / 5.0#) * (m_GameTime - 4001)), CSng(360 - 4.0# * (m_GameTime - 4001) + 80), CSng((18.0# / 5.0#) * (m_GameTime - 4001)), CSng(8.0# * (m_GameTime - 4001))) '251102
+				g.DrawImage(PicLayerImage1_1.Image, CSng(WG + (B270 - 360) / 2 + 180 - (9.0# / 5.0#) * (m_GameTime - 4001)), CSng(360 - 4.0# * (m_GameTime - 4001) + 80), CSng((18.0# / 5.0#) * (m_GameTime - 4001)), CSng(8.0# * (m_GameTime - 4001))) '251102
 			End If
 			If m_GameTime >= 4101 And m_GameTime <= 4300 Then
 				' (B270 - 360) / 2 centres the 360-wide image across a B270-wide span.
-				Graphics.FromImage(CanvasWork).DrawImage(PicLayerImage1_1.Image, CSng(WG + (B270 - 360) / 2), 40, 360, 800) '251102
+				g.DrawImage(PicLayerImage1_1.Image, CSng(WG + (B270 - 360) / 2), 40, 360, 800) '251102
 			End If
 			If m_GameTime >= 4301 And m_GameTime <= 4400 Then
 				' This mirrors the growth and shrinks back towards that same point. CInt rounds
 				' half to even, so at t = 99 the size is 360 - 356 = 4 by 800 - 792 = 8.
-				Graphics.FromImage(CanvasWork).DrawImage(PicLayerImage1_1.Image, CSng(WG + (B270 - 360) / 2 + (9.0# / 5.0#) * (m_GameTime - 4301)), 40 + CInt(4.0# * (m_GameTime - 4301)), 360 - CInt((18.0# / 5.0#) * (m_GameTime - 4301)), 800 - CInt(8.0# * (m_GameTime - 4301))) '251102
+				g.DrawImage(PicLayerImage1_1.Image, CSng(WG + (B270 - 360) / 2 + (9.0# / 5.0#) * (m_GameTime - 4301)), 40 + CInt(4.0# * (m_GameTime - 4301)), 360 - CInt((18.0# / 5.0#) * (m_GameTime - 4301)), 800 - CInt(8.0# * (m_GameTime - 4301))) '251102
 			End If
 			If m_GameTime >= 4401 And m_GameTime <= 4500 Then
-				Graphics.FromImage(CanvasWork).DrawImage(PicLayerImage1_1.Image, CSng(WG + 180.0# + 180.0#), 40 + 400, 0, 0) '251102
+				g.DrawImage(PicLayerImage1_1.Image, CSng(WG + 180.0# + 180.0#), 40 + 400, 0, 0) '251102
 			End If
 		End If
 
+		g.Dispose()
 	End Sub
 	Private Sub Kz_StaffRoll_01(ByVal CanvasWork As System.Drawing.Bitmap, ByVal PX As Integer, ByVal PY As Integer) '251102
+		Dim g As Graphics = Graphics.FromImage(CanvasWork)
 		' The staff picture is always scaled into 272 by 82 at (PX, PY), whatever its own size.
-		Graphics.FromImage(CanvasWork).DrawImage(PicKz_Staff_00.Image, PX, PY, 272, 82)
+		g.DrawImage(PicKz_Staff_00.Image, PX, PY, 272, 82)
+		g.Dispose()
 	End Sub
 End Class

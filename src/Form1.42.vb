@@ -37,6 +37,7 @@ Partial Public Class Form1
                             g.DrawImage(PicSt6_Sfs5_8_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Hou_L_V1_Val0_0_0_x(i, j) - 27), CInt(ch_Teki1_1_Hou_L_V1_Val0_0_0_y(i, j) - 27)), New Size(54, 54)), New Rectangle(New Point(0, 0), New Size(54, 54)), GraphicsUnit.Pixel)
                         End If
                         g.Dispose()
+                        mat.Dispose()
                     End If
                 Next
             Next
@@ -67,6 +68,7 @@ Partial Public Class Form1
                             g.DrawImage(PicSt7_Sfs7_9_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Hou_L_V1_Val0_0_0_x(i, j) - 18), CInt(ch_Teki1_1_Hou_L_V1_Val0_0_0_y(i, j) - 26)), New Size(36, 52)), New Rectangle(New Point(0, 0), New Size(36, 52)), GraphicsUnit.Pixel)
                         End If
                         g.Dispose()
+                        mat.Dispose()
                     End If
                 Next
             Next
@@ -83,6 +85,7 @@ Partial Public Class Form1
                         g.Transform = mat
                         g.DrawImage(PicSt7_Fbs0_12_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Hou_L_V1_Val0_0_0_x(i, j) - 32), CInt(ch_Teki1_1_Hou_L_V1_Val0_0_0_y(i, j) - 29)), New Size(64, 58)), New Rectangle(New Point(0, 0), New Size(64, 58)), GraphicsUnit.Pixel)
                         g.Dispose()
+                        mat.Dispose()
                     End If
                 Next
             Next
@@ -265,6 +268,7 @@ Partial Public Class Form1
                             g.DrawImage(PicSt7_Sfs7_11_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Hou_L_V1_Val1_0_0_x(i, j) - 45), CInt(ch_Teki1_1_Hou_L_V1_Val1_0_0_y(i, j) - 35)), New Size(90, 70)), New Rectangle(New Point(0, 0), New Size(90, 70)), GraphicsUnit.Pixel)
                         End If
                         g.Dispose()
+                        mat.Dispose()
                     End If
                 Next
             Next

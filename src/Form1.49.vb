@@ -622,6 +622,8 @@ Private Sub DrawTeki1_1_BW_V2_Val1_0_0(ByVal CanvasWork As Bitmap)
                                  New Rectangle(New Point(CInt(ch_Teki1_1_BW_V2_Val1_0_0_x(ie0, ie1) - 8), _
                                                          CInt(ch_Teki1_1_BW_V2_Val1_0_0_y(ie0, ie1) - 22)), New Size(16, 44)), _
                                  New Rectangle(New Point(0, 0), New Size(16, 44)), GraphicsUnit.Pixel)
+                    img_mat.Dispose()
+                    g2.Dispose()
                 End If
 
             End If

@@ -414,6 +414,8 @@ Partial Public Class Form1
                             New Rectangle(New Point(CInt(ch_Teki1_1_BW_V2_Val2_0_0_x(i, j) - 9), CInt(ch_Teki1_1_BW_V2_Val2_0_0_y(i, j) - 22)), New Size(18, 44)), _
                             New Rectangle(New Point(0, 0), New Size(18, 44)), GraphicsUnit.Pixel)
                         End If
+                        m.Dispose()
+                        g2.Dispose()
                     End If
                 Next
             Next
@@ -441,6 +443,8 @@ Partial Public Class Form1
                             New Rectangle(New Point(CInt(ch_Teki1_1_BW_V2_Val2_0_0_x(i, j) - 8), CInt(ch_Teki1_1_BW_V2_Val2_0_0_y(i, j) - 21)), New Size(16, 42)), _
                             New Rectangle(New Point(0, 0), New Size(16, 42)), GraphicsUnit.Pixel)
                         End If
+                        m.Dispose()
+                        g2.Dispose()
                     End If
                 Next
             Next
@@ -466,6 +470,8 @@ Partial Public Class Form1
                             New Rectangle(New Point(CInt(ch_Teki1_1_BW_V2_Val2_0_0_x(i, j) - 9), CInt(ch_Teki1_1_BW_V2_Val2_0_0_y(i, j) - 25)), New Size(18, 50)), _
                             New Rectangle(New Point(0, 0), New Size(18, 50)), GraphicsUnit.Pixel)
                         End If
+                        m.Dispose()
+                        g2.Dispose()
                     End If
                 Next
             Next

@@ -10,6 +10,7 @@ Partial Public Class Form1
     ''' before frame 3381.
     ''' </summary>
     Private Sub Draw_Kiroku_Hyou1_1(ByVal CanvasWork As Bitmap)
+        Dim g As Graphics = Graphics.FromImage(CanvasWork)
         Dim i3, j3, i31, j31, i32, j32, i33, j33, i34, j34, i35, j35 As Integer
 
         ' The six strips follow a nested schedule. Each strip enters 20 frames after the one above
@@ -42,80 +43,80 @@ Partial Public Class Form1
             If m_GameTime >= 3381 And m_GameTime <= 3400 Then
                 ' The source rectangle is always the full strip, so while sliding, the strip is
                 ' squeezed horizontally rather than cropped.
-                Graphics.FromImage(CanvasWork).DrawImage(PicKiroku0_1.Image, New Rectangle(New Point(WG + k3 * (520 - 27.5 * (m_GameTime - 3381)), 42 * k3), New Size(k3 * (27.5 * (m_GameTime - 3381)), 94 * k3)), New Rectangle(New Point(0, 42 * k3), New Size(520 * k3, 94 * k3)), GraphicsUnit.Pixel)
+                g.DrawImage(PicKiroku0_1.Image, New Rectangle(New Point(WG + k3 * (520 - 27.5 * (m_GameTime - 3381)), 42 * k3), New Size(k3 * (27.5 * (m_GameTime - 3381)), 94 * k3)), New Rectangle(New Point(0, 42 * k3), New Size(520 * k3, 94 * k3)), GraphicsUnit.Pixel)
             End If
 
             If m_GameTime >= 3401 And m_GameTime <= 3800 Then
                 'KIROKU01_0
-                Graphics.FromImage(CanvasWork).DrawImage(PicKiroku0_1.Image, New Rectangle(New Point(WG + 0 + i3, 42 * k3 + j3), New Size(520 * k3, 94 * k3)), New Rectangle(New Point(0, 42 * k3), New Size(520 * k3, 94 * k3)), GraphicsUnit.Pixel)
+                g.DrawImage(PicKiroku0_1.Image, New Rectangle(New Point(WG + 0 + i3, 42 * k3 + j3), New Size(520 * k3, 94 * k3)), New Rectangle(New Point(0, 42 * k3), New Size(520 * k3, 94 * k3)), GraphicsUnit.Pixel)
             End If
 
             ' The slide-out mirrors the slide-in: x moves right as the width shrinks, keeping the
             ' right edge fixed.
             If m_GameTime >= 3801 And m_GameTime <= 3820 Then
-                Graphics.FromImage(CanvasWork).DrawImage(PicKiroku0_1.Image, New Rectangle(New Point(WG + k3 * (0 + 27.5 * (m_GameTime - 3801)), 42 * k3), New Size(k3 * (520 - 27.5 * (m_GameTime - 3801)), 94 * k3)), New Rectangle(New Point(0, 42 * k3), New Size(520 * k3, 94 * k3)), GraphicsUnit.Pixel)
+                g.DrawImage(PicKiroku0_1.Image, New Rectangle(New Point(WG + k3 * (0 + 27.5 * (m_GameTime - 3801)), 42 * k3), New Size(k3 * (520 - 27.5 * (m_GameTime - 3801)), 94 * k3)), New Rectangle(New Point(0, 42 * k3), New Size(520 * k3, 94 * k3)), GraphicsUnit.Pixel)
             End If
 
             ' Even rows keep x at WG and grow from the left edge, alternating direction with the
             ' odd rows.
             If m_GameTime >= 3401 And m_GameTime <= 3420 Then
-                Graphics.FromImage(CanvasWork).DrawImage(PicKiroku0_1.Image, New Rectangle(New Point(WG + 0, 142 * k3), New Size(k3 * (27.5 * (m_GameTime - 3401)), 94 * k3)), New Rectangle(New Point(0, 142 * k3), New Size(520 * k3, 94 * k3)), GraphicsUnit.Pixel)
+                g.DrawImage(PicKiroku0_1.Image, New Rectangle(New Point(WG + 0, 142 * k3), New Size(k3 * (27.5 * (m_GameTime - 3401)), 94 * k3)), New Rectangle(New Point(0, 142 * k3), New Size(520 * k3, 94 * k3)), GraphicsUnit.Pixel)
             End If
 
             If m_GameTime >= 3421 And m_GameTime <= 3780 Then
-                Graphics.FromImage(CanvasWork).DrawImage(PicKiroku0_1.Image, New Rectangle(New Point(WG + 0 + i31, 142 * k3 + j31), New Size(520 * k3, 94 * k3)), New Rectangle(New Point(0, 142 * k3), New Size(520 * k3, 94 * k3)), GraphicsUnit.Pixel)
+                g.DrawImage(PicKiroku0_1.Image, New Rectangle(New Point(WG + 0 + i31, 142 * k3 + j31), New Size(520 * k3, 94 * k3)), New Rectangle(New Point(0, 142 * k3), New Size(520 * k3, 94 * k3)), GraphicsUnit.Pixel)
             End If
 
             If m_GameTime >= 3781 And m_GameTime <= 3800 Then
-                Graphics.FromImage(CanvasWork).DrawImage(PicKiroku0_1.Image, New Rectangle(New Point(WG + 0, 142 * k3), New Size(k3 * (520 - 27.5 * (m_GameTime - 3781)), 94 * k3)), New Rectangle(New Point(0, 142 * k3), New Size(520 * k3, 94 * k3)), GraphicsUnit.Pixel)
+                g.DrawImage(PicKiroku0_1.Image, New Rectangle(New Point(WG + 0, 142 * k3), New Size(k3 * (520 - 27.5 * (m_GameTime - 3781)), 94 * k3)), New Rectangle(New Point(0, 142 * k3), New Size(520 * k3, 94 * k3)), GraphicsUnit.Pixel)
             End If
             'KIROKU03
             If m_GameTime >= 3421 And m_GameTime <= 3440 Then
-                Graphics.FromImage(CanvasWork).DrawImage(PicKiroku0_1.Image, New Rectangle(New Point(WG + k3 * (520 - 27.5 * (m_GameTime - 3421)), 241 * k3), New Size(k3 * (27.5 * (m_GameTime - 3421)), 94 * k3)), New Rectangle(New Point(0, 241 * k3), New Size(520 * k3, 94 * k3)), GraphicsUnit.Pixel)
+                g.DrawImage(PicKiroku0_1.Image, New Rectangle(New Point(WG + k3 * (520 - 27.5 * (m_GameTime - 3421)), 241 * k3), New Size(k3 * (27.5 * (m_GameTime - 3421)), 94 * k3)), New Rectangle(New Point(0, 241 * k3), New Size(520 * k3, 94 * k3)), GraphicsUnit.Pixel)
             End If
 
             If m_GameTime >= 3441 And m_GameTime <= 3760 Then
-                Graphics.FromImage(CanvasWork).DrawImage(PicKiroku0_1.Image, New Rectangle(New Point(WG + 0 + i32, 241 * k3 + j32), New Size(520 * k3, 94 * k3)), New Rectangle(New Point(0, 241 * k3), New Size(520 * k3, 94 * k3)), GraphicsUnit.Pixel)
+                g.DrawImage(PicKiroku0_1.Image, New Rectangle(New Point(WG + 0 + i32, 241 * k3 + j32), New Size(520 * k3, 94 * k3)), New Rectangle(New Point(0, 241 * k3), New Size(520 * k3, 94 * k3)), GraphicsUnit.Pixel)
             End If
 
             If m_GameTime >= 3761 And m_GameTime <= 3780 Then
-                Graphics.FromImage(CanvasWork).DrawImage(PicKiroku0_1.Image, New Rectangle(New Point(WG + k3 * (0 + 27.5 * (m_GameTime - 3761)), 241 * k3), New Size(k3 * (520 - 27.5 * (m_GameTime - 3761)), 94 * k3)), New Rectangle(New Point(0, 241 * k3), New Size(520 * k3, 94 * k3)), GraphicsUnit.Pixel)
+                g.DrawImage(PicKiroku0_1.Image, New Rectangle(New Point(WG + k3 * (0 + 27.5 * (m_GameTime - 3761)), 241 * k3), New Size(k3 * (520 - 27.5 * (m_GameTime - 3761)), 94 * k3)), New Rectangle(New Point(0, 241 * k3), New Size(520 * k3, 94 * k3)), GraphicsUnit.Pixel)
             End If
 
             If m_GameTime >= 3441 And m_GameTime <= 3460 Then
-                Graphics.FromImage(CanvasWork).DrawImage(PicKiroku0_1.Image, New Rectangle(New Point(WG + 0, 340 * k3), New Size(k3 * (27.5 * (m_GameTime - 3441)), 94 * k3)), New Rectangle(New Point(0, 340 * k3), New Size(520 * k3, 94 * k3)), GraphicsUnit.Pixel)
+                g.DrawImage(PicKiroku0_1.Image, New Rectangle(New Point(WG + 0, 340 * k3), New Size(k3 * (27.5 * (m_GameTime - 3441)), 94 * k3)), New Rectangle(New Point(0, 340 * k3), New Size(520 * k3, 94 * k3)), GraphicsUnit.Pixel)
             End If
 
             If m_GameTime >= 3461 And m_GameTime <= 3740 Then
-                Graphics.FromImage(CanvasWork).DrawImage(PicKiroku0_1.Image, New Rectangle(New Point(WG + 0 + i33, 340 * k3 + j33), New Size(520 * k3, 94 * k3)), New Rectangle(New Point(0, 340 * k3), New Size(520 * k3, 94 * k3)), GraphicsUnit.Pixel)
+                g.DrawImage(PicKiroku0_1.Image, New Rectangle(New Point(WG + 0 + i33, 340 * k3 + j33), New Size(520 * k3, 94 * k3)), New Rectangle(New Point(0, 340 * k3), New Size(520 * k3, 94 * k3)), GraphicsUnit.Pixel)
             End If
 
             If m_GameTime >= 3741 And m_GameTime <= 3760 Then
-                Graphics.FromImage(CanvasWork).DrawImage(PicKiroku0_1.Image, New Rectangle(New Point(WG + 0, 340 * k3), New Size(k3 * (520 - 27.5 * (m_GameTime - 3741)), 94 * k3)), New Rectangle(New Point(0, 340 * k3), New Size(520 * k3, 94 * k3)), GraphicsUnit.Pixel)
+                g.DrawImage(PicKiroku0_1.Image, New Rectangle(New Point(WG + 0, 340 * k3), New Size(k3 * (520 - 27.5 * (m_GameTime - 3741)), 94 * k3)), New Rectangle(New Point(0, 340 * k3), New Size(520 * k3, 94 * k3)), GraphicsUnit.Pixel)
             End If
 
             If m_GameTime >= 3461 And m_GameTime <= 3480 Then
-                Graphics.FromImage(CanvasWork).DrawImage(PicKiroku0_1.Image, New Rectangle(New Point(WG + k3 * (520 - 27.5 * (m_GameTime - 3461)), 440 * k3), New Size(k3 * (27.5 * (m_GameTime - 3461)), 94 * k3)), New Rectangle(New Point(0, 440 * k3), New Size(520 * k3, 94 * k3)), GraphicsUnit.Pixel)
+                g.DrawImage(PicKiroku0_1.Image, New Rectangle(New Point(WG + k3 * (520 - 27.5 * (m_GameTime - 3461)), 440 * k3), New Size(k3 * (27.5 * (m_GameTime - 3461)), 94 * k3)), New Rectangle(New Point(0, 440 * k3), New Size(520 * k3, 94 * k3)), GraphicsUnit.Pixel)
             End If
 
             If m_GameTime >= 3481 And m_GameTime <= 3720 Then
-                Graphics.FromImage(CanvasWork).DrawImage(PicKiroku0_1.Image, New Rectangle(New Point(WG + 0 + i34, 440 * k3 + j34), New Size(520 * k3, 94 * k3)), New Rectangle(New Point(0, 440 * k3), New Size(520 * k3, 94 * k3)), GraphicsUnit.Pixel)
+                g.DrawImage(PicKiroku0_1.Image, New Rectangle(New Point(WG + 0 + i34, 440 * k3 + j34), New Size(520 * k3, 94 * k3)), New Rectangle(New Point(0, 440 * k3), New Size(520 * k3, 94 * k3)), GraphicsUnit.Pixel)
             End If
 
             If m_GameTime >= 3721 And m_GameTime <= 3740 Then
-                Graphics.FromImage(CanvasWork).DrawImage(PicKiroku0_1.Image, New Rectangle(New Point(WG + k3 * (0 + 27.5 * (m_GameTime - 3721)), 440 * k3), New Size(k3 * (520 - 27.5 * (m_GameTime - 3721)), 94 * k3)), New Rectangle(New Point(0, 440 * k3), New Size(520 * k3, 94 * k3)), GraphicsUnit.Pixel)
+                g.DrawImage(PicKiroku0_1.Image, New Rectangle(New Point(WG + k3 * (0 + 27.5 * (m_GameTime - 3721)), 440 * k3), New Size(k3 * (520 - 27.5 * (m_GameTime - 3721)), 94 * k3)), New Rectangle(New Point(0, 440 * k3), New Size(520 * k3, 94 * k3)), GraphicsUnit.Pixel)
             End If
 
             If m_GameTime >= 3481 And m_GameTime <= 3500 Then
-                Graphics.FromImage(CanvasWork).DrawImage(PicKiroku0_1.Image, New Rectangle(New Point(WG + 0, 543 * k3), New Size(k3 * (27.5 * (m_GameTime - 3481)), 94 * k3)), New Rectangle(New Point(0, 543 * k3), New Size(520 * k3, 94 * k3)), GraphicsUnit.Pixel)
+                g.DrawImage(PicKiroku0_1.Image, New Rectangle(New Point(WG + 0, 543 * k3), New Size(k3 * (27.5 * (m_GameTime - 3481)), 94 * k3)), New Rectangle(New Point(0, 543 * k3), New Size(520 * k3, 94 * k3)), GraphicsUnit.Pixel)
             End If
 
             If m_GameTime >= 3501 And m_GameTime <= 3700 Then
-                Graphics.FromImage(CanvasWork).DrawImage(PicKiroku0_1.Image, New Rectangle(New Point(WG + 0 + i35, 543 * k3 + j35), New Size(520 * k3, 94 * k3)), New Rectangle(New Point(0, 543 * k3), New Size(520 * k3, 94 * k3)), GraphicsUnit.Pixel)
+                g.DrawImage(PicKiroku0_1.Image, New Rectangle(New Point(WG + 0 + i35, 543 * k3 + j35), New Size(520 * k3, 94 * k3)), New Rectangle(New Point(0, 543 * k3), New Size(520 * k3, 94 * k3)), GraphicsUnit.Pixel)
             End If
 
             If m_GameTime >= 3701 And m_GameTime <= 3720 Then
-                Graphics.FromImage(CanvasWork).DrawImage(PicKiroku0_1.Image, New Rectangle(New Point(WG + 0, 543 * k3), New Size(k3 * (520 - 27.5 * (m_GameTime - 3701)), 94 * k3)), New Rectangle(New Point(0, 543 * k3), New Size(520 * k3, 94 * k3)), GraphicsUnit.Pixel)
+                g.DrawImage(PicKiroku0_1.Image, New Rectangle(New Point(WG + 0, 543 * k3), New Size(k3 * (520 - 27.5 * (m_GameTime - 3701)), 94 * k3)), New Rectangle(New Point(0, 543 * k3), New Size(520 * k3, 94 * k3)), GraphicsUnit.Pixel)
             End If
         End If
 
@@ -128,28 +129,28 @@ Partial Public Class Form1
             Dim Brush1 As New SolidBrush(Color.Yellow)
             Dim Addr1 As New Point(WG + 18, 35)
             If m_GameTime >= 3401 And m_GameTime <= 3800 Then
-                Graphics.FromImage(CanvasWork).DrawString("1P SCORE", Font1, Brush1, Addr1)
+                g.DrawString("1P SCORE", Font1, Brush1, Addr1)
             End If
 
             Dim Font2 As New Font("Geneva", 10, FontStyle.Bold)
             Dim Brush2 As New SolidBrush(Color.Yellow)
             Dim Addr2 As New Point(WG + 18, 102)
             If m_GameTime >= 3421 And m_GameTime <= 3780 Then
-                Graphics.FromImage(CanvasWork).DrawString("GEKITUI SUU", Font2, Brush2, Addr2)
+                g.DrawString("GEKITUI SUU", Font2, Brush2, Addr2)
             End If
 
             Dim Font3 As New Font("Geneva", 10, FontStyle.Bold)
             Dim Brush3 As New SolidBrush(Color.Yellow)
             Dim Addr3 As New Point(WG + 18, 168)
             If m_GameTime >= 3440 And m_GameTime <= 3760 Then
-                Graphics.FromImage(CanvasWork).DrawString("SC+GEKITUI SUU ", Font3, Brush3, Addr3)
+                g.DrawString("SC+GEKITUI SUU ", Font3, Brush3, Addr3)
             End If
 
             Dim Font4 As New Font("Geneva", 10, FontStyle.Bold)
             Dim Brush4 As New SolidBrush(Color.Yellow)
             Dim Addr4 As New Point(WG + 18, 234)
             If m_GameTime >= 3460 And m_GameTime <= 3740 Then
-                Graphics.FromImage(CanvasWork).DrawString("ITEM SUU ", Font4, Brush4, Addr4)
+                g.DrawString("ITEM SUU ", Font4, Brush4, Addr4)
             End If
 
 
@@ -157,14 +158,14 @@ Partial Public Class Form1
             Dim Brush5 As New SolidBrush(Color.Yellow)
             Dim Addr5 As New Point(WG + 18, 301)
             If m_GameTime >= 3480 And m_GameTime <= 3720 Then
-                Graphics.FromImage(CanvasWork).DrawString("GAME COUNT SUU ", Font5, Brush5, Addr5)
+                g.DrawString("GAME COUNT SUU ", Font5, Brush5, Addr5)
             End If
 
             Dim Font6 As New Font("Geneva", 10, FontStyle.Bold)
             Dim Brush6 As New SolidBrush(Color.Yellow)
             Dim Addr6 As New Point(WG + 18, 368)
             If m_GameTime >= 3500 And m_GameTime <= 3700 Then
-                Graphics.FromImage(CanvasWork).DrawString("TOTAL SUU ", Font6, Brush6, Addr6)
+                g.DrawString("TOTAL SUU ", Font6, Brush6, Addr6)
             End If
 
             Dim Font7 As New Font("Geneva", 8, FontStyle.Bold)
@@ -182,25 +183,25 @@ Partial Public Class Form1
             If m_GameTime >= 3410 And m_GameTime <= 3790 Then
                 ' Str puts a leading space before a non-negative number, so two spaces follow the
                 ' colon.
-                Graphics.FromImage(CanvasWork).DrawString("Kiroku01 : " & Str(m_Score), Font7, Brush7, Addr7)
+                g.DrawString("Kiroku01 : " & Str(m_Score), Font7, Brush7, Addr7)
             End If
 
             If m_GameTime >= 3430 And m_GameTime <= 3770 Then
-                Graphics.FromImage(CanvasWork).DrawString("Kiroku02 : " & Str(m_Gekituisuu), Font7, Brush7, Addr8)
+                g.DrawString("Kiroku02 : " & Str(m_Gekituisuu), Font7, Brush7, Addr8)
             End If
 
             ' This sum includes m_GameTime, so the shown value rises by one every frame. Kiroku05
             ' and the total also change each frame.
             If m_GameTime >= 3450 And m_GameTime <= 3750 Then
-                Graphics.FromImage(CanvasWork).DrawString("Kiroku03 : " & Str(m_Score + m_Gekituisuu + m_GameTime), Font7, Brush7, Addr9)
+                g.DrawString("Kiroku03 : " & Str(m_Score + m_Gekituisuu + m_GameTime), Font7, Brush7, Addr9)
             End If
 
             If m_GameTime >= 3470 And m_GameTime <= 3730 Then
-                Graphics.FromImage(CanvasWork).DrawString("Kiroku04 : " & Str(m_Itemusuu), Font7, Brush7, Addr10)
+                g.DrawString("Kiroku04 : " & Str(m_Itemusuu), Font7, Brush7, Addr10)
             End If
 
             If m_GameTime >= 3490 And m_GameTime <= 3710 Then
-                Graphics.FromImage(CanvasWork).DrawString("Kiroku05 : " & Str(m_GameTime * m_Back_No), Font7, Brush7, Addr11)
+                g.DrawString("Kiroku05 : " & Str(m_GameTime * m_Back_No), Font7, Brush7, Addr11)
             End If
 
             If m_GameTime >= 3510 And m_GameTime <= 3690 Then
@@ -210,10 +211,26 @@ Partial Public Class Form1
                 ' during frames 3510-3690. The sum must stay within Integer range, because VB
                 ' checks Integer overflow by default and throws.
                 m_Totalsuu = m_Score + m_Gekituisuu + (m_Score + m_Gekituisuu + m_GameTime) + m_Itemusuu + m_GameTime * m_Back_No
-                Graphics.FromImage(CanvasWork).DrawString("Kiroku06 : " & Str(m_Totalsuu), Font7, Brush7, Addr12)
+                g.DrawString("Kiroku06 : " & Str(m_Totalsuu), Font7, Brush7, Addr12)
             End If
+            Font1.Dispose()
+            Brush1.Dispose()
+            Font2.Dispose()
+            Brush2.Dispose()
+            Font3.Dispose()
+            Brush3.Dispose()
+            Font4.Dispose()
+            Brush4.Dispose()
+            Font5.Dispose()
+            Brush5.Dispose()
+            Font6.Dispose()
+            Brush6.Dispose()
+            Font7.Dispose()
+            Font71.Dispose()
+            Brush7.Dispose()
         End If
 
+        g.Dispose()
     End Sub
 
 End Class

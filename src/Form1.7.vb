@@ -9,6 +9,7 @@ Partial Public Class Form1
     ''' one above. The rows close in reverse order, the last row first, 10 ticks apart.
     ''' </summary>
     Private Sub Draw_Score_Ranking1_1(CanvasWork As Bitmap)
+        Dim g As Graphics = Graphics.FromImage(CanvasWork)
         If m_Back_No = 5 Then
             Dim Font_Str As New Font(
       "Geneva",
@@ -19,16 +20,16 @@ Partial Public Class Form1
             If m_GameTime >= 211 And m_GameTime <= 220 Then
                 ' The width is 0 on tick 211 and 180 on tick 220, then the bar is drawn at the
                 ' full 200 from 221.
-                Graphics.FromImage(CanvasWork).DrawImage(PicRanking0_1.Image, 75, 27, 20 * (m_GameTime - 211), 22)
+                g.DrawImage(PicRanking0_1.Image, 75, 27, 20 * (m_GameTime - 211), 22)
             End If
             If m_GameTime >= 221 And m_GameTime <= 1120 Then
-                Graphics.FromImage(CanvasWork).DrawImage(PicRanking0_1.Image, 75, 27, 200, 22)
+                g.DrawImage(PicRanking0_1.Image, 75, 27, 200, 22)
             End If
             If m_GameTime >= 1121 And m_GameTime <= 1130 Then
-                Graphics.FromImage(CanvasWork).DrawImage(PicRanking0_1.Image, 75, 27, 200 - 20 * (m_GameTime - 1121), 22)
+                g.DrawImage(PicRanking0_1.Image, 75, 27, 200 - 20 * (m_GameTime - 1121), 22)
             End If
             If m_GameTime >= 221 And m_GameTime <= 1120 Then
-                Graphics.FromImage(CanvasWork).DrawString("SCORE RANKING", Font_Str, Brush_Str, Point_Str)
+                g.DrawString("SCORE RANKING", Font_Str, Brush_Str, Point_Str)
             End If
             'SC_NO_01
             Dim Font_Str_12 As New Font(
@@ -58,154 +59,160 @@ Partial Public Class Form1
             ' Odd rows slide in from the right, keeping the bar's right edge at WG + 215 while the
             ' width grows by 20 per tick. Even rows grow from a fixed left edge instead.
             If m_GameTime >= 231 And m_GameTime <= 240 Then
-                Graphics.FromImage(CanvasWork).DrawImage(PicRanking0_1.Image, WG + 210 + 5 - 20 * (m_GameTime - 231), 56, 20 * (m_GameTime - 231), 22)
+                g.DrawImage(PicRanking0_1.Image, WG + 210 + 5 - 20 * (m_GameTime - 231), 56, 20 * (m_GameTime - 231), 22)
             End If
             If m_GameTime >= 241 And m_GameTime <= 1110 Then
-                Graphics.FromImage(CanvasWork).DrawImage(PicRanking0_1.Image, WG + 10 + 5, 56, 200, 22)
+                g.DrawImage(PicRanking0_1.Image, WG + 10 + 5, 56, 200, 22)
             End If
             If m_GameTime >= 1111 And m_GameTime <= 1120 Then
                 ' The bar leaves toward the same right edge it came in from.
-                Graphics.FromImage(CanvasWork).DrawImage(PicRanking0_1.Image, WG + 10 + 5 + 20 * (m_GameTime - 1111), 56, 200 - 20 * (m_GameTime - 1111), 22)
+                g.DrawImage(PicRanking0_1.Image, WG + 10 + 5 + 20 * (m_GameTime - 1111), 56, 200 - 20 * (m_GameTime - 1111), 22)
             End If
             If m_GameTime >= 241 And m_GameTime <= 1110 Then
                 ' Row text is drawn only while its bar is at full width. Row n shows m_Score minus
                 ' 322 × (n - 1), so a score below 3542 puts negative numbers on the lower rows.
                 ' Str adds a leading space before values that are not negative.
-                Graphics.FromImage(CanvasWork).DrawString("SC_NO_01 : " + Str(m_Score), Font_Str_12, Brush_Str_Red, Point_SC_NO_01)
+                g.DrawString("SC_NO_01 : " + Str(m_Score), Font_Str_12, Brush_Str_Red, Point_SC_NO_01)
             End If
             If m_GameTime >= 251 And m_GameTime <= 260 Then
-                Graphics.FromImage(CanvasWork).DrawImage(PicRanking0_1.Image, WG + 10 + 10, 76, 20 * (m_GameTime - 251), 22)
+                g.DrawImage(PicRanking0_1.Image, WG + 10 + 10, 76, 20 * (m_GameTime - 251), 22)
             End If
             If m_GameTime >= 261 And m_GameTime <= 1100 Then
-                Graphics.FromImage(CanvasWork).DrawImage(PicRanking0_1.Image, WG + 10 + 10, 76, 200, 22)
+                g.DrawImage(PicRanking0_1.Image, WG + 10 + 10, 76, 200, 22)
             End If
             If m_GameTime >= 1101 And m_GameTime <= 1110 Then
-                Graphics.FromImage(CanvasWork).DrawImage(PicRanking0_1.Image, WG + 10 + 10, 76, 200 - 20 * (m_GameTime - 1101), 22)
+                g.DrawImage(PicRanking0_1.Image, WG + 10 + 10, 76, 200 - 20 * (m_GameTime - 1101), 22)
             End If
             If m_GameTime >= 261 And m_GameTime <= 1100 Then
-                Graphics.FromImage(CanvasWork).DrawString("SC_NO_02 : " + Str(m_Score - 322), Font_Str_12, Brush_Str_Red, Point_SC_NO_02)
+                g.DrawString("SC_NO_02 : " + Str(m_Score - 322), Font_Str_12, Brush_Str_Red, Point_SC_NO_02)
             End If
             If m_GameTime >= 271 And m_GameTime <= 280 Then
-                Graphics.FromImage(CanvasWork).DrawImage(PicRanking0_1.Image, WG + 210 + 15 - 20 * (m_GameTime - 271), 96, 20 * (m_GameTime - 271), 22)
+                g.DrawImage(PicRanking0_1.Image, WG + 210 + 15 - 20 * (m_GameTime - 271), 96, 20 * (m_GameTime - 271), 22)
             End If
             If m_GameTime >= 281 And m_GameTime <= 1090 Then
-                Graphics.FromImage(CanvasWork).DrawImage(PicRanking0_1.Image, WG + 10 + 15, 96, 200, 22)
+                g.DrawImage(PicRanking0_1.Image, WG + 10 + 15, 96, 200, 22)
             End If
             If m_GameTime >= 1091 And m_GameTime <= 1100 Then
-                Graphics.FromImage(CanvasWork).DrawImage(PicRanking0_1.Image, WG + 10 + 15 + 20 * (m_GameTime - 1091), 96, 200 - 20 * (m_GameTime - 1091), 22)
+                g.DrawImage(PicRanking0_1.Image, WG + 10 + 15 + 20 * (m_GameTime - 1091), 96, 200 - 20 * (m_GameTime - 1091), 22)
             End If
             If m_GameTime >= 281 And m_GameTime <= 1090 Then
-                Graphics.FromImage(CanvasWork).DrawString("SC_NO_03 : " + Str(m_Score - 644), Font_Str_12, Brush_Str_Red, Point_SC_NO_03)
+                g.DrawString("SC_NO_03 : " + Str(m_Score - 644), Font_Str_12, Brush_Str_Red, Point_SC_NO_03)
             End If
             If m_GameTime >= 291 And m_GameTime <= 300 Then
-                Graphics.FromImage(CanvasWork).DrawImage(PicRanking0_1.Image, WG + 10 + 20, 116, 20 * (m_GameTime - 291), 22)
+                g.DrawImage(PicRanking0_1.Image, WG + 10 + 20, 116, 20 * (m_GameTime - 291), 22)
             End If
             If m_GameTime >= 301 And m_GameTime <= 1080 Then
-                Graphics.FromImage(CanvasWork).DrawImage(PicRanking0_1.Image, WG + 10 + 20, 116, 200, 22)
+                g.DrawImage(PicRanking0_1.Image, WG + 10 + 20, 116, 200, 22)
             End If
             If m_GameTime >= 1081 And m_GameTime <= 1090 Then
-                Graphics.FromImage(CanvasWork).DrawImage(PicRanking0_1.Image, WG + 10 + 20, 116, 200 - 20 * (m_GameTime - 1081), 22)
+                g.DrawImage(PicRanking0_1.Image, WG + 10 + 20, 116, 200 - 20 * (m_GameTime - 1081), 22)
             End If
             If m_GameTime >= 301 And m_GameTime <= 1080 Then
-                Graphics.FromImage(CanvasWork).DrawString("SC_NO_04 : " + Str(m_Score - 966), Font_Str_12, Brush_Str_Red, Point_SC_NO_04)
+                g.DrawString("SC_NO_04 : " + Str(m_Score - 966), Font_Str_12, Brush_Str_Red, Point_SC_NO_04)
             End If
             If m_GameTime >= 311 And m_GameTime <= 320 Then
-                Graphics.FromImage(CanvasWork).DrawImage(PicRanking0_1.Image, WG + 210 + 25 - 20 * (m_GameTime - 311), 136, 20 * (m_GameTime - 311), 22)
+                g.DrawImage(PicRanking0_1.Image, WG + 210 + 25 - 20 * (m_GameTime - 311), 136, 20 * (m_GameTime - 311), 22)
             End If
             If m_GameTime >= 321 And m_GameTime <= 1070 Then
-                Graphics.FromImage(CanvasWork).DrawImage(PicRanking0_1.Image, WG + 10 + 25, 136, 200, 22)
+                g.DrawImage(PicRanking0_1.Image, WG + 10 + 25, 136, 200, 22)
             End If
             If m_GameTime >= 1071 And m_GameTime <= 1080 Then
-                Graphics.FromImage(CanvasWork).DrawImage(PicRanking0_1.Image, WG + 10 + 25 + 20 * (m_GameTime - 1071), 136, 200 - 20 * (m_GameTime - 1071), 22)
+                g.DrawImage(PicRanking0_1.Image, WG + 10 + 25 + 20 * (m_GameTime - 1071), 136, 200 - 20 * (m_GameTime - 1071), 22)
             End If
             If m_GameTime >= 321 And m_GameTime <= 1070 Then
-                Graphics.FromImage(CanvasWork).DrawString("SC_NO_05 : " + Str(m_Score - 1288), Font_Str_12, Brush_Str_Red, Point_SC_NO_05)
+                g.DrawString("SC_NO_05 : " + Str(m_Score - 1288), Font_Str_12, Brush_Str_Red, Point_SC_NO_05)
             End If
             If m_GameTime >= 331 And m_GameTime <= 340 Then
-                Graphics.FromImage(CanvasWork).DrawImage(PicRanking0_1.Image, WG + 10 + 30, 156, 20 * (m_GameTime - 331), 22)
+                g.DrawImage(PicRanking0_1.Image, WG + 10 + 30, 156, 20 * (m_GameTime - 331), 22)
             End If
             If m_GameTime >= 341 And m_GameTime <= 1060 Then
-                Graphics.FromImage(CanvasWork).DrawImage(PicRanking0_1.Image, WG + 10 + 30, 156, 200, 22)
+                g.DrawImage(PicRanking0_1.Image, WG + 10 + 30, 156, 200, 22)
             End If
             If m_GameTime >= 1061 And m_GameTime <= 1070 Then
-                Graphics.FromImage(CanvasWork).DrawImage(PicRanking0_1.Image, WG + 10 + 30, 156, 200 - 20 * (m_GameTime - 1061), 22)
+                g.DrawImage(PicRanking0_1.Image, WG + 10 + 30, 156, 200 - 20 * (m_GameTime - 1061), 22)
             End If
             If m_GameTime >= 341 And m_GameTime <= 1060 Then
-                Graphics.FromImage(CanvasWork).DrawString("SC_NO_06 : " + Str(m_Score - 1610), Font_Str_12, Brush_Str_Red, Point_SC_NO_06)
+                g.DrawString("SC_NO_06 : " + Str(m_Score - 1610), Font_Str_12, Brush_Str_Red, Point_SC_NO_06)
             End If
             If m_GameTime >= 351 And m_GameTime <= 360 Then
-                Graphics.FromImage(CanvasWork).DrawImage(PicRanking0_1.Image, WG + 210 + 35 - 20 * (m_GameTime - 351), 176, 20 * (m_GameTime - 351), 22)
+                g.DrawImage(PicRanking0_1.Image, WG + 210 + 35 - 20 * (m_GameTime - 351), 176, 20 * (m_GameTime - 351), 22)
             End If
             If m_GameTime >= 361 And m_GameTime <= 1050 Then
-                Graphics.FromImage(CanvasWork).DrawImage(PicRanking0_1.Image, WG + 10 + 35, 176, 200, 22)
+                g.DrawImage(PicRanking0_1.Image, WG + 10 + 35, 176, 200, 22)
             End If
             If m_GameTime >= 1051 And m_GameTime <= 1060 Then
-                Graphics.FromImage(CanvasWork).DrawImage(PicRanking0_1.Image, WG + 10 + 35 + 20 * (m_GameTime - 1051), 176, 200 - 20 * (m_GameTime - 1051), 22)
+                g.DrawImage(PicRanking0_1.Image, WG + 10 + 35 + 20 * (m_GameTime - 1051), 176, 200 - 20 * (m_GameTime - 1051), 22)
             End If
             If m_GameTime >= 361 And m_GameTime <= 1050 Then
-                Graphics.FromImage(CanvasWork).DrawString("SC_NO_07 : " + Str(m_Score - 1932), Font_Str_12, Brush_Str_Red, Point_SC_NO_07)
+                g.DrawString("SC_NO_07 : " + Str(m_Score - 1932), Font_Str_12, Brush_Str_Red, Point_SC_NO_07)
             End If
             If m_GameTime >= 371 And m_GameTime <= 380 Then
-                Graphics.FromImage(CanvasWork).DrawImage(PicRanking0_1.Image, WG + 10 + 40, 196, 20 * (m_GameTime - 371), 22)
+                g.DrawImage(PicRanking0_1.Image, WG + 10 + 40, 196, 20 * (m_GameTime - 371), 22)
             End If
             If m_GameTime >= 381 And m_GameTime <= 1040 Then
-                Graphics.FromImage(CanvasWork).DrawImage(PicRanking0_1.Image, WG + 10 + 40, 196, 200, 22)
+                g.DrawImage(PicRanking0_1.Image, WG + 10 + 40, 196, 200, 22)
             End If
             If m_GameTime >= 1041 And m_GameTime <= 1050 Then
-                Graphics.FromImage(CanvasWork).DrawImage(PicRanking0_1.Image, WG + 10 + 40, 196, 200 - 20 * (m_GameTime - 1041), 22)
+                g.DrawImage(PicRanking0_1.Image, WG + 10 + 40, 196, 200 - 20 * (m_GameTime - 1041), 22)
             End If
             If m_GameTime >= 381 And m_GameTime <= 1040 Then
-                Graphics.FromImage(CanvasWork).DrawString("SC_NO_08 : " + Str(m_Score - 2254), Font_Str_12, Brush_Str_Red, Point_SC_NO_08)
+                g.DrawString("SC_NO_08 : " + Str(m_Score - 2254), Font_Str_12, Brush_Str_Red, Point_SC_NO_08)
             End If
             If m_GameTime >= 391 And m_GameTime <= 400 Then
-                Graphics.FromImage(CanvasWork).DrawImage(PicRanking0_1.Image, WG + 210 + 45 - 20 * (m_GameTime - 391), 216, 20 * (m_GameTime - 391), 22)
+                g.DrawImage(PicRanking0_1.Image, WG + 210 + 45 - 20 * (m_GameTime - 391), 216, 20 * (m_GameTime - 391), 22)
             End If
             If m_GameTime >= 401 And m_GameTime <= 1030 Then
-                Graphics.FromImage(CanvasWork).DrawImage(PicRanking0_1.Image, WG + 10 + 45, 216, 200, 22)
+                g.DrawImage(PicRanking0_1.Image, WG + 10 + 45, 216, 200, 22)
             End If
             If m_GameTime >= 1031 And m_GameTime <= 1040 Then
-                Graphics.FromImage(CanvasWork).DrawImage(PicRanking0_1.Image, WG + 10 + 45 + 20 * (m_GameTime - 1031), 216, 200 - 20 * (m_GameTime - 1031), 22)
+                g.DrawImage(PicRanking0_1.Image, WG + 10 + 45 + 20 * (m_GameTime - 1031), 216, 200 - 20 * (m_GameTime - 1031), 22)
             End If
             If m_GameTime >= 401 And m_GameTime <= 1030 Then
-                Graphics.FromImage(CanvasWork).DrawString("SC_NO_09 : " + Str(m_Score - 2576), Font_Str_12, Brush_Str_Red, Point_SC_NO_09)
+                g.DrawString("SC_NO_09 : " + Str(m_Score - 2576), Font_Str_12, Brush_Str_Red, Point_SC_NO_09)
             End If
             If m_GameTime >= 411 And m_GameTime <= 420 Then
-                Graphics.FromImage(CanvasWork).DrawImage(PicRanking0_1.Image, WG + 10 + 50, 236, 20 * (m_GameTime - 411), 22)
+                g.DrawImage(PicRanking0_1.Image, WG + 10 + 50, 236, 20 * (m_GameTime - 411), 22)
             End If
             If m_GameTime >= 421 And m_GameTime <= 1020 Then
-                Graphics.FromImage(CanvasWork).DrawImage(PicRanking0_1.Image, WG + 10 + 50, 236, 200, 22)
+                g.DrawImage(PicRanking0_1.Image, WG + 10 + 50, 236, 200, 22)
             End If
             If m_GameTime >= 1021 And m_GameTime <= 1030 Then
-                Graphics.FromImage(CanvasWork).DrawImage(PicRanking0_1.Image, WG + 10 + 50, 236, 200 - 20 * (m_GameTime - 1021), 22)
+                g.DrawImage(PicRanking0_1.Image, WG + 10 + 50, 236, 200 - 20 * (m_GameTime - 1021), 22)
             End If
             If m_GameTime >= 421 And m_GameTime <= 1020 Then
-                Graphics.FromImage(CanvasWork).DrawString("SC_NO_10 : " + Str(m_Score - 2898), Font_Str_12, Brush_Str_Red, Point_SC_NO_10)
+                g.DrawString("SC_NO_10 : " + Str(m_Score - 2898), Font_Str_12, Brush_Str_Red, Point_SC_NO_10)
             End If
             If m_GameTime >= 431 And m_GameTime <= 440 Then
-                Graphics.FromImage(CanvasWork).DrawImage(PicRanking0_1.Image, WG + 210 + 55 - 20 * (m_GameTime - 431), 256, 20 * (m_GameTime - 431), 22)
+                g.DrawImage(PicRanking0_1.Image, WG + 210 + 55 - 20 * (m_GameTime - 431), 256, 20 * (m_GameTime - 431), 22)
             End If
             If m_GameTime >= 441 And m_GameTime <= 1010 Then
-                Graphics.FromImage(CanvasWork).DrawImage(PicRanking0_1.Image, WG + 10 + 55, 256, 200, 22)
+                g.DrawImage(PicRanking0_1.Image, WG + 10 + 55, 256, 200, 22)
             End If
             If m_GameTime >= 1011 And m_GameTime <= 1020 Then
-                Graphics.FromImage(CanvasWork).DrawImage(PicRanking0_1.Image, WG + 10 + 55 + 20 * (m_GameTime - 1011), 256, 200 - 20 * (m_GameTime - 1011), 22)
+                g.DrawImage(PicRanking0_1.Image, WG + 10 + 55 + 20 * (m_GameTime - 1011), 256, 200 - 20 * (m_GameTime - 1011), 22)
             End If
             If m_GameTime >= 441 And m_GameTime <= 1010 Then
-                Graphics.FromImage(CanvasWork).DrawString("SC_NO_11 : " + Str(m_Score - 3220), Font_Str_12, Brush_Str_Red, Point_SC_NO_11)
+                g.DrawString("SC_NO_11 : " + Str(m_Score - 3220), Font_Str_12, Brush_Str_Red, Point_SC_NO_11)
             End If
             If m_GameTime >= 451 And m_GameTime <= 460 Then
-                Graphics.FromImage(CanvasWork).DrawImage(PicRanking0_1.Image, WG + 10 + 60, 276, 20 * (m_GameTime - 451), 22)
+                g.DrawImage(PicRanking0_1.Image, WG + 10 + 60, 276, 20 * (m_GameTime - 451), 22)
             End If
             If m_GameTime >= 461 And m_GameTime <= 1000 Then
-                Graphics.FromImage(CanvasWork).DrawImage(PicRanking0_1.Image, WG + 10 + 60, 276, 200, 22)
+                g.DrawImage(PicRanking0_1.Image, WG + 10 + 60, 276, 200, 22)
             End If
             If m_GameTime >= 1001 And m_GameTime <= 1010 Then
-                Graphics.FromImage(CanvasWork).DrawImage(PicRanking0_1.Image, WG + 10 + 60, 276, 200 - 20 * (m_GameTime - 1001), 22)
+                g.DrawImage(PicRanking0_1.Image, WG + 10 + 60, 276, 200 - 20 * (m_GameTime - 1001), 22)
             End If
             If m_GameTime >= 461 And m_GameTime <= 1000 Then
-                Graphics.FromImage(CanvasWork).DrawString("SC_NO_12 : " + Str(m_Score - 3542), Font_Str_12, Brush_Str_Red, Point_SC_NO_12)
+                g.DrawString("SC_NO_12 : " + Str(m_Score - 3542), Font_Str_12, Brush_Str_Red, Point_SC_NO_12)
             End If
+            Font_Str.Dispose()
+            Brush_Str.Dispose()
+            Font_Str_12.Dispose()
+            Font_Str_20.Dispose()
+            Brush_Str_Red.Dispose()
         End If
+        g.Dispose()
     End Sub
     ''' <summary>
     ''' The banner is keyed on ch_GameOver_Scnt. Nothing is drawn on counts 1 to 40, it zooms in on
@@ -213,6 +220,7 @@ Partial Public Class Form1
     ''' Img is used.
     ''' </summary>
     Private Sub DisplayGameOverCG_Ptn1_1_1(CanvasWork As Bitmap, Img As Image)
+        Dim g As Graphics = Graphics.FromImage(CanvasWork)
         'PicGameOver_J01
         '*****************************************************************************
         '表示処理
@@ -228,7 +236,7 @@ Partial Public Class Form1
             Dim Rc0_0 As New Rectangle(
       New Point(0, 0),
       New Size(400, 200))
-            Graphics.FromImage(CanvasWork).DrawImage(Img, Rc10_5,
+            g.DrawImage(Img, Rc10_5,
                   Rc0_0, GraphicsUnit.Pixel)
         End If
         If ch_GameOver_Scnt >= 81 And ch_GameOver_Scnt <= 140 Then
@@ -240,7 +248,7 @@ Partial Public Class Form1
             Dim Rc0_0_2 As New Rectangle(
       New Point(0, 0),
       New Size(400, 200))
-            Graphics.FromImage(CanvasWork).DrawImage(Img, Rc400_200_2,
+            g.DrawImage(Img, Rc400_200_2,
                   Rc0_0_2, GraphicsUnit.Pixel)
         End If
         If ch_GameOver_Scnt >= 141 And ch_GameOver_Scnt <= 180 Then
@@ -252,7 +260,7 @@ Partial Public Class Form1
             Dim Rc0_0_3 As New Rectangle(
       New Point(0, 0),
       New Size(400, 200))
-            Graphics.FromImage(CanvasWork).DrawImage(Img, Rc10_5_2,
+            g.DrawImage(Img, Rc10_5_2,
                   Rc0_0_3, GraphicsUnit.Pixel)
         End If
         ' Only this block returns the counter to 0 and sets ch_Jiki1_1_Active to 1. That value
@@ -264,6 +272,7 @@ Partial Public Class Form1
             '自機の表示数を戻す
             m_Jiki_Suu = 5
         End If
+        g.Dispose()
     End Sub
     Private Sub DisplayGameOver1_1_1(CanvasWork As Bitmap)
         ' The counter advances only while ch_Jiki1_1_Active is 2 or more. Below 2 it stays as it
@@ -279,6 +288,7 @@ Partial Public Class Form1
         End If
     End Sub
     Private Sub Draw_ComplateGameOverAll1_1(CanvasWork As Bitmap)
+        Dim g As Graphics = Graphics.FromImage(CanvasWork)
         If m_Back_No = 5 Then
             ' Position and direction are seeded only on the exact tick 201. If that tick is
             ' skipped, the values from the previous run carry over.
@@ -338,7 +348,7 @@ Partial Public Class Form1
                     Dim Rc0_0 As New Rectangle(
           New Point(0, 0),
           New Size(80, 80))
-                    Graphics.FromImage(CanvasWork).DrawImage(PicGameOver1_1.Image, Rc80_80,
+                    g.DrawImage(PicGameOver1_1.Image, Rc80_80,
                     Rc0_0, GraphicsUnit.Pixel)
                 End If
 
@@ -369,6 +379,8 @@ Partial Public Class Form1
           New Size(80, 80))
                     gcMsg.DrawImage(PicGameOver1_1.Image, Rc80_80_2,
                 Rc0_0_2, GraphicsUnit.Pixel)
+                    rtMsg.Dispose()
+                    gcMsg.Dispose()
                 End If
 
                 '1/2ずつ小さくなる
@@ -381,7 +393,7 @@ Partial Public Class Form1
                     Dim Rc0_0 As New Rectangle(
           New Point(0, 0),
           New Size(80, 80))
-                    Graphics.FromImage(CanvasWork).DrawImage(PicGameOver1_1.Image, Rc80_80,
+                    g.DrawImage(PicGameOver1_1.Image, Rc80_80,
                     Rc0_0, GraphicsUnit.Pixel)
                 End If
 
@@ -401,7 +413,7 @@ Partial Public Class Form1
                     Dim Rc80_0_160_80 As New Rectangle(
           New Point(80, 0),
           New Size(160, 80))
-                    Graphics.FromImage(CanvasWork).DrawImage(PicGameOver1_1.Image, Rc160_80,
+                    g.DrawImage(PicGameOver1_1.Image, Rc160_80,
                     Rc80_0_160_80, GraphicsUnit.Pixel)
                 End If
                 If m_GameTime >= 341 And m_GameTime <= 880 Then
@@ -414,7 +426,7 @@ Partial Public Class Form1
                     Dim Rc80_0_160_80_2 As New Rectangle(
           New Point(80, 0),
           New Size(160, 80))
-                    Graphics.FromImage(CanvasWork).DrawImage(PicGameOver1_1.Image, Rc160_80_2,
+                    g.DrawImage(PicGameOver1_1.Image, Rc160_80_2,
                     Rc80_0_160_80_2, GraphicsUnit.Pixel)
                 End If
                 '小さくなる
@@ -430,10 +442,11 @@ Partial Public Class Form1
                     Dim Rc80_0_160_80_3 As New Rectangle(
           New Point(80, 0),
           New Size(160, 80))
-                    Graphics.FromImage(CanvasWork).DrawImage(PicGameOver1_1.Image, Rc160_80_3,
+                    g.DrawImage(PicGameOver1_1.Image, Rc160_80_3,
                     Rc80_0_160_80_3, GraphicsUnit.Pixel)
                 End If
             End If
         End If
+        g.Dispose()
     End Sub
 End Class
