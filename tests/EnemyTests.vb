@@ -128,4 +128,20 @@ Public Class EnemyTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub Stage7ShooterBesideThePlayAreaHoldsItsFire()
+        Using f As Form1 = Game.Start()
+            Game.PlayStage(f, "Stage7ToolStripMenuItem")
+            Game.Set(f, "m_GameTime", 600)
+            ' Slot 19 stands left of the play area, which starts at x = WG + 10.
+            For t As Integer = 1 To 80
+                Game.Arr(f, "ch_Teki1_1_Px").SetValue(200, 19)
+                Game.Arr(f, "ch_Teki1_1_Py").SetValue(300, 19)
+                Game.Call(f, "Put_Ptn_Teki1_1_Tama_St7")
+            Next
+            Dim active = Game.Arr(f, "ch_Teki1_1_BW_V2_Val0_0_0_active")
+            Assert.All(Enumerable.Range(0, 40), Sub(k) Assert.Equal(0, CInt(active.GetValue(19, k))))
+        End Using
+    End Sub
+
 End Class

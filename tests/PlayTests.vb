@@ -110,7 +110,7 @@ Public Class PlayTests
                        Tuple.Create(Keys.F2, "m_Gage_On", 1), Tuple.Create(Keys.F1, "m_Gage_On", 0),
                        Tuple.Create(Keys.F4, "m_Gage_Y", 450), Tuple.Create(Keys.F3, "m_Gage_Y", 0),
                        Tuple.Create(Keys.F11, "m_Kabegami00_On", 0), Tuple.Create(Keys.F12, "m_Kabegami00_On", 1),
-                       Tuple.Create(Keys.T, "m_Laser_On", 0)}
+                       Tuple.Create(Keys.Y, "m_Laser_On", 1), Tuple.Create(Keys.T, "m_Laser_On", 0)}
             Game.KeyDown(f, k.Item1)
             Assert.Equal(k.Item3, Game.Int(f, k.Item2))
         Next
