@@ -164,40 +164,40 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Draws one zoom pass from Suu501 to Suu900 inclusive. Any m_Screen_No other than 0 or 1 draws
+    ''' Draws one zoom pass from StartTime to EndTime inclusive. Any m_Screen_No other than 0 or 1 draws
     ''' nothing.
     ''' </summary>
-    Private Sub Ptn_DrawBack7_0_0_Obj00(ByVal CanvasWork As Bitmap, ByVal Suu501 As Integer, ByVal Suu900 As Integer)
+    Private Sub Ptn_DrawBack7_0_0_Obj00(ByVal CanvasWork As Bitmap, ByVal StartTime As Integer, ByVal EndTime As Integer)
         If (m_Screen_No = 0) Then
-            If (m_GameTime >= Suu501) And (m_GameTime <= Suu900) Then
+            If (m_GameTime >= StartTime) And (m_GameTime <= EndTime) Then
                 Dim PX As Integer
                 Dim PY As Integer
                 Dim DX As Integer
                 Dim DY As Integer
                 ' The rectangle grows by DX, DY while PX, PY move back by half those amounts. It
                 ' stays centred on (WG + 320, 360) and keeps the 640:720 shape of the source. It
-                ' is 0 x 0 on the first frame and 1277 x 1436 when t - Suu501 = 399.
-                PX = CInt(WG + 320 - 1.6 * (m_GameTime - Suu501))
-                PY = CInt(360 - 1.8 * (m_GameTime - Suu501))
-                DX = CInt(3.2 * (m_GameTime - Suu501))
-                DY = CInt(3.6 * (m_GameTime - Suu501))
+                ' is 0 x 0 on the first frame and 1277 x 1436 when t - StartTime = 399.
+                PX = CInt(WG + 320 - 1.6 * (m_GameTime - StartTime))
+                PY = CInt(360 - 1.8 * (m_GameTime - StartTime))
+                DX = CInt(3.2 * (m_GameTime - StartTime))
+                DY = CInt(3.6 * (m_GameTime - StartTime))
                 Using g As Graphics = Graphics.FromImage(CanvasWork)
                     g.DrawImage(PicBack6_0_1.Image, New Rectangle(New Point(PX, PY), New Size(DX, DY)), New Rectangle(New Point(0, 0), New Size(640, 720)), GraphicsUnit.Pixel)
                 End Using
             End If
         End If
         If (m_Screen_No = 1) Then
-            If (m_GameTime >= Suu501) And (m_GameTime <= Suu900) Then
+            If (m_GameTime >= StartTime) And (m_GameTime <= EndTime) Then
                 Dim PX As Integer
                 Dim PY As Integer
                 Dim DX As Integer
                 Dim DY As Integer
                 ' Same zoom, centred on (640, 360), at 1.6 times the screen-0 rates: 2.56 = 1.6 *
                 ' 1.6 and 5.12 = 3.2 * 1.6. After 399 frames it is 2043 x 2298.
-                PX = CInt(640 - 2.5600000000000005 * (m_GameTime - Suu501))
-                PY = CInt(360 - 2.8800000000000003 * (m_GameTime - Suu501))
-                DX = CInt(5.120000000000001 * (m_GameTime - Suu501))
-                DY = CInt(5.760000000000001 * (m_GameTime - Suu501))
+                PX = CInt(640 - 2.5600000000000005 * (m_GameTime - StartTime))
+                PY = CInt(360 - 2.8800000000000003 * (m_GameTime - StartTime))
+                DX = CInt(5.120000000000001 * (m_GameTime - StartTime))
+                DY = CInt(5.760000000000001 * (m_GameTime - StartTime))
                 Using g As Graphics = Graphics.FromImage(CanvasWork)
                     g.DrawImage(PicBack6_0_1.Image, New Rectangle(New Point(PX, PY), New Size(DX, DY)), New Rectangle(New Point(0, 0), New Size(640, 720)), GraphicsUnit.Pixel)
                 End Using
@@ -319,52 +319,52 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Draws one 200-frame credits slot, with r = m_GameTime - Suu200 running 1 to 200. ImageCg1
+    ''' Draws one 200-frame credits slot, with r = m_GameTime - StartTime running 1 to 200. ImageCg1
     ''' spins in, holds, then slides away to uncover ImageCg2, which later spins out.
     ''' </summary>
     Private Sub DisplayCdCg1_1_1(ByVal CanvasWork As Bitmap,
                                  ByVal ImageCg1 As Image,
                                  ByVal ImageCg2 As Image,
-                                 ByVal Suu200 As Integer,
+                                 ByVal StartTime As Integer,
                                  ByVal M_St As Integer)
 
         ' Drawn before ImageCg1, so it stays underneath until the slide clears it. At r = 164 this
         ' and the first spin-out frame both draw the same unrotated square.
-        If (m_GameTime >= (Suu200 + 37)) And (m_GameTime <= (Suu200 + 164)) Then
+        If (m_GameTime >= (StartTime + 37)) And (m_GameTime <= (StartTime + 164)) Then
             Using g As Graphics = Graphics.FromImage(CanvasWork)
                 g.DrawImage(ImageCg2, WG + 50, 90, 540, 540)
             End Using
         End If
-        If (m_GameTime >= (Suu200 + 164)) And (m_GameTime <= (Suu200 + 200)) Then
+        If (m_GameTime >= (StartTime + 164)) And (m_GameTime <= (StartTime + 200)) Then
             ' Spin-out: the square shrinks 15 px and turns -10 degrees per frame about (640, 360).
             ' Its top-left moves 7.5 px per step, so it closes onto (WG + 320, 360), where its
             ' size reaches 0 at r = 200. The transform is set on this Graphics object only; the
             ' other draws each take a new one and stay unrotated.
             Using trans As New Drawing2D.Matrix()
-            trans.RotateAt(-10 * (m_GameTime - (Suu200 + 164)), New Point(640, 360)) ' 座標は適宜代入する。
+            trans.RotateAt(-10 * (m_GameTime - (StartTime + 164)), New Point(640, 360)) ' 座標は適宜代入する。
             Using g As Graphics = Graphics.FromImage(CanvasWork)
             g.Transform = trans
             g.DrawImage(ImageCg2,
-            CInt(WG + 50 + 7.5 * (m_GameTime - (Suu200 + 164))), CInt(90 + 7.5 * (m_GameTime - (Suu200 + 164))),
-            540 - 15 * (m_GameTime - (Suu200 + 164)), 540 - 15 * (m_GameTime - (Suu200 + 164)))
+            CInt(WG + 50 + 7.5 * (m_GameTime - (StartTime + 164))), CInt(90 + 7.5 * (m_GameTime - (StartTime + 164))),
+            540 - 15 * (m_GameTime - (StartTime + 164)), 540 - 15 * (m_GameTime - (StartTime + 164)))
             End Using
             End Using
         End If
-        If (m_GameTime >= (Suu200 + 1)) And (m_GameTime <= (Suu200 + 36)) Then
+        If (m_GameTime >= (StartTime + 1)) And (m_GameTime <= (StartTime + 36)) Then
             ' Spin-in: the square grows 15 px and turns 10 degrees per frame, centred on (640,
             ' 360). At r = 36 it is 525 px at 350 degrees; from r = 37 the still 540 px copy takes
             ' over.
             Using trans As New Drawing2D.Matrix()
-            trans.RotateAt(10 * (m_GameTime - (Suu200 + 1)), New Point(640, 360)) ' 座標は適宜代入する。
+            trans.RotateAt(10 * (m_GameTime - (StartTime + 1)), New Point(640, 360)) ' 座標は適宜代入する。
             Using g As Graphics = Graphics.FromImage(CanvasWork)
             g.Transform = trans
             g.DrawImage(ImageCg1,
-            CInt(640 - 7.5 * (m_GameTime - (Suu200 + 1))), CInt(360 - 7.5 * (m_GameTime - (Suu200 + 1))),
-            15 * (m_GameTime - (Suu200 + 1)), 15 * (m_GameTime - (Suu200 + 1)))
+            CInt(640 - 7.5 * (m_GameTime - (StartTime + 1))), CInt(360 - 7.5 * (m_GameTime - (StartTime + 1))),
+            15 * (m_GameTime - (StartTime + 1)), 15 * (m_GameTime - (StartTime + 1)))
             End Using
             End Using
         End If
-        If (m_GameTime >= (Suu200 + 37)) And (m_GameTime <= (Suu200 + 50)) Then
+        If (m_GameTime >= (StartTime + 37)) And (m_GameTime <= (StartTime + 50)) Then
             Using g As Graphics = Graphics.FromImage(CanvasWork)
                 g.DrawImage(ImageCg1, WG + 50, 90, 540, 540)
             End Using
@@ -372,25 +372,25 @@ Partial Public Class Form1
         ' M_St sets the slide direction: 0 left and 2 right at 70 px per frame, 1 up and 3 down at
         ' 50. By r = 70 the picture has moved 1330 or 950 px. Any other M_St makes ImageCg1 vanish
         ' after r = 50.
-        If (m_GameTime >= (Suu200 + 51)) And (m_GameTime <= (Suu200 + 70)) Then
+        If (m_GameTime >= (StartTime + 51)) And (m_GameTime <= (StartTime + 70)) Then
             If (M_St = 0) Then
                 Using g As Graphics = Graphics.FromImage(CanvasWork)
-                    g.DrawImage(ImageCg1, WG + 50 - 70 * (m_GameTime - (Suu200 + 51)), 90, 540, 540)
+                    g.DrawImage(ImageCg1, WG + 50 - 70 * (m_GameTime - (StartTime + 51)), 90, 540, 540)
                 End Using
             End If
             If (M_St = 1) Then
                 Using g As Graphics = Graphics.FromImage(CanvasWork)
-                    g.DrawImage(ImageCg1, WG + 50, 90 - 50 * (m_GameTime - (Suu200 + 51)), 540, 540)
+                    g.DrawImage(ImageCg1, WG + 50, 90 - 50 * (m_GameTime - (StartTime + 51)), 540, 540)
                 End Using
             End If
             If (M_St = 2) Then
                 Using g As Graphics = Graphics.FromImage(CanvasWork)
-                    g.DrawImage(ImageCg1, WG + 50 + 70 * (m_GameTime - (Suu200 + 51)), 90, 540, 540)
+                    g.DrawImage(ImageCg1, WG + 50 + 70 * (m_GameTime - (StartTime + 51)), 90, 540, 540)
                 End Using
             End If
             If (M_St = 3) Then
                 Using g As Graphics = Graphics.FromImage(CanvasWork)
-                    g.DrawImage(ImageCg1, WG + 50, 90 + 50 * (m_GameTime - (Suu200 + 51)), 540, 540)
+                    g.DrawImage(ImageCg1, WG + 50, 90 + 50 * (m_GameTime - (StartTime + 51)), 540, 540)
                 End Using
             End If
         End If

@@ -275,22 +275,22 @@ Partial Public Class Form1
     '--------------------------------------------------
     Private Sub Draw_Text_2dCg1_1_1(ByVal CanvasWork As Bitmap,
                                     ByVal ImageCg As Image,
-           ByVal Suu200 As Integer)
+           ByVal StartTime As Integer)
 
-        ' Three phases, counted from Suu200: ticks 1-36 spin in, 37-163 hold, 164-200 spin out.
-        If m_GameTime >= 1 + Suu200 And m_GameTime <= 36 + Suu200 Then
+        ' Three phases, counted from StartTime: ticks 1-36 spin in, 37-163 hold, 164-200 spin out.
+        If m_GameTime >= 1 + StartTime And m_GameTime <= 36 + StartTime Then
 
             Dim My2dGraphics As Graphics
             Dim rotationMatrix As New Matrix
 
             ' 10 degrees per tick, so the 36 spin-in ticks make one full turn about the text's
             ' centre.
-            rotationMatrix.RotateAt(10 * (m_GameTime - (1 + Suu200)), New Point(320 + WG, 360))
+            rotationMatrix.RotateAt(10 * (m_GameTime - (1 + StartTime)), New Point(320 + WG, 360))
             My2dGraphics = Graphics.FromImage(CanvasWork)
             My2dGraphics.Transform = rotationMatrix
             ' The size grows 6.6 by 2.2 per tick while the corner moves by half that, keeping the
             ' centre at (320+WG, 360). At k = 35 the text is 231 x 77 at x = 204.5+WG.
-            My2dGraphics.DrawImage(ImageCg, CSng(320 + WG - 3.3 * (m_GameTime - (1 + Suu200))), CSng(360 - 1.1 * (m_GameTime - (1 + Suu200))), CSng(6.6 * (m_GameTime - (1 + Suu200))), CSng(2.2 * (m_GameTime - (1 + Suu200))))
+            My2dGraphics.DrawImage(ImageCg, CSng(320 + WG - 3.3 * (m_GameTime - (1 + StartTime))), CSng(360 - 1.1 * (m_GameTime - (1 + StartTime))), CSng(6.6 * (m_GameTime - (1 + StartTime))), CSng(2.2 * (m_GameTime - (1 + StartTime))))
             My2dGraphics.Dispose()
             rotationMatrix.Dispose()
 
@@ -298,7 +298,7 @@ Partial Public Class Form1
 
         ' The hold phase draws without a transform, at the final 240 x 80 size centred on the same
         ' point.
-        If m_GameTime >= 37 + Suu200 And m_GameTime <= 163 + Suu200 Then
+        If m_GameTime >= 37 + StartTime And m_GameTime <= 163 + StartTime Then
 
             Using My2dGraphics As Graphics = Graphics.FromImage(CanvasWork)
                 My2dGraphics.DrawImage(ImageCg, 200 + WG, 320, 240, 80)
@@ -306,16 +306,16 @@ Partial Public Class Form1
 
         End If
 
-        If m_GameTime >= 164 + Suu200 And m_GameTime <= 200 + Suu200 Then
+        If m_GameTime >= 164 + StartTime And m_GameTime <= 200 + StartTime Then
 
             Dim My2dGraphics As Graphics
             Dim rotationMatrix As New Matrix
 
-            rotationMatrix.RotateAt(-10 * (m_GameTime - (164 + Suu200)), New Point(320 + WG, 360))
+            rotationMatrix.RotateAt(-10 * (m_GameTime - (164 + StartTime)), New Point(320 + WG, 360))
             My2dGraphics = Graphics.FromImage(CanvasWork)
             My2dGraphics.Transform = rotationMatrix
-            ' The mirror of the spin-in. At k = 36 (tick 200+Suu200) the width is down to 2.4.
-            My2dGraphics.DrawImage(ImageCg, CSng(200 + WG + 3.3 * (m_GameTime - (164 + Suu200))), CSng(320 + 1.1 * (m_GameTime - (164 + Suu200))), CSng(240 - 6.6 * (m_GameTime - (164 + Suu200))), CSng(80 - 2.2 * (m_GameTime - (164 + Suu200))))
+            ' The mirror of the spin-in. At k = 36 (tick 200+StartTime) the width is down to 2.4.
+            My2dGraphics.DrawImage(ImageCg, CSng(200 + WG + 3.3 * (m_GameTime - (164 + StartTime))), CSng(320 + 1.1 * (m_GameTime - (164 + StartTime))), CSng(240 - 6.6 * (m_GameTime - (164 + StartTime))), CSng(80 - 2.2 * (m_GameTime - (164 + StartTime))))
             My2dGraphics.Dispose()
             rotationMatrix.Dispose()
 
@@ -327,25 +327,25 @@ Partial Public Class Form1
     Private Sub Draw_Text_2dCg1_1_2(ByVal CanvasWork As Bitmap,
                                     ByVal ImageCg As Image,
                                     ByVal SuuY As Integer,
-                                    ByVal Suu200 As Integer)
+                                    ByVal StartTime As Integer)
 
-        If m_GameTime >= 1 + Suu200 And m_GameTime <= 36 + Suu200 Then
+        If m_GameTime >= 1 + StartTime And m_GameTime <= 36 + StartTime Then
 
             Dim My2dGraphics As Graphics
             Dim rotationMatrix As New Matrix
 
             ' Same animation as Draw_Text_2dCg1_1_1, with the centre and the drawing rectangle
             ' shifted down by SuuY.
-            rotationMatrix.RotateAt(10 * (m_GameTime - (1 + Suu200)), New Point(320 + WG, 360 + SuuY))
+            rotationMatrix.RotateAt(10 * (m_GameTime - (1 + StartTime)), New Point(320 + WG, 360 + SuuY))
             My2dGraphics = Graphics.FromImage(CanvasWork)
             My2dGraphics.Transform = rotationMatrix
-            My2dGraphics.DrawImage(ImageCg, CSng(320 + WG - 3.3 * (m_GameTime - (1 + Suu200))), CSng(360 - 1.1 * (m_GameTime - (1 + Suu200)) + SuuY), CSng(6.6 * (m_GameTime - (1 + Suu200))), CSng(2.2 * (m_GameTime - (1 + Suu200))))
+            My2dGraphics.DrawImage(ImageCg, CSng(320 + WG - 3.3 * (m_GameTime - (1 + StartTime))), CSng(360 - 1.1 * (m_GameTime - (1 + StartTime)) + SuuY), CSng(6.6 * (m_GameTime - (1 + StartTime))), CSng(2.2 * (m_GameTime - (1 + StartTime))))
             My2dGraphics.Dispose()
             rotationMatrix.Dispose()
 
         End If
 
-        If m_GameTime >= 37 + Suu200 And m_GameTime <= 163 + Suu200 Then
+        If m_GameTime >= 37 + StartTime And m_GameTime <= 163 + StartTime Then
 
             Using My2dGraphics As Graphics = Graphics.FromImage(CanvasWork)
                 My2dGraphics.DrawImage(ImageCg, 200 + WG, 320 + SuuY, 240, 80)
@@ -353,15 +353,15 @@ Partial Public Class Form1
 
         End If
 
-        If m_GameTime >= 164 + Suu200 And m_GameTime <= 200 + Suu200 Then
+        If m_GameTime >= 164 + StartTime And m_GameTime <= 200 + StartTime Then
 
             Dim My2dGraphics As Graphics
             Dim rotationMatrix As New Matrix
 
-            rotationMatrix.RotateAt(-10 * (m_GameTime - (164 + Suu200)), New Point(320 + WG, 360 + SuuY))
+            rotationMatrix.RotateAt(-10 * (m_GameTime - (164 + StartTime)), New Point(320 + WG, 360 + SuuY))
             My2dGraphics = Graphics.FromImage(CanvasWork)
             My2dGraphics.Transform = rotationMatrix
-            My2dGraphics.DrawImage(ImageCg, CSng(200 + WG + 3.3 * (m_GameTime - (164 + Suu200))), CSng(320 + 1.1 * (m_GameTime - (164 + Suu200)) + SuuY), CSng(240 - 6.6 * (m_GameTime - (164 + Suu200))), CSng(80 - 2.2 * (m_GameTime - (164 + Suu200))))
+            My2dGraphics.DrawImage(ImageCg, CSng(200 + WG + 3.3 * (m_GameTime - (164 + StartTime))), CSng(320 + 1.1 * (m_GameTime - (164 + StartTime)) + SuuY), CSng(240 - 6.6 * (m_GameTime - (164 + StartTime))), CSng(80 - 2.2 * (m_GameTime - (164 + StartTime))))
             My2dGraphics.Dispose()
             rotationMatrix.Dispose()
 
