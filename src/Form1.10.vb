@@ -12,7 +12,7 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub Draw_Jiki1_1(ByVal CanvasWork As Bitmap)
         If m_Jiki_No >= 1 Then
-            Using g As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
+            Dim g As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
             If m_Jiki1_1_Tenmetu1_1 = 1 Then
                 ' The blink loop lasts 18 calls. Acn climbs to 9 on Acnt 1 to 9, falls back to 0
                 ' on Acnt 10 to 18, then both reset so the next call starts again at 1.
@@ -74,7 +74,7 @@ Partial Public Class Form1
                     New Rectangle(New Point(30 + 60 * ch_Jiki1_1_Acn, 0), New Size(30, 96)), _
                     GraphicsUnit.Pixel)
             End If
-            End Using
+            g.Dispose()
         End If
     End Sub
 

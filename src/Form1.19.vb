@@ -136,7 +136,7 @@ Partial Public Class Form1
         'Display Teki1_1_Bakuhatuen1_1_0 
         '**********************************************************************************
         Dim i, j As Integer
-        Using g As Graphics = Graphics.FromImage(CanvasWork)
+        Dim g As Graphics = Graphics.FromImage(CanvasWork)
         For i = 0 To 64
             For j = 0 To 64
                 If ch_Teki1_1_Bakuhatuen1_1_0_active(i, j) = 1 Then
@@ -256,7 +256,7 @@ Partial Public Class Form1
 
             Next j
         Next i
-        End Using
+        g.Dispose()
     End Sub
 #End Region
 
@@ -329,7 +329,7 @@ Partial Public Class Form1
         ' Before game time 3400 this burst moves but is never drawn. After that, particles draw at
         ' full size, with no shrink and no BonBon check, until the bounds check retires them.
         If m_GameTime < 3400 Then Exit Sub
-        Using g As Graphics = Graphics.FromImage(CanvasWork)
+        Dim g As Graphics = Graphics.FromImage(CanvasWork)
         For i = 0 To ch_Teki1_1_54_Bakuhatuen1_1_0_MAX
             If ch_Teki1_1_54_Bakuhatuen1_1_0_active(i) = 1 Then
                 ' Bands by slot: 0-31 draw 20 px, 32-63 40 px, 64-95 60 px, and 96 to MAX 80 px.
@@ -368,7 +368,7 @@ Partial Public Class Form1
                 End If
             End If
         Next i
-        End Using
+        g.Dispose()
     End Sub
 #End Region
 

@@ -117,14 +117,14 @@ Partial Public Class Form1
             ' drawn unscaled. Copies at Py - 720 and Py repeat it every 720 px, covering Py - 720
             ' to Py + 720, so the top stays filled while Py is at most 720.
             Using g As Graphics = Graphics.FromImage(CanvasWork)
-            g.DrawImage(Img, New Rectangle(New Point(ch_Back0_0_0_Px, ch_Back0_0_0_Py - 720), New Size(320, 360)), New Rectangle(New Point(0, 0), New Size(320, 360)), GraphicsUnit.Pixel)
-            g.DrawImage(Img, New Rectangle(New Point(ch_Back0_0_0_Px + 320, ch_Back0_0_0_Py - 720), New Size(320, 360)), New Rectangle(New Point(320, 0), New Size(320, 360)), GraphicsUnit.Pixel)
-            g.DrawImage(Img, New Rectangle(New Point(ch_Back0_0_0_Px, ch_Back0_0_0_Py - 360), New Size(320, 360)), New Rectangle(New Point(0, 360), New Size(320, 360)), GraphicsUnit.Pixel)
-            g.DrawImage(Img, New Rectangle(New Point(ch_Back0_0_0_Px + 320, ch_Back0_0_0_Py - 360), New Size(320, 360)), New Rectangle(New Point(320, 360), New Size(320, 360)), GraphicsUnit.Pixel)
-            g.DrawImage(Img, New Rectangle(New Point(ch_Back0_0_0_Px, ch_Back0_0_0_Py), New Size(320, 360)), New Rectangle(New Point(0, 0), New Size(320, 360)), GraphicsUnit.Pixel)
-            g.DrawImage(Img, New Rectangle(New Point(ch_Back0_0_0_Px + 320, ch_Back0_0_0_Py), New Size(320, 360)), New Rectangle(New Point(320, 0), New Size(320, 360)), GraphicsUnit.Pixel)
-            g.DrawImage(Img, New Rectangle(New Point(ch_Back0_0_0_Px, ch_Back0_0_0_Py + 360), New Size(320, 360)), New Rectangle(New Point(0, 360), New Size(320, 360)), GraphicsUnit.Pixel)
-            g.DrawImage(Img, New Rectangle(New Point(ch_Back0_0_0_Px + 320, ch_Back0_0_0_Py + 360), New Size(320, 360)), New Rectangle(New Point(320, 360), New Size(320, 360)), GraphicsUnit.Pixel)
+                g.DrawImage(Img, New Rectangle(New Point(ch_Back0_0_0_Px, ch_Back0_0_0_Py - 720), New Size(320, 360)), New Rectangle(New Point(0, 0), New Size(320, 360)), GraphicsUnit.Pixel)
+                g.DrawImage(Img, New Rectangle(New Point(ch_Back0_0_0_Px + 320, ch_Back0_0_0_Py - 720), New Size(320, 360)), New Rectangle(New Point(320, 0), New Size(320, 360)), GraphicsUnit.Pixel)
+                g.DrawImage(Img, New Rectangle(New Point(ch_Back0_0_0_Px, ch_Back0_0_0_Py - 360), New Size(320, 360)), New Rectangle(New Point(0, 360), New Size(320, 360)), GraphicsUnit.Pixel)
+                g.DrawImage(Img, New Rectangle(New Point(ch_Back0_0_0_Px + 320, ch_Back0_0_0_Py - 360), New Size(320, 360)), New Rectangle(New Point(320, 360), New Size(320, 360)), GraphicsUnit.Pixel)
+                g.DrawImage(Img, New Rectangle(New Point(ch_Back0_0_0_Px, ch_Back0_0_0_Py), New Size(320, 360)), New Rectangle(New Point(0, 0), New Size(320, 360)), GraphicsUnit.Pixel)
+                g.DrawImage(Img, New Rectangle(New Point(ch_Back0_0_0_Px + 320, ch_Back0_0_0_Py), New Size(320, 360)), New Rectangle(New Point(320, 0), New Size(320, 360)), GraphicsUnit.Pixel)
+                g.DrawImage(Img, New Rectangle(New Point(ch_Back0_0_0_Px, ch_Back0_0_0_Py + 360), New Size(320, 360)), New Rectangle(New Point(0, 360), New Size(320, 360)), GraphicsUnit.Pixel)
+                g.DrawImage(Img, New Rectangle(New Point(ch_Back0_0_0_Px + 320, ch_Back0_0_0_Py + 360), New Size(320, 360)), New Rectangle(New Point(320, 360), New Size(320, 360)), GraphicsUnit.Pixel)
             End Using
         Else
             ' Any m_Back_On other than 1 blanks x WG, width B270, height B480 instead.
@@ -341,13 +341,13 @@ Partial Public Class Form1
             ' size reaches 0 at r = 200. The transform is set on this Graphics object only; the
             ' other draws each take a new one and stay unrotated.
             Using trans As New Drawing2D.Matrix()
-            trans.RotateAt(-10 * (m_GameTime - (StartTime + 164)), New Point(640, 360)) ' 座標は適宜代入する。
-            Using g As Graphics = Graphics.FromImage(CanvasWork)
-            g.Transform = trans
-            g.DrawImage(ImageCg2,
-            CInt(WG + 50 + 7.5 * (m_GameTime - (StartTime + 164))), CInt(90 + 7.5 * (m_GameTime - (StartTime + 164))),
-            540 - 15 * (m_GameTime - (StartTime + 164)), 540 - 15 * (m_GameTime - (StartTime + 164)))
-            End Using
+                trans.RotateAt(-10 * (m_GameTime - (StartTime + 164)), New Point(640, 360)) ' 座標は適宜代入する。
+                Using g As Graphics = Graphics.FromImage(CanvasWork)
+                    g.Transform = trans
+                    g.DrawImage(ImageCg2,
+                    CInt(WG + 50 + 7.5 * (m_GameTime - (StartTime + 164))), CInt(90 + 7.5 * (m_GameTime - (StartTime + 164))),
+                    540 - 15 * (m_GameTime - (StartTime + 164)), 540 - 15 * (m_GameTime - (StartTime + 164)))
+                End Using
             End Using
         End If
         If (m_GameTime >= (StartTime + 1)) And (m_GameTime <= (StartTime + 36)) Then
@@ -355,13 +355,13 @@ Partial Public Class Form1
             ' 360). At r = 36 it is 525 px at 350 degrees; from r = 37 the still 540 px copy takes
             ' over.
             Using trans As New Drawing2D.Matrix()
-            trans.RotateAt(10 * (m_GameTime - (StartTime + 1)), New Point(640, 360)) ' 座標は適宜代入する。
-            Using g As Graphics = Graphics.FromImage(CanvasWork)
-            g.Transform = trans
-            g.DrawImage(ImageCg1,
-            CInt(640 - 7.5 * (m_GameTime - (StartTime + 1))), CInt(360 - 7.5 * (m_GameTime - (StartTime + 1))),
-            15 * (m_GameTime - (StartTime + 1)), 15 * (m_GameTime - (StartTime + 1)))
-            End Using
+                trans.RotateAt(10 * (m_GameTime - (StartTime + 1)), New Point(640, 360)) ' 座標は適宜代入する。
+                Using g As Graphics = Graphics.FromImage(CanvasWork)
+                    g.Transform = trans
+                    g.DrawImage(ImageCg1,
+                    CInt(640 - 7.5 * (m_GameTime - (StartTime + 1))), CInt(360 - 7.5 * (m_GameTime - (StartTime + 1))),
+                    15 * (m_GameTime - (StartTime + 1)), 15 * (m_GameTime - (StartTime + 1)))
+                End Using
             End Using
         End If
         If (m_GameTime >= (StartTime + 37)) And (m_GameTime <= (StartTime + 50)) Then
