@@ -14,7 +14,6 @@ Partial Public Class Form1
     Private Sub Draw_StaffRoll1_1(ByVal CanvasWork As Bitmap)
 
         Dim Font9 As Font
-        Dim Font10 As Font
 
         Dim myBrush1 As SolidBrush
 
@@ -55,7 +54,6 @@ Partial Public Class Form1
                 If m_Jiki_No >= 1 Then
 
                     Font9 = New System.Drawing.Font("Geneva", 11, System.Drawing.FontStyle.Bold)
-                    Font10 = New System.Drawing.Font("Geneva", 12, System.Drawing.FontStyle.Bold)
 
                     myBrush1 = New System.Drawing.SolidBrush(System.Drawing.Color.Yellow)
 
@@ -93,7 +91,6 @@ Partial Public Class Form1
                     End Using
 
                     Font9.Dispose()
-                    Font10.Dispose()
                     myBrush1.Dispose()
 
                     ' Each decoration sits 165 pixels left of and 36 pixels above its line's base

@@ -216,15 +216,15 @@ Partial Public Class Form1
 		Dim Base1 As Integer = 30
 		Dim P1 As New Pen(Cl1, 2)
 
-		g.DrawEllipse(P1, CInt(15 + S_WG), CInt(25 + Base1), CInt(110), CInt(110))
-		g.DrawEllipse(P1, CInt(20 + S_WG), CInt(30 + Base1), CInt(100), CInt(100))
+		g.DrawEllipse(P1, 15 + S_WG, 25 + Base1, 110, 110)
+		g.DrawEllipse(P1, 20 + S_WG, 30 + Base1, 100, 100)
 
 		Dim p2 As New Pen(Cl1, 10)
-		g.DrawEllipse(p2, CInt(30 + S_WG), CInt(40 + Base1), CInt(80), CInt(80))
+		g.DrawEllipse(p2, 30 + S_WG, 40 + Base1, 80, 80)
 		' The needle angle is 270 + 3.6 * count degrees, turned into radians by * 2 * PI / 360.
 		' With y growing downward, 270 points straight up. A count of 25 points right, and 100 is
 		' a full turn.
-		g.DrawLine(P1, CInt(70 + S_WG), CInt(80 + Base1), CInt(70 + S_WG + 50 * Cos((270 + 3.6 * ch_Jiki1_1_BonBon_Cnt) * 2 * PI / 360)), CInt(80 + Base1 + 50 * Sin((270 + 3.6 * ch_Jiki1_1_BonBon_Cnt) * 2 * PI / 360)))
+		g.DrawLine(P1, 70 + S_WG, 80 + Base1, CInt(70 + S_WG + 50 * Cos((270 + 3.6 * ch_Jiki1_1_BonBon_Cnt) * 2 * PI / 360)), CInt(80 + Base1 + 50 * Sin((270 + 3.6 * ch_Jiki1_1_BonBon_Cnt) * 2 * PI / 360)))
 
 		Dim DFont As New Drawing.Font("Geneva", 12, FontStyle.Bold)
 		Dim DB As New SolidBrush(Cl1)
@@ -232,15 +232,15 @@ Partial Public Class Form1
 		g.DrawString("JIKI LIFE", DFont, DB, DP)
 
 		Dim p3 As New Pen(Color.DarkOrange, 16)
-		g.DrawLine(p3, CInt(130 + S_WG), CInt(80 + Base1), CInt(130 + S_WG + 120), CInt(80 + Base1))
+		g.DrawLine(p3, 130 + S_WG, 80 + Base1, 130 + S_WG + 120, 80 + Base1)
 		Dim p4 As New Pen(Cl1, 16)
 		' Counts 0..100 shrink the fill over the 120-pixel orange bar from 120 to 0, so a count of
 		' 25 gives 90. Counts 101..200 grow it back from 0 to about 119. Outside 0..200 only the
 		' orange bar shows.
 		If ch_Jiki1_1_BonBon_Cnt >= 0 And ch_Jiki1_1_BonBon_Cnt <= 100 Then
-			g.DrawLine(p4, CInt(130 + S_WG), CInt(80 + Base1), CInt(130 + S_WG + 120 - 1.2 * ch_Jiki1_1_BonBon_Cnt), CInt(80 + Base1))
+			g.DrawLine(p4, 130 + S_WG, 80 + Base1, CInt(130 + S_WG + 120 - 1.2 * ch_Jiki1_1_BonBon_Cnt), 80 + Base1)
 		ElseIf ch_Jiki1_1_BonBon_Cnt >= 101 And ch_Jiki1_1_BonBon_Cnt <= 200 Then
-			g.DrawLine(p4, CInt(130 + S_WG), CInt(80 + Base1), CInt(130 + S_WG + 1.2 * (ch_Jiki1_1_BonBon_Cnt - 101)), CInt(80 + Base1))
+			g.DrawLine(p4, 130 + S_WG, 80 + Base1, CInt(130 + S_WG + 1.2 * (ch_Jiki1_1_BonBon_Cnt - 101)), 80 + Base1)
 		End If
 
 		DFont.Dispose()
@@ -253,11 +253,11 @@ Partial Public Class Form1
 		Dim p5 As New Pen(Color.Blue, 12)
 		' The blue bar starts 10 pixels left of the fill and ends at x 530 + S_WG, 210 pixels
 		' long.
-		g.DrawLine(p5, CInt(320 + S_WG), CInt(80 + Base1), CInt(330 + S_WG + 200), CInt(80 + Base1))
+		g.DrawLine(p5, 320 + S_WG, 80 + Base1, 330 + S_WG + 200, 80 + Base1)
 		Dim p6 As New Pen(Cl1, 4)
 		' Fill length is 0.03 * m_GameTime, so it is 123 pixels at 4100 and reaches the blue bar's
 		' end near 6667.
-		g.DrawLine(p6, CInt(330 + S_WG), CInt(80 + Base1), CInt(330 + S_WG + 0.03 * m_GameTime), CInt(80 + Base1))
+		g.DrawLine(p6, 330 + S_WG, 80 + Base1, CInt(330 + S_WG + 0.03 * m_GameTime), 80 + Base1)
 		'*****************************************************************************
 		DFont.Dispose()
 		DFont = New Drawing.Font("Geneva", 10, FontStyle.Bold)
@@ -278,10 +278,10 @@ Partial Public Class Form1
 		' Values 0..30 grow the bar 6 pixels each up to 180, and 31..60 shrink it from 180 down to
 		' 6. Other values draw no bar.
 		If ch_Jiki1_1_Shot1_1_Py_St >= 0 And ch_Jiki1_1_Shot1_1_Py_St <= 30 Then
-			g.DrawLine(p41, CInt(20 + S_WG), CInt(B480 - 40), CInt(20 + S_WG + 6 * (ch_Jiki1_1_Shot1_1_Py_St)), CInt(B480 - 40))
+			g.DrawLine(p41, 20 + S_WG, B480 - 40, CInt(20 + S_WG + 6 * (ch_Jiki1_1_Shot1_1_Py_St)), B480 - 40)
 
 		ElseIf ch_Jiki1_1_Shot1_1_Py_St >= 31 And ch_Jiki1_1_Shot1_1_Py_St <= 60 Then
-			g.DrawLine(p41, CInt(20 + S_WG), CInt(B480 - 40), CInt(20 + S_WG + 180 - 6 * (ch_Jiki1_1_Shot1_1_Py_St - 31)), CInt(B480 - 40))
+			g.DrawLine(p41, 20 + S_WG, B480 - 40, CInt(20 + S_WG + 180 - 6 * (ch_Jiki1_1_Shot1_1_Py_St - 31)), B480 - 40)
 		End If
 		'***************************************************************************** <==
 		'***************************************************************************** ==>
@@ -297,9 +297,9 @@ Partial Public Class Form1
 		For N1 As Integer = 0 To 64
 			g.DrawString("BAKUHATU", DFont, DB, DP)
 			If ch_Teki1_1_BonBon_Cnt(N1) >= 0 And ch_Teki1_1_BonBon_Cnt(N1) <= 10 Then
-				g.DrawLine(p42, CInt(420 + S_WG), CInt(B480 - 40), CInt(420 + S_WG + 18 * (ch_Teki1_1_BonBon_Cnt(N1))), CInt(B480 - 40))
+				g.DrawLine(p42, 420 + S_WG, B480 - 40, CInt(420 + S_WG + 18 * (ch_Teki1_1_BonBon_Cnt(N1))), B480 - 40)
 			ElseIf ch_Teki1_1_BonBon_Cnt(N1) >= 11 And ch_Teki1_1_BonBon_Cnt(N1) <= 20 Then
-				g.DrawLine(p42, CInt(420 + S_WG), CInt(B480 - 40), CInt(420 + S_WG + 180 - 18 * (ch_Teki1_1_BonBon_Cnt(N1) - 11)), CInt(B480 - 40))
+				g.DrawLine(p42, 420 + S_WG, B480 - 40, CInt(420 + S_WG + 180 - 18 * (ch_Teki1_1_BonBon_Cnt(N1) - 11)), B480 - 40)
 			End If
 		Next
 		'***************************************************************************** <==
