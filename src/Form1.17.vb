@@ -11,10 +11,10 @@ Partial Public Class Form1
     ''' which is why flames are drawn before the parts they sit behind.
     ''' </summary>
     Private Sub DisplayEnemy0_55_St6(ByVal CanvasWork As Bitmap)
-        Dim g As Graphics = Graphics.FromImage(CanvasWork)
         Dim i As Integer
         ' Nothing is drawn unless m_Back_No is 6.
         If (m_Back_No = 6) Then
+            Dim g As Graphics = Graphics.FromImage(CanvasWork)
             For i = 0 To 55
                 ' Only slots with Active = 1 are drawn or exploded.
                 If (ch_Teki1_1_Active(i) = 1) Then
@@ -502,9 +502,9 @@ Partial Public Class Form1
 
             Next i
 
+            g.Dispose()
         End If
 
-        g.Dispose()
     End Sub
 
 

@@ -280,9 +280,9 @@ Partial Public Class Form1
     End Sub
 
     Private Sub DisplayBack_Wide_0_0_0(ByVal CanvasWork As Bitmap)
-        Dim g As Graphics = Graphics.FromImage(CanvasWork)
         ' Drawn only when m_Screen_No is 1. Background 0 has no wide image here.
         If (m_Screen_No = 1) Then
+            Dim g As Graphics = Graphics.FromImage(CanvasWork)
             If (m_Back_On = 1) Then
                 If (m_Back_No = 1) Then
                     Display_Ptn_Back_Wide_0_0_0(CanvasWork, PicBack_Wide_0_0_0.Image)
@@ -314,8 +314,8 @@ Partial Public Class Form1
                 g.FillRectangle(Brushes.Black, 0, 0, 320, B480)
                 g.FillRectangle(Brushes.Black, 960, 0, 320, B480)
             End If
+            g.Dispose()
         End If
-        g.Dispose()
     End Sub
 
     ''' <summary>

@@ -9,11 +9,11 @@ Partial Public Class Form1
 	
 	'+++++++++++++++263 to 457
 	Private Sub DrawScoreRanking1_1_1(ByVal CanvasWork As System.Drawing.Bitmap)
-		Dim g As Graphics = Graphics.FromImage(CanvasWork)
 		'+++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++
 		'スコアランキングの表示（２）＃＃＃　＜＊＜＊＜＊＜＊＜＊＜＊＜＃＃＃
 		'リザルト表示へ移行は実行しないのでここでスコアランキングの表示を行う。
 		If m_Back_No = 8 Then
+			Dim g As Graphics = Graphics.FromImage(CanvasWork)
 			' Outside 200 to 2600 nothing is drawn here, not even the layer image.
 			If m_GameTime >= 200 And m_GameTime <= 2600 Then
 				If (m_Jiki_No >= 1 And m_Jiki_No <= 4) Then
@@ -219,16 +219,16 @@ Partial Public Class Form1
 				F3.Dispose()
 				FB.Dispose()
 			End If
+			g.Dispose()
 		End If
-		g.Dispose()
 	End Sub
 	''' <summary>
 	''' This is the ending sequence, run only while m_Back_No is 5: four stills, then three texts
 	''' that spin and grow in, then three text calls.
 	''' </summary>
 	Private Sub Draw_Cd_End_CG1_1(ByVal CanvasWork As System.Drawing.Bitmap) '251114
-		Dim g As Graphics = Graphics.FromImage(CanvasWork)
 		If m_Back_No = 5 Then
+			Dim g As Graphics = Graphics.FromImage(CanvasWork)
 			' Four stills take 100 ticks each from 4501 to 4900. They share the same 360 by 480
 			' box, so each one replaces the last in place.
 			If m_GameTime >= 4501 And m_GameTime <= 4600 Then
@@ -317,17 +317,17 @@ Partial Public Class Form1
 			' texts above.
 			Draw_Text_2dCg1_1_1(CanvasWork, PicText_GoodShooter_1_1.Image, 5700)
 			Draw_Text_2dCg1_1_1(CanvasWork, PicText_CGCA_1_1.Image, 5900)
+			g.Dispose()
 		End If
-		g.Dispose()
 	End Sub
 	''' <summary>
 	''' The layer image grows in from a point (4001 to 4100), holds (4101 to 4300), then shrinks
 	''' back (4301 to 4400).
 	''' </summary>
 	Private Sub Draw_LayerImage1_1(ByVal CanvasWork As System.Drawing.Bitmap) '251102
-		Dim g As Graphics = Graphics.FromImage(CanvasWork)
 		'Ｓノーマルタイプのアニメ
 		If m_Back_No = 5 Then
+			Dim g As Graphics = Graphics.FromImage(CanvasWork)
 			If m_GameTime >= 4001 And m_GameTime <= 4100 Then
 				' With t = m_GameTime - 4001, the image grows 3.6 by 8 pixels per tick out of the
 				' point 180 right of the centred left edge at y 440. At t = 100 it would be 360 by
@@ -346,9 +346,9 @@ Partial Public Class Form1
 			If m_GameTime >= 4401 And m_GameTime <= 4500 Then
 				g.DrawImage(PicLayerImage1_1.Image, CSng(WG + 180.0# + 180.0#), 40 + 400, 0, 0) '251102
 			End If
+			g.Dispose()
 		End If
 
-		g.Dispose()
 	End Sub
 	Private Sub Kz_StaffRoll_01(ByVal CanvasWork As System.Drawing.Bitmap, ByVal PX As Integer, ByVal PY As Integer) '251102
 		Dim g As Graphics = Graphics.FromImage(CanvasWork)

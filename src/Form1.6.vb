@@ -10,13 +10,13 @@ Partial Public Class Form1
     ''' before frame 3381.
     ''' </summary>
     Private Sub Draw_Kiroku_Hyou1_1(ByVal CanvasWork As Bitmap)
-        Dim g As Graphics = Graphics.FromImage(CanvasWork)
         Dim i3, j3, i31, j31, i32, j32, i33, j33, i34, j34, i35, j35 As Integer
 
         ' The six strips follow a nested schedule. Each strip enters 20 frames after the one above
         ' it and leaves 20 frames before it, so row 1 holds from 3401 to 3800 but row 6 only from
         ' 3501 to 3700, and nothing is drawn after 3820.
         If m_GameTime >= 3381 And m_GameTime <= 3820 Then
+            Dim g As Graphics = Graphics.FromImage(CanvasWork)
             ' Subtracting two draws of 0..9 gives a jitter of -9..9 that clusters near 0. New
             ' values are drawn every frame, so the held rows shake, while the slide phases ignore
             ' these offsets and stay steady.
@@ -118,11 +118,13 @@ Partial Public Class Form1
             If m_GameTime >= 3701 And m_GameTime <= 3720 Then
                 g.DrawImage(PicKiroku0_1.Image, New Rectangle(New Point(WG + 0, 543 * k3), New Size(k3 * (520 - 27.5 * (m_GameTime - 3701)), 94 * k3)), New Rectangle(New Point(0, 543 * k3), New Size(520 * k3, 94 * k3)), GraphicsUnit.Pixel)
             End If
+            g.Dispose()
         End If
 
         ' Text positions are fixed pixels that are not scaled by k3, so changing k3 moves the
         ' strips but not the labels and values.
         If m_GameTime >= 3400 And m_GameTime <= 3800 Then
+            Dim g As Graphics = Graphics.FromImage(CanvasWork)
             ' If Geneva is not installed, the Font constructor substitutes a default family
             ' instead of failing.
             Dim Font1 As New Font("Geneva", 10, FontStyle.Bold)
@@ -228,9 +230,9 @@ Partial Public Class Form1
             Font7.Dispose()
             Font71.Dispose()
             Brush7.Dispose()
+            g.Dispose()
         End If
 
-        g.Dispose()
     End Sub
 
 End Class

@@ -12,9 +12,9 @@ Partial Public Class Form1
     ''' which stops it, scores it and frees it.
     ''' </summary>
     Private Sub DisplayEnemy55_St1_5(ByVal CanvasWork As Bitmap)
-        Dim g As Graphics = Graphics.FromImage(CanvasWork)
         Dim i As Integer
         If (m_Back_No >= 1 And m_Back_No <= 5) Then
+            Dim g As Graphics = Graphics.FromImage(CanvasWork)
             For i = 0 To 54
                 If (ch_Teki1_1_Active(i) = 1) Then
                     If (ch_Teki1_1_BonBon(i) = 0) Then
@@ -197,8 +197,8 @@ Partial Public Class Form1
 
                 End If
             Next i
+            g.Dispose()
         End If
-        g.Dispose()
     End Sub
 
     ''' <summary>

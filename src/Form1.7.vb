@@ -9,8 +9,8 @@ Partial Public Class Form1
     ''' one above. The rows close in reverse order, the last row first, 10 ticks apart.
     ''' </summary>
     Private Sub Draw_Score_Ranking1_1(CanvasWork As Bitmap)
-        Dim g As Graphics = Graphics.FromImage(CanvasWork)
         If m_Back_No = 5 Then
+            Dim g As Graphics = Graphics.FromImage(CanvasWork)
             Dim Font_Str As New Font(
       "Geneva",
       10,
@@ -211,8 +211,8 @@ Partial Public Class Form1
             Font_Str_12.Dispose()
             Font_Str_20.Dispose()
             Brush_Str_Red.Dispose()
+            g.Dispose()
         End If
-        g.Dispose()
     End Sub
     ''' <summary>
     ''' The banner is keyed on ch_GameOver_Scnt. Nothing is drawn on counts 1 to 40, it zooms in on
@@ -288,8 +288,8 @@ Partial Public Class Form1
         End If
     End Sub
     Private Sub Draw_ComplateGameOverAll1_1(CanvasWork As Bitmap)
-        Dim g As Graphics = Graphics.FromImage(CanvasWork)
         If m_Back_No = 5 Then
+            Dim g As Graphics = Graphics.FromImage(CanvasWork)
             ' Position and direction are seeded only on the exact tick 201. If that tick is
             ' skipped, the values from the previous run carry over.
             If m_GameTime = 201 Then
@@ -446,7 +446,7 @@ Partial Public Class Form1
                     Rc80_0_160_80_3, GraphicsUnit.Pixel)
                 End If
             End If
+            g.Dispose()
         End If
-        g.Dispose()
     End Sub
 End Class

@@ -16,11 +16,11 @@ Partial Public Class Form1
 
 	'************************************************** NextStage1_1 () ==>
 	Private Sub Draw_NextStage1_1(ByVal CanvasWork As Bitmap)
-		Dim g As Graphics = Graphics.FromImage(CanvasWork)
 		' The "next stage" banner shows only for backgrounds 1 to 4 and 6, from 3961 to 4100.
 		' Banner x is (B270 - 240) / 2 + WG. The left 80x80 square grows, then spins, and the
 		' 160x80 strip to its right grows, then holds.
 		If ((m_Back_No >= 1 And m_Back_No <= 4) Or (m_Back_No = 6)) And (m_GameTime >= 3961 And m_GameTime <= 4100) Then
+			Dim g As Graphics = Graphics.FromImage(CanvasWork)
 
 			' Side is 2 * t with t = m_GameTime - 3961, and the corner moves back t, so the centre
 			' stays at banner x + 40, y + 40. At 4000 the square is 78x78.
@@ -57,14 +57,14 @@ Partial Public Class Form1
 			If m_GameTime >= 4001 And m_GameTime <= 4100 Then
 				g.DrawImage(PicNextStage1_1.Image, New Rectangle(New Point(CInt((B270 - 240) / 2 + 80 + WG), CInt((B480 - 80) / 2)), New Size(160, 80)), New Rectangle(New Point(80, 0), New Size(160, 80)), GraphicsUnit.Pixel)
 			End If
+			g.Dispose()
 		End If
-		g.Dispose()
 	End Sub
 	'************************************************** NextStage1_1 () <==
 	'************************************************** GameClear1_1 () ==>
 	Private Sub Draw_GameClear1_1(ByVal CanvasWork As Bitmap)
-		Dim g As Graphics = Graphics.FromImage(CanvasWork)
 		If (m_Back_No >= 1 And m_Back_No <= 7) Then
+			Dim g As Graphics = Graphics.FromImage(CanvasWork)
 			If m_GameTime >= 3210 And m_GameTime <= 3229 Then
 				g.DrawImage(PicGameClear1_1.Image, New Rectangle(New Point(CInt((B270 - 240) / 2 + 40 + WG - 2 * (m_GameTime - 3210)), CInt((B480 - 80) / 2 + 40 - 2 * (m_GameTime - 3210))), New Size(4 * (m_GameTime - 3210), 4 * (m_GameTime - 3210))), New Rectangle(New Point(0, 0), New Size(80, 80)), GraphicsUnit.Pixel)
 			End If
@@ -95,14 +95,14 @@ Partial Public Class Form1
 			If m_GameTime >= 3411 And m_GameTime <= 3430 Then
 				g.DrawImage(PicGameClear1_1.Image, New Rectangle(New Point(CInt((B270 - 240) / 2 + 80 + 4 * (m_GameTime - 3411) + WG), CInt((B480 - 80) / 2 + 2 * (m_GameTime - 3411))), New Size(160 - 8 * (m_GameTime - 3411), 80 - 4 * (m_GameTime - 3411))), New Rectangle(New Point(80, 0), New Size(160, 80)), GraphicsUnit.Pixel)
 			End If
+			g.Dispose()
 		End If
-		g.Dispose()
 	End Sub
 	'************************************************** GameClear1_1 () <==
 	'************************************************** Warning1_1 () ==>
 	Private Sub Draw_Warning1_1(ByVal CanvasWork As Bitmap)
-		Dim g As Graphics = Graphics.FromImage(CanvasWork)
 		If (m_Back_No >= 1 And m_Back_No <= 7) Then
+			Dim g As Graphics = Graphics.FromImage(CanvasWork)
 			' Side is 4 * t while the corner moves back 2 * t, so the square grows about its
 			' centre. At 2229 it is 76x76.
 			If m_GameTime >= 2210 And m_GameTime <= 2229 Then
@@ -139,16 +139,16 @@ Partial Public Class Form1
 			If m_GameTime >= 2411 And m_GameTime <= 2430 Then
 				g.DrawImage(PicWarning1_1.Image, New Rectangle(New Point(CInt((B270 - 240) / 2 + 80 + 4 * (m_GameTime - 2411) + WG), CInt((B480 - 80) / 2 + 2 * (m_GameTime - 2411))), New Size(160 - 8 * (m_GameTime - 2411), 80 - 4 * (m_GameTime - 2411))), New Rectangle(New Point(80, 0), New Size(160, 80)), GraphicsUnit.Pixel)
 			End If
+			g.Dispose()
 		End If
-		g.Dispose()
 	End Sub
 	'************************************************** Warning1_1 () <==
 	'*********************************************ローマ字をステージNoに変換 ==>
 	Private Sub DisplayStageNo1_1_1(ByVal CanvasWork As Bitmap)
-		Dim g As Graphics = Graphics.FromImage(CanvasWork)
 		' Each stage has its own 240x80 row in PicText_StageNo_1_1, at source y 80 * (m_Back_No -
 		' 1). For background 8 the image must be at least 640 pixels tall.
 		If (m_Back_No >= 1 And m_Back_No <= 8) Then
+			Dim g As Graphics = Graphics.FromImage(CanvasWork)
 			If m_GameTime >= 0461 And m_GameTime <= 0500 Then
 				' The grow phase is centred on the fixed point (320 + WG, 360), not on B270 and
 				' B480 like the hold and shrink phases. At 500 (t = 39) the size is 234x78.
@@ -162,16 +162,16 @@ Partial Public Class Form1
 				' that, so the centre stays put. At 610 it is 6x2.
 				g.DrawImage(PicText_StageNo_1_1.Image, New Rectangle(New Point(CInt((B270 - 240) / 2 + WG + 3 * (m_GameTime - 0571)), CInt((B480 - 80) / 2 + 1 * (m_GameTime - 0571))), New Size(CInt(240 - 6 * (m_GameTime - 0571)), CInt(80 - 2 * (m_GameTime - 0571)))), New Rectangle(New Point(0, CInt(80 * (m_Back_No - 1))), New Size(240, 80)), GraphicsUnit.Pixel)
 			End If
+			g.Dispose()
 		End If
-		g.Dispose()
 	End Sub
 	'*********************************************ローマ字をステージNoに変換 <==
 	'************************************************** GameStart1_1 () ==>
 	Private Sub Draw_GameStart1_1(ByVal CanvasWork As Bitmap)
-		Dim g As Graphics = Graphics.FromImage(CanvasWork)
 		' This follows the timing of Draw_Warning1_1, 2000 ticks earlier: grow over 210..229, two
 		' turns over 230..410, shrink over 411..430.
 		If (m_Back_No >= 1 And m_Back_No <= 7) Then
+			Dim g As Graphics = Graphics.FromImage(CanvasWork)
 
 			If m_GameTime >= 0210 And m_GameTime <= 0229 Then
 				g.DrawImage(PicGameStart1_1.Image, New Rectangle(New Point(CInt((B270 - 240) / 2 + 40 - 2 * (m_GameTime - 0210) + WG), CInt((B480 - 80) / 2 + 40 - 2 * (m_GameTime - 0210))), New Size(4 * (m_GameTime - 0210), 4 * (m_GameTime - 0210))), New Rectangle(New Point(0, 0), New Size(80, 80)), GraphicsUnit.Pixel)
@@ -197,8 +197,8 @@ Partial Public Class Form1
 			If m_GameTime >= 411 And m_GameTime <= 430 Then
 				g.DrawImage(PicGameStart1_1.Image, New Rectangle(New Point(CInt((B270 - 240) / 2 + 80 + 4 * (m_GameTime - 411) + WG), CInt((B480 - 80) / 2 + 2 * (m_GameTime - 411))), New Size(160 - 8 * (m_GameTime - 411), 80 - 4 * (m_GameTime - 411))), New Rectangle(New Point(80, 0), New Size(160, 80)), GraphicsUnit.Pixel)
 			End If
+			g.Dispose()
 		End If
-		g.Dispose()
 	End Sub
 	'************************************************** GameStart1_1 () <==
 	'************************************************** GoodLuck1_1 () ==>
