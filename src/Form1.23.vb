@@ -201,6 +201,11 @@ Partial Public Class Form1
                         G_CH = Graphics.FromImage(CanvasWork)
                         G_CH.Transform = M_CH
                         If (ci = 14 Or ci = 15) Then
+                            G_CH.DrawImage(PicSt7_Sfs2_2_Val00.Image, _
+                                New Rectangle( _
+                                    (New Point(ch_Teki1_1_C_V2_Val1_0_0_x(ci, cj) - (16 \ 2), ch_Teki1_1_C_V2_Val1_0_0_y(ci, cj) - (46 \ 2))), (New Size(16, 46))), _
+                                New Rectangle((New Point(0, 0)), (New Size(16, 46))), _
+                                GraphicsUnit.Pixel)
                         End If
                         G_CH.Dispose()
                         M_CH.Dispose()
@@ -217,6 +222,11 @@ Partial Public Class Form1
                         G_CH = Graphics.FromImage(CanvasWork)
                         G_CH.Transform = M_CH
                         If (ci = 26) Then
+                            G_CH.DrawImage(PicSt7_Sfs7_0_Val03.Image, _
+                                New Rectangle( _
+                                    (New Point(ch_Teki1_1_C_V2_Val1_0_0_x(ci, cj) - (16 \ 2), ch_Teki1_1_C_V2_Val1_0_0_y(ci, cj) - (42 \ 2))), (New Size(16, 42))), _
+                                New Rectangle((New Point(0, 0)), (New Size(16, 42))), _
+                                GraphicsUnit.Pixel)
                         End If
                         G_CH.Dispose()
                         M_CH.Dispose()

@@ -197,6 +197,7 @@ Partial Public Class Form1
                         fGraphics.Transform = tMatrix
 
                         If (i >= 8 And i <= 11) Then
+                            fGraphics.DrawImage(PicSt7_Fbs0_4_Val00.Image, New Rectangle(New Point(ch_Teki1_1_YW_V2_Val0_0_0_x(i, j) - 20, ch_Teki1_1_YW_V2_Val0_0_0_y(i, j) - 19), New Size(40, 38)), New Rectangle(New Point(0, 0), New Size(40, 38)), GraphicsUnit.Pixel)
                         End If
                         fGraphics.Dispose()
                         tMatrix.Dispose()

@@ -1,8 +1,8 @@
 Imports LayerRayVer4VB01
 
 ''' <summary>
-''' The BW_V2 Val1 and Val2 shot waves of stages 6 and 7, fired by the stage scripts from the
-''' enemies that Put_Ptn_Teki_No_06/07 put up.
+''' The BW_V2 Val1 and Val2 shot waves of stages 6 and 7 and the C_V2 Val1 shots of stage 7,
+''' fired by the stage scripts from the enemies that Put_Ptn_Teki_No_06/07 put up.
 ''' </summary>
 Public Class ShotWaveTests
 
@@ -89,6 +89,34 @@ Public Class ShotWaveTests
             CheckWave(f, "Val1", 8, "PicSt7_Sfs1_1_Val04", emitter)
             CheckWave(f, "Val2", 8, "PicSt7_Sfs1_1_Val05", emitter)
             CheckClearedByInit(f)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Stage7C_V2Val1ShotsOfEnemies14And15AreDrawn()
+        Using f As Form1 = Game.Start()
+            Game.PlayStage(f, "Stage7ToolStripMenuItem")
+            Game.KeyDown(f, Keys.I)
+            Game.Set(f, "m_GameTime", 1409)
+            Dim painted As Color = Game.Paint(f, "PicSt7_Sfs2_2_Val00", Color.Lime)
+            Dim active = Game.Arr(f, "ch_Teki1_1_C_V2_Val1_0_0_active")
+            Dim xs = Game.Arr(f, "ch_Teki1_1_C_V2_Val1_0_0_x")
+            Dim ys = Game.Arr(f, "ch_Teki1_1_C_V2_Val1_0_0_y")
+            Dim j As Integer = -1
+            Dim t As Integer = 0
+            Do While j < 0 And t < 400
+                Game.Tick(f)
+                t += 1
+                j = Enumerable.Range(0, 40).Where(Function(k) CInt(active.GetValue(14, k)) = 1 And CDbl(ys.GetValue(14, k)) < 700).DefaultIfEmpty(-1).First()
+            Loop
+            Assert.True(j >= 0, "enemy 14 never fired")
+            Dim x0 As Integer = CInt(xs.GetValue(14, j))
+            Dim y0 As Integer = CInt(ys.GetValue(14, j))
+            ' The C_V2 Val0 shots use the same sprite, so they are taken off for this tick.
+            Array.Clear(Game.Arr(f, "ch_Teki1_1_C_V2_Val0_0_0_active"), 0, 65 * 40)
+            Game.ClearCanvas(f)
+            Game.Tick(f)
+            Assert.Equal(painted.ToArgb(), Game.Canvas(f).GetPixel(x0, y0).ToArgb())
         End Using
     End Sub
 
